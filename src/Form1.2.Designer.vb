@@ -1,0 +1,51 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SystemInfoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As ToolStripSeparator
+    Friend WithEvents DonationToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As ToolStripSeparator
+    Friend WithEvents LBIgnoreCall As ToolStripMenuItem
+    Friend WithEvents CustomBandModeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TabControlALL As TabControl
+    Friend WithEvents TabPageAllbm As TabPage
+    Friend WithEvents TabPageAllCW As TabPage
+    Friend WithEvents TabPageAllRY As TabPage
+    Friend WithEvents TabPageAllPH As TabPage
+    Friend WithEvents TabControlCustom As TabControl
+    Friend WithEvents TabPageCustomAll As TabPage
+    Friend WithEvents TabPageCustomCW As TabPage
+    Friend WithEvents TabPageCustomRY As TabPage
+    Friend WithEvents TabPageCustomPH As TabPage
+    Friend WithEvents TabPageIgnored As TabPage
+    Friend WithEvents SelectCallToIgnoreToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ClearSpotsToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SPOTConfirmedInBandAndModeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SPOTNotLOTWUserToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStrip3 As ToolStrip
+    Friend WithEvents ToolStripLabel3 As ToolStripLabel
+    Friend WithEvents ToolStripButton160 As ToolStripButton
+    Friend WithEvents ToolStripButton80 As ToolStripButton
+    Friend WithEvents ToolStripButton60 As ToolStripButton
+    Friend WithEvents ToolStripButton40 As ToolStripButton
+    Friend WithEvents ToolStripButton30 As ToolStripButton
+    Friend WithEvents ToolStripButton20 As ToolStripButton
+    Friend WithEvents ToolStripButton17 As ToolStripButton
+    Friend WithEvents ToolStripButton15 As ToolStripButton
+    Friend WithEvents ToolStripButton12 As ToolStripButton
+    Friend WithEvents ToolStripButton10 As ToolStripButton
+    Friend WithEvents ToolStripButton6 As ToolStripButton
+    Friend WithEvents ToolStripSeparator13 As ToolStripSeparator
+    Friend WithEvents ToolStripDropDownButton1 As ToolStripDropDownButton
+    Friend WithEvents ToolStripMenuItemCNFD As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItemNoLOTW As ToolStripMenuItem
+    Friend WithEvents ToolStripSplitButtonShowCUSTOM As ToolStripSplitButton
+    Friend WithEvents SelectBandsModesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripButtonVUSHF As ToolStripButton
+    Friend WithEvents ToolStripButton4 As ToolStripButton
+    Friend WithEvents LBCopy As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As ToolStripSeparator
+    Friend WithEvents ButtonLOTWCopy As Button
+    Friend WithEvents CheckForDXFIGHTERUpdateToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As ToolStripSeparator
+End Class

@@ -1,0 +1,57 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TabPageAllert As System.Windows.Forms.TabPage
+    Friend WithEvents ListViewAllert As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ToolStripButtonAllerts As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StatisticForEntitiesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatisticForBandToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MiniScreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SniperModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatisticForDXCCPriorityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStripNotifyIcon As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents SendSPOTToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SearchInTerminalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabPageQUERY As System.Windows.Forms.TabPage
+    Friend WithEvents ListViewQUERY As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButtonClearQuery As System.Windows.Forms.ToolStripButton
+    Friend WithEvents StatusStripQUERY As System.Windows.Forms.StatusStrip
+    Friend WithEvents LabelDXstatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents LabelDXstatusEntities As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents LabelDXstatusConferme As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripComboBoxSHDX As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButtonShowDXin As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ShowHistoricalOfSpottedEntitiesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimerHAMLIB As System.Windows.Forms.Timer
+    Friend WithEvents LBcercaQRZCQ As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LBcercaHAMQTH As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListBoxWWV As System.Windows.Forms.ListBox
+    Friend WithEvents LBaddCountryAlarms As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TuneVFOBToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DXCCEntitiesListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogBookToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabPageDXCCpriority As System.Windows.Forms.TabPage
+    Friend WithEvents TabControlPriority As System.Windows.Forms.TabControl
+    Friend WithEvents TabPageNewOneMode As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageNewOneBand As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageNewOne As System.Windows.Forms.TabPage
+    Friend WithEvents ListViewNewOneBand As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListViewNewOneMode As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListViewNewOne As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ListViewIgnored As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader53 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents LBIgnoreCountry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+End Class

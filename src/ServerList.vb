@@ -1,0 +1,71 @@
+Imports System.IO
+Imports Microsoft.VisualBasic.FileIO.FileSystem
+
+Public Class ServerList
+    Dim Destinazione As String = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.Replace(Application.ProductVersion, "Files")
+    Dim indirizzo As String
+    Dim porta As String
+    Private Sub ListaServer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ElaboraSERVER()
+    End Sub
+
+    Private Sub ListView1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListView1.SelectedIndexChanged
+        If ListView1.SelectedIndices.Count Then
+            indirizzo = ListView1.SelectedItems(0).SubItems(1).Text
+            porta = ListView1.SelectedItems(0).SubItems(2).Text
+        End If
+    End Sub
+
+    Private Sub ButtonConnect_Click(sender As Object, e As EventArgs) Handles ButtonConnect.Click
+        If indirizzo <> Nothing And porta <> Nothing Then
+            Form1.TextBoxHOST.Text = indirizzo
+            Form1.TextBoxPORT.Text = porta
+            Form1.TELNETConnect(sender, e)
+        End If
+        Me.Close()
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles ButtonAdd.Click
+        Me.Close()
+        ServerAdd.Show()
+    End Sub
+
+    Private Sub ButtonUpdate_Click(sender As Object, e As EventArgs) Handles ButtonUpdate.Click
+        If File.Exists(Destinazione & "\dxserver.dat") Then
+            My.Computer.FileSystem.DeleteFile(Destinazione & "\dxserver.dat")
+        End If
+        Try
+            ToolStripStatusLabel1.Text = "Updating server list... please wait..."
+            My.Computer.Network.DownloadFile("http://www.serverlist-host.example/files/dxserver.dat", Destinazione & "\dxserver.dat") 'download server list
+            MsgBox("Aggiornamento DX Server eseguito!" + vbCrLf + "DX Server list updated!", MsgBoxStyle.Information, "DX FIGHTER Cluster")
+        Catch ex As Exception
+            If Not File.Exists(Form1.CartellaROAMING & "\dxserver.dat") Then
+                If File.Exists("dxserver.dat") Then
+                    File.Copy("dxserver.dat", Form1.CartellaROAMING & "\dxserver.dat")
+                End If
+            End If
+        Finally
+            ElaboraSERVER()
+            ToolStripStatusLabel1.Text = "..."
+        End Try
+    End Sub
+
+    Private Sub ElaboraSERVER()
+        If File.Exists(Destinazione & "\dxserver.dat") Then
+            ListView1.Items.Clear()
+            Dim elenco(4) As String
+            For Each linea As String In File.ReadLines(Destinazione & "\dxserver.dat")
+                elenco = linea.Split(" ")
+                If elenco.Length >= 5 Then
+                    Dim lista As New ListViewItem(elenco(0).Trim)
+                    lista.SubItems.Add(elenco(1).Trim)
+                    lista.SubItems.Add(elenco(2).Trim)
+                    lista.SubItems.Add(elenco(3).Trim)
+                    lista.SubItems.Add(elenco(4).Trim)
+                    ListView1.Items.Add(lista)
+                End If
+            Next
+        End If
+    End Sub
+
+End Class
