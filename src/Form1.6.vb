@@ -304,7 +304,7 @@ Partial Public Class Form1
             VisualizzaCAT(TESTOreale)
         End If
 
-        Dim bArray As Byte() = Text.Encoding.UTF8.GetBytes("-f-m-v-t" & vbCrLf)
+        Dim bArray As Byte() = System.Text.Encoding.UTF8.GetBytes("-f-m-v-t" & vbCrLf)
         NetStreamHL.Write(bArray, 0, bArray.Length)
 
     End Sub
@@ -477,7 +477,7 @@ Partial Public Class Form1
             End If
 
             Dim qrg As String = " -F " & qrg1.Replace(",", "")
-            Dim bArray As Byte() = Text.Encoding.UTF8.GetBytes(vfo & qrg & mode & vbCrLf)
+            Dim bArray As Byte() = System.Text.Encoding.UTF8.GetBytes(vfo & qrg & mode & vbCrLf)
             NetStreamHL.Write(bArray, 0, bArray.Length)
 
         End If
@@ -602,7 +602,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub SintonizzaSPOT(sender As Object, e As EventArgs) Handles TuneVFOAToolStrip.Click, TuneVFOBToolStripMenuItem.Click
 
-        Dim bArray As Byte() = Text.Encoding.UTF8.GetBytes(vbCrLf)
+        Dim bArray As Byte() = System.Text.Encoding.UTF8.GetBytes(vbCrLf)
         Dim caratteri_frequenza As String = sender.ToString
         Dim caratteri_modo As String = sender.ToString
 
@@ -620,10 +620,10 @@ Partial Public Class Form1
 
             Case "A"
                 caratteri_frequenza = caratteri_frequenza.Replace("Tune VFO-A: ", "")
-                bArray = Text.Encoding.UTF8.GetBytes("-V VFOA -F " & caratteri_frequenza & " -M " & caratteri_modo & vbCrLf)
+                bArray = System.Text.Encoding.UTF8.GetBytes("-V VFOA -F " & caratteri_frequenza & " -M " & caratteri_modo & vbCrLf)
             Case "B"
                 caratteri_frequenza = caratteri_frequenza.Replace("Tune VFO-B: ", "")
-                bArray = Text.Encoding.UTF8.GetBytes("-V VFOB" & " -F " & caratteri_frequenza & " -M " & caratteri_modo & vbCrLf)
+                bArray = System.Text.Encoding.UTF8.GetBytes("-V VFOB" & " -F " & caratteri_frequenza & " -M " & caratteri_modo & vbCrLf)
         End Select
 
         NetStreamHL.Write(bArray, 0, bArray.Length)

@@ -1,6 +1,9 @@
 Partial Class Form1
     Inherits System.Windows.Forms.Form
 
+    Private Sub InitializeComponent()
+    End Sub
+
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

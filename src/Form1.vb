@@ -35,6 +35,19 @@ Partial Public Class Form1
     ''' Conterrà tutti gli spot ricevuti anche quelli scartati dopo averli salvati
     ''' </summary>
     Public ListaSPOT As New List(Of SPOT)
+    Private client As System.Net.Sockets.TcpClient
+    Private Const BYTES_TO_READ As Integer = 1236
+    Private presponse As String
+    Private fusoorario As String
+    Private ColoreDX As Color
+    Private DxElaborato As String
+    Private SPOTur As Integer
+    Private ANNrx As Integer
+    Private WWVrx As Integer
+    Private Delegate Sub DisplayResultDelegate(result As String)
+    Private Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hWnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
+    Private Declare Function LockWindowUpdate Lib "user32" (ByVal hWndLock As Integer) As Integer
+    Private Declare Function GetAsyncKeyState Lib "user32" (ByVal vKey As Integer) As Short
     Public CartellaROAMING As String = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.Replace(Application.ProductVersion, "Files")
     Public Sub New()
 
@@ -89,7 +102,7 @@ Partial Public Class Form1
             Dim SingoliSPOT As String()
             ' BEL characters are removed before splitting so they reach neither the text boxes nor
             ' the fixed columns that ElaboraSPOT reads.
-            result = result.Replace(ControlChars.Bell, "")
+            result = result.Replace(Chr(7), "")
 
             ' Splitting only on CR leaves a leading LF on each piece. This is why the prefix is
             ' trimmed of vbLf before the "DX DE " test.
@@ -284,9 +297,9 @@ Partial Public Class Form1
             ' 78, a 74-character spot gets 4 spaces before "<".
             If SPOTricevuto.Length <= 82 Then
                 If LunghezzaSPOT < SPOTricevuto.Length Then LunghezzaSPOT = SPOTricevuto.Length
-                nuovoSPOT.testo = SPOTricevuto.Trim(ControlChars.Bell)
+                nuovoSPOT.testo = SPOTricevuto.Trim(Chr(7))
             Else
-                nuovoSPOT.testo = SPOTricevuto.Trim(ControlChars.Bell).Remove(82)
+                nuovoSPOT.testo = SPOTricevuto.Trim(Chr(7)).Remove(82)
             End If
             ' The callsign starts three characters after the first ".". This assumes one decimal
             ' digit and one separator, then takes 14 characters and trims them.
@@ -384,7 +397,7 @@ Partial Public Class Form1
 
             Dim Ignorato As Boolean = False
             For Each filtroNominativo As String In My.Settings.FilterCALL
-                If nominativo.Contains(filtroNominativo) Then
+                If nuovoSPOT.Nominativo.Contains(filtroNominativo) Then
                     Ignorato = True
                     ListViewIgnored.Items.Add(SpotElaborato).ForeColor = ColoreSPOT
                     ListViewIgnored.Update()

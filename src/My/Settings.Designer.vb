@@ -541,6 +541,194 @@ Namespace My
                 Me("RTTYtune") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property QRGenabled() As Boolean
+            Get
+                Return CType(Me("QRGenabled"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("QRGenabled") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property AutoInfoHamQTH() As Boolean
+            Get
+                Return CType(Me("AutoInfoHamQTH"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("AutoInfoHamQTH") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property Grafico() As Boolean
+            Get
+                Return CType(Me("Grafico"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("Grafico") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property RotatoreAzimut() As Boolean
+            Get
+                Return CType(Me("RotatoreAzimut"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("RotatoreAzimut") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property DXcodes() As Boolean
+            Get
+                Return CType(Me("DXcodes"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("DXcodes") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property LogBook() As Boolean
+            Get
+                Return CType(Me("LogBook"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("LogBook") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property TX() As Boolean
+            Get
+                Return CType(Me("TX"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("TX") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property ShowClusterInfo() As Boolean
+            Get
+                Return CType(Me("ShowClusterInfo"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("ShowClusterInfo") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property SinceIcera() As Boolean
+            Get
+                Return CType(Me("SinceIcera"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("SinceIcera") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property CronologSpots() As Boolean
+            Get
+                Return CType(Me("CronologSpots"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("CronologSpots") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property GradientSpots() As Boolean
+            Get
+                Return CType(Me("GradientSpots"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("GradientSpots") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property Blinking() As Boolean
+            Get
+                Return CType(Me("Blinking"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("Blinking") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property Sounds() As Boolean
+            Get
+                Return CType(Me("Sounds"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("Sounds") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property AutomaScroll() As Boolean
+            Get
+                Return CType(Me("AutomaScroll"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("AutomaScroll") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property Spot_outOFF() As Boolean
+            Get
+                Return CType(Me("Spot_outOFF"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("Spot_outOFF") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property Single_Mode() As Boolean
+            Get
+                Return CType(Me("Single_Mode"), Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me("Single_Mode") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property LimiteBlink() As Integer
+            Get
+                Return CType(Me("LimiteBlink"), Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me("LimiteBlink") = value
+            End Set
+        End Property
+
     End Class
 End Namespace
 

@@ -1,0 +1,3 @@
+Public Class Aggiornamento
+    Inherits System.Windows.Forms.Form
+End Class

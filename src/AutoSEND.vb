@@ -1,0 +1,3 @@
+Public Class AutoSEND
+    Inherits System.Windows.Forms.Form
+End Class

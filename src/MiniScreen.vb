@@ -1,0 +1,4 @@
+Public Class MiniScreen
+    Inherits System.Windows.Forms.Form
+    Friend WithEvents RichTextBox1 As New RichTextBox
+End Class

@@ -1,0 +1,3 @@
+Public Class SendSPOT
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class ShowCALL
+    Inherits System.Windows.Forms.Form
+End Class

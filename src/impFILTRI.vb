@@ -1,0 +1,3 @@
+Public Class impFILTRI
+    Inherits System.Windows.Forms.Form
+End Class

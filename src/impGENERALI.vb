@@ -1,0 +1,5 @@
+Public Class impGENERALI
+    Inherits System.Windows.Forms.Form
+    Public Sub CambioDimensioniTesto()
+    End Sub
+End Class

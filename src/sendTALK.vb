@@ -1,0 +1,3 @@
+Public Class sendTALK
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class statisticheDXCC
+    Inherits System.Windows.Forms.Form
+End Class

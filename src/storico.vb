@@ -1,0 +1,3 @@
+Public Class storico
+    Inherits System.Windows.Forms.Form
+End Class
