@@ -33,3 +33,61 @@ Public Module ProgramHost
     End Function
 
 End Module
+
+''' <summary>
+''' A cluster on the loopback for the tests: it takes the main window's connection, made through the
+''' toolbar as a user makes it, keeps the lines the program sends and sends it lines of its own.
+''' </summary>
+Public Class ClusterDiProva
+    Implements IDisposable
+
+    Private ReadOnly ascolto As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+    Private connessione As Net.Sockets.TcpClient
+    Private ReadOnly righe As New List(Of String)
+
+    Public Sub New()
+        ascolto.Start()
+    End Sub
+
+    Public Sub Connetti(principale As Form1)
+        principale.TextBoxHOST.Text = "127.0.0.1"
+        principale.TextBoxPORT.Text = CType(ascolto.LocalEndpoint, Net.IPEndPoint).Port.ToString
+        Dim accettata = ascolto.AcceptTcpClientAsync()
+        principale.ButtonCONNECT.PerformButtonClick()
+        connessione = accettata.Result
+        Dim lettore As New IO.StreamReader(connessione.GetStream())
+        Threading.Tasks.Task.Run(Sub()
+                                     Try
+                                         Dim riga = lettore.ReadLine()
+                                         Do While riga IsNot Nothing
+                                             SyncLock righe
+                                                 righe.Add(riga)
+                                             End SyncLock
+                                             riga = lettore.ReadLine()
+                                         Loop
+                                     Catch ex As Exception
+                                     End Try
+                                 End Sub)
+    End Sub
+
+    ''' <summary>Sends a line to the program, ended by CR LF as a cluster does.</summary>
+    Public Sub Invia(riga As String)
+        Dim dati = Text.Encoding.UTF8.GetBytes(riga & vbCrLf)
+        connessione.GetStream().Write(dati, 0, dati.Length)
+    End Sub
+
+    ''' <summary>Pumps the UI until the program has sent a line that starts with the text given.</summary>
+    Public Function Ricevuta(inizio As String) As Boolean
+        Return ProgramHost.Attendi(Function()
+                                       SyncLock righe
+                                           Return righe.Exists(Function(r) r.StartsWith(inizio, StringComparison.OrdinalIgnoreCase))
+                                       End SyncLock
+                                   End Function)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        connessione?.Close()
+        ascolto.Stop()
+    End Sub
+
+End Class
