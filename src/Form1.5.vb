@@ -32,7 +32,7 @@ Partial Public Class Form1
 
         Dim pagina As New WebClient
         AddHandler pagina.DownloadFileCompleted, AddressOf DownloadLastVersionComplete
-        Dim link As New Uri("http://www.galvonia.it/files/dxfc-version.txt")
+        Dim link As New Uri(My.Settings.URLversione)
         pagina.DownloadFileAsync(link, CartellaROAMING & "\dxfc-version.txt")
 
     End Sub

@@ -57,7 +57,7 @@ Partial Public Class Form1
             RichTextBoxTerminale.SelectionColor = Color.DeepSkyBlue
             RichTextBoxTerminale.AppendText(vbCrLf & "Downloading DXCC entities list..." & vbCrLf)
 
-            WC.DownloadFileAsync(New Uri("http://www.hamfiles.example/files/entities.ini"), CartellaROAMING & "\entities.ini")
+            WC.DownloadFileAsync(New Uri(My.Settings.URLentita), CartellaROAMING & "\entities.ini")
 
         Catch ex As Exception
             'Aggiunta 0.08.1
@@ -133,7 +133,7 @@ Partial Public Class Form1
         ' so a second click while this download is running raises NotSupportedException. The
         ' completion handler cannot run until this handler returns, so the "Downloading" line is
         ' always written before the result.
-        DownLoader.DownloadFileAsync(New Uri("https://lotw.arrl.org/lotw-user-activity.csv"), CartellaROAMING & "\lotw-user-activity.csv")
+        DownLoader.DownloadFileAsync(New Uri(My.Settings.URLutentiLOTW), CartellaROAMING & "\lotw-user-activity.csv")
         Dim fnt2 = New Font(RichTextBoxTerminale.Font, FontStyle.Italic)
         RichTextBoxTerminale.SelectionFont = fnt2
         RichTextBoxTerminale.SelectionColor = Color.DeepSkyBlue

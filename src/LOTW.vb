@@ -8,7 +8,7 @@ Public Class LOTW
 
     Private WithEvents W As New WebClient
 
-    Private Const LOTWreport As String = "https://p1k.arrl.org/lotwuser/lotwreport.adi?"
+    Private ReadOnly LOTWreport As String = My.Settings.URLreportLOTW
 
     Dim CONTphone As Integer
     Dim CONTdata As Integer

@@ -36,7 +36,7 @@ Public Class ServerList
         End If
         Try
             ToolStripStatusLabel1.Text = "Updating server list... please wait..."
-            My.Computer.Network.DownloadFile("http://www.serverlist-host.example/files/dxserver.dat", Destinazione & "\dxserver.dat") 'download server list
+            My.Computer.Network.DownloadFile(My.Settings.URLserver, Destinazione & "\dxserver.dat") 'download server list
             MsgBox("Aggiornamento DX Server eseguito!" + vbCrLf + "DX Server list updated!", MsgBoxStyle.Information, "DX FIGHTER Cluster")
         Catch ex As Exception
             If Not File.Exists(Form1.CartellaROAMING & "\dxserver.dat") Then

@@ -541,6 +541,66 @@ Namespace My
                 Me("RTTYtune") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.galvonia.it/files/dxfc-version.txt")>  _
+        Public Property URLversione() As String
+            Get
+                Return CType(Me("URLversione"),String)
+            End Get
+            Set
+                Me("URLversione") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.hamfiles.example/files/entities.ini")>  _
+        Public Property URLentita() As String
+            Get
+                Return CType(Me("URLentita"),String)
+            End Get
+            Set
+                Me("URLentita") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://lotw.arrl.org/lotw-user-activity.csv")>  _
+        Public Property URLutentiLOTW() As String
+            Get
+                Return CType(Me("URLutentiLOTW"),String)
+            End Get
+            Set
+                Me("URLutentiLOTW") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://p1k.arrl.org/lotwuser/lotwreport.adi?")>  _
+        Public Property URLreportLOTW() As String
+            Get
+                Return CType(Me("URLreportLOTW"),String)
+            End Get
+            Set
+                Me("URLreportLOTW") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.serverlist-host.example/files/dxserver.dat")>  _
+        Public Property URLserver() As String
+            Get
+                Return CType(Me("URLserver"),String)
+            End Get
+            Set
+                Me("URLserver") = value
+            End Set
+        End Property
 
         <Global.System.Configuration.UserScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
