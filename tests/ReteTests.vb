@@ -1,0 +1,210 @@
+''' <summary>
+''' The jobs that reach a DX cluster or a web site, through the main window, the LOTW window and the
+''' server list: a cluster (ClusterDiProva) and a web site (SitoDiProva) on the loopback stand for them,
+''' and the download addresses are pointed at the site through their settings.
+''' </summary>
+Public Class ReteTests
+
+    <Fact>
+    Public Sub Spot_GoesIntoListWithEntityFromEntitiesIni()
+        Dim principale = ProgramHost.Principale()
+        Using cluster As New ClusterDiProva
+            cluster.Connetti(principale)
+            cluster.Invia("DX de IK0ABC:    14025.0  JA1ABC       up 2                           1952Z")
+            Assert.True(ProgramHost.Attendi(Function() principale.myListViewAllDX.Items.Cast(Of ListViewItem).Any(Function(voce) voce.Text.Contains("JA1ABC"))))
+        End Using
+        Dim spot = principale.ListaSPOT.Last(Function(s) s.Nominativo = "JA1ABC")
+        Assert.Equal({"Japan", "AS", "339"}, {spot.Entità, spot.Continente, spot.DXCCn.ToString})
+    End Sub
+
+    <Fact>
+    Public Sub ShDx_FillsQueryList()
+        Dim principale = ProgramHost.Principale()
+        Using cluster As New ClusterDiProva
+            cluster.Connetti(principale)
+            principale.ButtonINVIA.PerformClick()
+            principale.ButtonDX.PerformClick()
+            Assert.True(cluster.Ricevuta("sh/dx"))
+            cluster.Invia("  14025.0  JA1ABC        15-Dec-2026 1952Z up 2                          <IK0ABC>")
+            Assert.True(ProgramHost.Attendi(Function() principale.ListViewQUERY.Items.Cast(Of ListViewItem).Any(Function(voce) voce.Text.Contains("JA1ABC") And voce.Text.Contains("DXCC: 339"))))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Announce_ReachesAnnTab()
+        Dim principale = ProgramHost.Principale()
+        Using cluster As New ClusterDiProva
+            cluster.Connetti(principale)
+            cluster.Invia("To ALL de IK0ABC <1952Z>: QRV on 20m tonight")
+            Assert.True(ProgramHost.Attendi(Function() principale.RichTextBoxANN.Text.Contains("QRV on 20m tonight")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VersionCheck_NewerVersionShowsNotice()
+        Dim principale = ProgramHost.Principale()
+        Using sito As New SitoDiProva("DXFC last version is: 9.9.9.9" & vbCrLf)
+            My.Settings.URLversione = sito.Indirizzo & "files/dxfc-version.txt"
+            principale.AutoAggiornamento()
+            Assert.True(ProgramHost.Attendi(Function() principale.RichTextBoxTerminale.Text.Contains("New version is available!") And principale.RichTextBoxTerminale.Text.Contains("ver. 9.9.9.9")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LotwUserList_DownloadIsLoaded()
+        Dim principale = ProgramHost.Principale()
+        Dim elenco = IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaTest, "lotw-user-activity.csv")) & "ZZ9ZZZ,2026-12-01,10:00:00" & vbLf
+        Using sito As New SitoDiProva(elenco), messaggi As New ChiudiMessaggi
+            My.Settings.URLutentiLOTW = sito.Indirizzo & "lotw-user-activity.csv"
+            principale.LOTWUserListToolStripMenuItem.PerformClick()
+            Assert.True(ProgramHost.Attendi(Function() messaggi.Chiusi = 1))
+        End Using
+        Assert.True(principale.LOTWuserDict.ContainsKey("ZZ9ZZZ"))
+        Assert.Contains("LOTW user list updated!", principale.RichTextBoxTerminale.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DxccEntitiesList_DownloadIsLoaded()
+        Dim principale = ProgramHost.Principale()
+        Dim elenco = IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaTest, "entities.ini")) & "ZZ9=Test Island;OC;1;1;999" & vbLf
+        Using sito As New SitoDiProva(elenco), messaggi As New ChiudiMessaggi
+            My.Settings.URLentita = sito.Indirizzo & "files/entities.ini"
+            principale.DXCCEntitiesListToolStripMenuItem.PerformClick()
+            Assert.True(ProgramHost.Attendi(Function() messaggi.Chiusi = 1))
+        End Using
+        Assert.Equal("Test Island;OC;1;1;999", principale.EntitaDXCC("ZZ9"))
+        Assert.Equal("Japan;AS;45;25;339", principale.EntitaDXCC("JA"))
+    End Sub
+
+    <Fact>
+    Public Sub DxccEntitiesList_FailedDownloadKeepsTheList()
+        Dim principale = ProgramHost.Principale()
+        Dim prima = IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "entities.ini"))
+        Using sito As New SitoDiProva("Not Found", 404)
+            My.Settings.URLentita = sito.Indirizzo & "files/entities.ini"
+            principale.DXCCEntitiesListToolStripMenuItem.PerformClick()
+            Assert.True(ProgramHost.Attendi(Function() sito.Richieste.Count = 1 And IO.File.Exists(IO.Path.Combine(ProgramHost.CartellaDati, "entities.ini"))))
+        End Using
+        Assert.Equal(prima, IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "entities.ini")))
+    End Sub
+
+    <Fact>
+    Public Sub ServerListUpdate_ListsDownloadedServers()
+        Dim principale = ProgramHost.Principale()
+        Using sito As New SitoDiProva("DXFC-stand-in 127.0.0.1 7300 S - " & vbLf & "Second localhost 7301 S CW " & vbLf), messaggi As New ChiudiMessaggi
+            My.Settings.URLserver = sito.Indirizzo & "files/dxserver.dat"
+            principale.ServerListToolStripMenuItem.PerformClick()
+            My.Forms.ServerList.ButtonUpdate.PerformClick()
+            Assert.Equal(1, messaggi.Chiusi)
+        End Using
+        Dim elenco = My.Forms.ServerList.ListView1.Items
+        My.Forms.ServerList.Close()
+        Assert.Equal({"127.0.0.1", "localhost"}, {elenco(0).SubItems(1).Text, elenco(1).SubItems(1).Text})
+    End Sub
+
+    Private Const ReportScaricato As String = "ARRL Logbook of the World Status Report" & vbCrLf & "Generated at 2026-12-06 08:00:00" & vbCrLf &
+        "<APP_LoTW_LASTQSL:19>2026-12-05 09:30:00" & vbCrLf & "<APP_LoTW_NUMREC:1>2" & vbCrLf & "<eoh>" & vbCrLf &
+        "<CALL:6>JA1XYZ" & vbCrLf & "<BAND:3>20M" & vbCrLf & "<APP_LoTW_MODEGROUP:2>CW" & vbCrLf & "<DXCC:3>339" & vbCrLf & "<COUNTRY:5>JAPAN" & vbCrLf & "<eor>" & vbCrLf &
+        "<CALL:5>K1ABC" & vbCrLf & "<BAND:3>40M" & vbCrLf & "<APP_LoTW_MODEGROUP:5>PHONE" & vbCrLf & "<DXCC:3>291" & vbCrLf & "<COUNTRY:24>UNITED STATES OF AMERICA" & vbCrLf & "<eor>" & vbCrLf &
+        "<APP_LoTW_EOF>" & vbCrLf
+
+    ''' <summary>
+    ''' Downloads the LOTW report through the LOTW window, the site answering as given, and checks the
+    ''' outcome; returns the address asked. The report of the tests is put back afterwards.
+    ''' </summary>
+    Private Function ScaricaReport(risposta As String, verifica As Action) As String
+        Dim principale = ProgramHost.Principale()
+        Try
+            Using sito As New SitoDiProva(risposta), messaggi As New ChiudiMessaggi
+                My.Settings.URLreportLOTW = sito.Indirizzo & "lotwuser/lotwreport.adi?"
+                My.Forms.LOTW = Nothing
+                principale.LOTWToolStripMenuItem.PerformClick()
+                My.Forms.LOTW.TextBoxUser.Text = "IK0TST"
+                My.Forms.LOTW.MaskedTextBox1.Text = "pa&ss"
+                My.Forms.LOTW.ButtonDownloadReport.PerformClick()
+                Assert.True(ProgramHost.Attendi(Function() messaggi.Chiusi = 1))
+                verifica()
+                Return sito.Richieste(0)
+            End Using
+        Finally
+            My.Forms.LOTW.Close()
+            IO.File.Copy(IO.Path.Combine(ProgramHost.CartellaTest, "data", "lotwreport.adi"), IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi"), True)
+            ModuloDXCC.ElaboraDXCC()
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub LotwReport_RightAccountReplacesReport()
+        Dim indirizzo = ScaricaReport(ReportScaricato, Sub()
+                                                           Assert.Equal(ReportScaricato, IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi")))
+                                                           Assert.Equal("2", My.Forms.LOTW.ListView2.Items(5).SubItems(1).Text)
+                                                       End Sub)
+        Assert.Equal("/lotwuser/lotwreport.adi?login=IK0TST&password=pa%26ss&qso_query=1&qso_qslsince=1900-01-01&qso_qsldetail=yes", indirizzo)
+    End Sub
+
+    <Fact>
+    Public Sub LotwReport_WrongAccountKeepsReport()
+        Dim prima = IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaTest, "data", "lotwreport.adi"))
+        ScaricaReport("<html><body><p>Username/password incorrect</p></body></html>",
+                      Sub() Assert.Equal(prima, IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi"))))
+    End Sub
+
+End Class
+
+''' <summary>A web site on the loopback: answers every request with the page given and keeps the addresses asked.</summary>
+Public Class SitoDiProva
+    Implements IDisposable
+
+    Private ReadOnly ascolto As New Net.HttpListener
+    Public ReadOnly Indirizzo As String
+    Public ReadOnly Richieste As New List(Of String)
+
+    Public Sub New(pagina As String, Optional stato As Integer = 200)
+        Dim libera As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        libera.Start()
+        Indirizzo = "http://127.0.0.1:" & CType(libera.LocalEndpoint, Net.IPEndPoint).Port & "/"
+        libera.Stop()
+        ascolto.Prefixes.Add(Indirizzo)
+        ascolto.Start()
+        Threading.Tasks.Task.Run(Sub()
+                                     Try
+                                         Do
+                                             Dim richiesta = ascolto.GetContext()
+                                             SyncLock Richieste
+                                                 Richieste.Add(richiesta.Request.RawUrl)
+                                             End SyncLock
+                                             Dim corpo = System.Text.Encoding.UTF8.GetBytes(pagina)
+                                             richiesta.Response.StatusCode = stato
+                                             richiesta.Response.OutputStream.Write(corpo, 0, corpo.Length)
+                                             richiesta.Response.Close()
+                                         Loop
+                                     Catch ex As Exception
+                                     End Try
+                                 End Sub)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ascolto.Close()
+    End Sub
+
+End Class
+
+''' <summary>Closes, and counts, the message boxes the program opens while it is alive.</summary>
+Public Class ChiudiMessaggi
+    Implements IDisposable
+
+    Private WithEvents Orologio As New Timer With {.Interval = 50, .Enabled = True}
+    Public Chiusi As Integer
+
+    Private Sub Orologio_Tick(sender As Object, e As EventArgs) Handles Orologio.Tick
+        For Each finestra In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList()
+            finestra.Close()
+            Chiusi += 1
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Orologio.Dispose()
+    End Sub
+
+End Class
