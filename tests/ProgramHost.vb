@@ -15,6 +15,8 @@ Public Module ProgramHost
             IO.Directory.CreateDirectory(CartellaDati)
             IO.File.Copy(IO.Path.Combine(CartellaTest, "data", "lotwreport.adi"), IO.Path.Combine(CartellaDati, "lotwreport.adi"), True)
             If My.Settings.MyCall = "" Then My.Settings.MyCall = "IK0TST"
+            ' Saved, as the Station window saves it: the settings upgrade at load would otherwise drop it.
+            My.Settings.Save()
             My.Forms.Form1.Show()
             Attendi(Function() My.Forms.Form1.Visible)
         End If
