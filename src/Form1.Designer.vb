@@ -424,7 +424,7 @@ Partial Class Form1
         'SPOTNotLOTWUserToolStripMenuItem
         '
         Me.SPOTNotLOTWUserToolStripMenuItem.Name = "SPOTNotLOTWUserToolStripMenuItem"
-        Me.SPOTNotLOTWUserToolStripMenuItem.Text = "SPOT of not LOTW users"
+        Me.SPOTNotLOTWUserToolStripMenuItem.Text = "SPOT not LOTW user"
         '
         'ToolStripSeparator23
         '
@@ -1092,7 +1092,7 @@ Partial Class Form1
         '
         Me.ToolStripSplitButtonShowCUSTOM.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectBandsModesToolStripMenuItem})
         Me.ToolStripSplitButtonShowCUSTOM.Name = "ToolStripSplitButtonShowCUSTOM"
-        Me.ToolStripSplitButtonShowCUSTOM.Text = "Show custom bands"
+        Me.ToolStripSplitButtonShowCUSTOM.Text = "Show CUSTOM"
         '
         'SelectBandsModesToolStripMenuItem
         '
@@ -1113,12 +1113,12 @@ Partial Class Form1
         'ToolStripMenuItemNoLOTW
         '
         Me.ToolStripMenuItemNoLOTW.Name = "ToolStripMenuItemNoLOTW"
-        Me.ToolStripMenuItemNoLOTW.Text = "SPOT of not LOTW users"
+        Me.ToolStripMenuItemNoLOTW.Text = "SPOT not LOTW user"
         '
         'ToolStripButtonAllerts
         '
         Me.ToolStripButtonAllerts.Name = "ToolStripButtonAllerts"
-        Me.ToolStripButtonAllerts.Text = "Alarms"
+        Me.ToolStripButtonAllerts.Text = "Allerts"
         '
         'LabelSPOTstatus
         '
@@ -1523,6 +1523,7 @@ Partial Class Form1
         Me.RichTextBoxTerminale.BackColor = System.Drawing.Color.Black
         Me.RichTextBoxTerminale.ContextMenuStrip = Me.ContextMenuStripRTB
         Me.RichTextBoxTerminale.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.RichTextBoxTerminale.Enabled = False
         Me.RichTextBoxTerminale.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.RichTextBoxTerminale.ForeColor = System.Drawing.Color.Gold
         Me.RichTextBoxTerminale.Name = "RichTextBoxTerminale"
@@ -1565,7 +1566,7 @@ Partial Class Form1
         'ToolStripButtonShowDXin
         '
         Me.ToolStripButtonShowDXin.Name = "ToolStripButtonShowDXin"
-        Me.ToolStripButtonShowDXin.Text = "SH/DX"
+        Me.ToolStripButtonShowDXin.Text = "Show DX"
         '
         'ToolStripComboBoxSHDX
         '
@@ -1610,6 +1611,7 @@ Partial Class Form1
         'SplitContainer1.Panel2
         '
         Me.SplitContainer1.Panel2.Controls.Add(Me.GroupBox2)
+        Me.SplitContainer1.Size = New System.Drawing.Size(986, 541)
         Me.SplitContainer1.SplitterDistance = 620
         '
         'GroupBox1
@@ -1636,12 +1638,14 @@ Partial Class Form1
         '
         Me.ListBoxWWV.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ListBoxWWV.FormattingEnabled = True
+        Me.ListBoxWWV.IntegralHeight = False
         Me.ListBoxWWV.Name = "ListBoxWWV"
         '
         'ListBoxCOMANDI
         '
         Me.ListBoxCOMANDI.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ListBoxCOMANDI.FormattingEnabled = True
+        Me.ListBoxCOMANDI.IntegralHeight = False
         Me.ListBoxCOMANDI.Name = "ListBoxCOMANDI"
         '
         'PanelRADIO
@@ -1827,6 +1831,7 @@ Partial Class Form1
         '
         Me.ListBoxTunedSpot.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ListBoxTunedSpot.FormattingEnabled = True
+        Me.ListBoxTunedSpot.IntegralHeight = False
         Me.ListBoxTunedSpot.Name = "ListBoxTunedSpot"
         '
         'GroupBox3
@@ -1972,7 +1977,7 @@ Partial Class Form1
         Me.ButtonWWV.Location = New System.Drawing.Point(484, 651)
         Me.ButtonWWV.Name = "ButtonWWV"
         Me.ButtonWWV.Size = New System.Drawing.Size(75, 24)
-        Me.ButtonWWV.Text = "SH/WWV"
+        Me.ButtonWWV.Text = "WWV"
         '
         'ButtonHELP
         '
