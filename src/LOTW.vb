@@ -61,10 +61,11 @@ Public Class LOTW
 
         MaskedTextBox1.Text = My.Settings.LOTWpwd
 
-        ' Without a report, only the first designer row of ListView2 gets a value.
+        ' The mode boxes' Checked in InitializeComponent has already run Visualizza, so the first
+        ' row has its value column; without a report it reads "NO DATA".
         If System.IO.File.Exists(CartellaROAMING & "\lotwreport.adi") Then
             Visualizza()
-        Else : ListView2.Items.Item(0).SubItems.Add("NO DATA")
+        Else : ListView2.Items.Item(0).SubItems(1).Text = "NO DATA"
         End If
 
         Form1.DXCCToolStripMenuItem.ForeColor = Color.Black
