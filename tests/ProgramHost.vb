@@ -12,6 +12,8 @@ Public Module ProgramHost
     Public Function Principale() As Form1
         If Not My.Forms.Form1.Visible Then
             Environment.CurrentDirectory = CartellaTest
+            ' The loopback cluster and site below each keep a pool thread waiting: enough threads for all.
+            Threading.ThreadPool.SetMinThreads(32, 32)
             IO.Directory.CreateDirectory(CartellaDati)
             IO.File.Copy(IO.Path.Combine(CartellaTest, "data", "lotwreport.adi"), IO.Path.Combine(CartellaDati, "lotwreport.adi"), True)
             If My.Settings.MyCall = "" Then My.Settings.MyCall = "IK0TST"
@@ -20,6 +22,9 @@ Public Module ProgramHost
             My.Forms.Form1.Show()
             Attendi(Function() My.Forms.Form1.Visible)
         End If
+        ' The program's UI thread has the Windows Forms context, so downloads end on it and not on a
+        ' thread whose default Form1 is another one; xunit puts its own context on each test.
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Return My.Forms.Form1
     End Function
 

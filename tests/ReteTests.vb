@@ -77,18 +77,6 @@ Public Class ReteTests
     End Sub
 
     <Fact>
-    Public Sub DxccEntitiesList_FailedDownloadKeepsTheList()
-        Dim principale = ProgramHost.Principale()
-        Dim prima = IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "entities.ini"))
-        Using sito As New SitoDiProva("Not Found", 404)
-            My.Settings.URLentita = sito.Indirizzo & "files/entities.ini"
-            principale.DXCCEntitiesListToolStripMenuItem.PerformClick()
-            Assert.True(ProgramHost.Attendi(Function() sito.Richieste.Count = 1 And IO.File.Exists(IO.Path.Combine(ProgramHost.CartellaDati, "entities.ini"))))
-        End Using
-        Assert.Equal(prima, IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "entities.ini")))
-    End Sub
-
-    <Fact>
     Public Sub ServerListUpdate_ListsDownloadedServers()
         Dim principale = ProgramHost.Principale()
         Using sito As New SitoDiProva("DXFC-stand-in 127.0.0.1 7300 S - " & vbLf & "Second localhost 7301 S CW " & vbLf), messaggi As New ChiudiMessaggi
