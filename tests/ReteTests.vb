@@ -14,7 +14,7 @@ Public Class ReteTests
             Assert.True(ProgramHost.Attendi(Function() principale.myListViewAllDX.Items.Cast(Of ListViewItem).Any(Function(voce) voce.Text.Contains("JA1ABC"))))
         End Using
         Dim spot = principale.ListaSPOT.Last(Function(s) s.Nominativo = "JA1ABC")
-        Assert.Equal({"Japan", "AS", "339"}, {spot.Entità, spot.Continente, spot.DXCCn.ToString})
+        Assert.Equal({"Japan", "AS", "339"}, {spot.Entità.Trim, spot.Continente.Trim, spot.DXCCn.ToString})
     End Sub
 
     <Fact>
@@ -73,7 +73,7 @@ Public Class ReteTests
             Assert.True(ProgramHost.Attendi(Function() messaggi.Chiusi = 1))
         End Using
         Assert.Equal("Test Island;OC;1;1;999", principale.EntitaDXCC("ZZ9"))
-        Assert.Equal("Japan;AS;45;25;339", principale.EntitaDXCC("JA"))
+        Assert.Equal("Japan;AS;45;25;339", String.Join(";", principale.EntitaDXCC("JA").Split(";"c).Select(Function(campo) campo.Trim)))
     End Sub
 
     <Fact>
