@@ -158,7 +158,8 @@ Partial Class impALLARMI
         '
         'ComboBoxEntity
         '
-        Me.ComboBoxEntity.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBoxEntity.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.ComboBoxEntity.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
         Me.ComboBoxEntity.FormattingEnabled = True
         Me.ComboBoxEntity.Location = New System.Drawing.Point(6, 19)
         Me.ComboBoxEntity.Name = "ComboBoxEntity"

@@ -14,11 +14,8 @@ Public Class impALLARMI
         Visualizzazione()
     End Sub
 
-    ''' <summary>
-    ''' Also runs when the window comes back to the front, so alarms added meanwhile from the
-    ''' spot-list menu are shown. The entity rows follow the order of ListaAllarmiEntità.
-    ''' </summary>
-    Private Sub Visualizzazione() Handles MyBase.Activated
+    ' The entity rows follow the order of ListaAllarmiEntità, so a row's index is the alarm's index.
+    Private Sub Visualizzazione()
         ListBoxCALL.Items.Clear()
         For Each nominativo As String In My.Settings.ListAlarmCALL
             ListBoxCALL.Items.Add(nominativo)

@@ -99,7 +99,8 @@ Partial Class impFILTRI
         '
         'ComboBoxCountry
         '
-        Me.ComboBoxCountry.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBoxCountry.AutoCompleteMode = System.Windows.Forms.AutoCompleteMode.SuggestAppend
+        Me.ComboBoxCountry.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
         Me.ComboBoxCountry.FormattingEnabled = True
         Me.ComboBoxCountry.Location = New System.Drawing.Point(6, 19)
         Me.ComboBoxCountry.Name = "ComboBoxCountry"

@@ -15,11 +15,7 @@ Public Class impFILTRI
         Visualizzazione()
     End Sub
 
-    ''' <summary>
-    ''' Also runs when the window comes back to the front, so calls and entities added meanwhile from
-    ''' the spot-list menu are shown.
-    ''' </summary>
-    Private Sub Visualizzazione() Handles MyBase.Activated
+    Private Sub Visualizzazione()
         ListBoxCALL.Items.Clear()
         For Each nominativo As String In My.Settings.FilterCALL
             ListBoxCALL.Items.Add(nominativo)
