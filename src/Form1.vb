@@ -62,8 +62,9 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' A 100 ms interval matches the tenths of a second ("ss.f") shown in the title.
+    ''' Ticks run on the UI thread (SynchronizingObject), where MiniScreen is the shown instance.
     ''' </summary>
-    Private Orologio As New Timers.Timer With {.Interval = 100}
+    Private Orologio As New Timers.Timer With {.Interval = 100, .SynchronizingObject = Me}
 
     Private Sub OnTimedEvent(source As Object, e As ElapsedEventArgs)
 
