@@ -30,4 +30,31 @@ Public Class WindowsGeneralTests
         My.Settings.Save()
     End Sub
 
+    ''' <summary>Sets the General window's fields as given and saves them.</summary>
+    Private Sub SalvaGenerali(principale As Form1, utc As Boolean, dimensione As Integer, rtty As Integer)
+        principale.GeneralToolStripMenuItem.PerformClick()
+        My.Forms.impGENERALI.CheckBoxUTC.Checked = utc
+        My.Forms.impGENERALI.NumericUpDownFontSize.Value = dimensione
+        My.Forms.impGENERALI.NumericUpDownRTTY.Value = rtty
+        My.Forms.impGENERALI.ButtonSalva.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub General_SavesFontSizeUtcAndRttyOffset()
+        Dim principale = ProgramHost.Principale()
+        Dim prima = (My.Settings.UTC, My.Settings.FontSize, My.Settings.RTTYtune)
+        Try
+            SalvaGenerali(principale, True, 15, -500)
+            Assert.Equal({15.0F, 15.0F, 15.0F}, {principale.RichTextBoxTerminale.Font.Size, My.Forms.MiniScreen.RichTextBox1.Font.Size, principale.MyListViewCW.Font.Size})
+            Assert.True(ProgramHost.Attendi(Function() principale.Text.Contains(" UTC : ") And My.Forms.MiniScreen.Text.EndsWith(" UTC")))
+            ' What was saved is what the next start reads.
+            My.Settings.Reload()
+            Assert.Equal((True, 15, -500), (My.Settings.UTC, My.Settings.FontSize, My.Settings.RTTYtune))
+        Finally
+            SalvaGenerali(principale, prima.Item1, prima.Item2, prima.Item3)
+        End Try
+        Assert.True(ProgramHost.Attendi(Function() Not principale.Text.Contains(" UTC")))
+        Assert.Equal(CSng(prima.Item2), principale.RichTextBoxTerminale.Font.Size)
+    End Sub
+
 End Class
