@@ -57,4 +57,17 @@ Public Class WindowsGeneralTests
         Assert.Equal(CSng(prima.Item2), principale.RichTextBoxTerminale.Font.Size)
     End Sub
 
+    <Fact>
+    Public Sub About_ShowsAssemblyInformation()
+        Dim principale = ProgramHost.Principale()
+        principale.ToolStripMenuItem2.PerformClick()
+        Dim about = My.Forms.AboutBox1
+        ' My.Application.Info describes the entry assembly: the program, or here the test runner.
+        Dim info As New ApplicationServices.AssemblyInfo(Reflection.Assembly.GetEntryAssembly())
+        Assert.Equal({"About " & info.Title, info.Title, "Version " & info.Version.ToString, info.Copyright, info.CompanyName, info.Description},
+                     {about.Text, about.LabelTitolo.Text, about.LabelVersione.Text, about.LabelCopyright.Text, about.LabelSocieta.Text, about.TextBoxDescrizione.Text})
+        about.OKButton.PerformClick()
+        Assert.True(about.IsDisposed)
+    End Sub
+
 End Class
