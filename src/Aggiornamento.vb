@@ -1,3 +1,25 @@
 Public Class Aggiornamento
-    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Shows the installed version and the last one, read as DownloadLastVersionComplete reads it
+    ''' from the version file that AutoAggiornamento downloads into the data folder.
+    ''' </summary>
+    Private Sub Aggiornamento_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        LabelVersioneInstallata.Text = My.Application.Info.Version.ToString
+        If IO.File.Exists(Form1.CartellaROAMING & "\dxfc-version.txt") Then
+            Dim rowVers As String = IO.File.ReadLines(Form1.CartellaROAMING & "\dxfc-version.txt").FirstOrDefault
+            If rowVers IsNot Nothing AndAlso rowVers.Contains("DXFC last version is:") Then
+                LabelUltimaVersione.Text = Mid(rowVers, InStr(rowVers, ":") + 1).Trim
+            Else
+                LabelUltimaVersione.Text = "unknown remote version"
+            End If
+        Else
+            LabelUltimaVersione.Text = "dxfc-version.txt not found"
+        End If
+    End Sub
+
+    Private Sub LinkLabelPagina_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabelPagina.LinkClicked
+        Process.Start(LinkLabelPagina.Text)
+    End Sub
+
 End Class

@@ -50,6 +50,7 @@ Partial Public Class Form1
                 Dim outStream As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(CartellaROAMING & "\dxfc-version.txt")
 
                 rowVers = outStream.ReadLine
+                outStream.Close()
 
                 If (rowVers.Contains("DXFC last version is:") = True) Then
                     'E' effettivamente il file corretto, recupero la versione online

@@ -70,4 +70,24 @@ Public Class WindowsGeneralTests
         Assert.True(about.IsDisposed)
     End Sub
 
+    <Fact>
+    Public Sub Update_ShowsInstalledAndLastVersion()
+        Dim principale = ProgramHost.Principale()
+        Dim fileVersione = IO.Path.Combine(ProgramHost.CartellaDati, "dxfc-version.txt")
+        Dim prima = If(IO.File.Exists(fileVersione), IO.File.ReadAllText(fileVersione), Nothing)
+        Try
+            ' A download that failed leaves an empty file.
+            For Each caso In {("DXFC last version is: 9.9.9.9" & vbCrLf, "9.9.9.9"), ("", "unknown remote version")}
+                IO.File.WriteAllText(fileVersione, caso.Item1)
+                principale.CheckForDXFIGHTERUpdateToolStripMenuItem.PerformClick()
+                Dim aggiornamento = My.Forms.Aggiornamento
+                Assert.Equal({Reflection.Assembly.GetEntryAssembly().GetName().Version.ToString, caso.Item2, "http://dxfighter.galvonia.it"},
+                             {aggiornamento.LabelVersioneInstallata.Text, aggiornamento.LabelUltimaVersione.Text, aggiornamento.LinkLabelPagina.Text})
+                aggiornamento.Close()
+            Next
+        Finally
+            If prima Is Nothing Then IO.File.Delete(fileVersione) Else IO.File.WriteAllText(fileVersione, prima)
+        End Try
+    End Sub
+
 End Class
