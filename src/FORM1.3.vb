@@ -377,9 +377,9 @@ Partial Public Class Form1
                 Dim nominativiDX
 
                 If IsNumeric(dxCall) Then
-                    ' CDec parses with the current culture, so the dot is swapped for a comma to
-                    ' match a culture whose decimal separator is the comma.
-                    DxCallD = CDec(dxCall.Replace(".", ",")) ' conversione Lingua inglese
+                    ' CDec parses with the current culture, so the dot is swapped for the
+                    ' culture's decimal separator.
+                    DxCallD = CDec(dxCall.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
                 Else
                     Exit Sub
                 End If
@@ -394,7 +394,7 @@ Partial Public Class Form1
                 nominativiDX = ElaboraNominativi(CallLotw)
 
                 Dim tooltiptext As String = Nothing
-                If nominativiDX(5) <> 0 Then tooltiptext = nominativiDX(1) & "Continent: " & nominativiDX(3) & "ITU zone: " & nominativiDX(4) & "CQ zone: " & nominativiDX(4) & "DXCC: " & nominativiDX(5)
+                If nominativiDX(5) <> 0 Then tooltiptext = nominativiDX(1) & "Continent: " & nominativiDX(2) & "ITU zone: " & nominativiDX(3) & "CQ zone: " & nominativiDX(4) & "DXCC: " & nominativiDX(5)
 
                 If lOTW = True Then
                     DxElaborato = Riga & " < LOTW < " & tooltiptext
@@ -404,7 +404,7 @@ Partial Public Class Form1
 
                 ' Skips the 5-character "DXCC:" label plus one space, then reads up to 4 digits.
                 ' For example, "DXCC: 291" gives "291".
-                Dim DXCCvalue As String = Mid(DxElaborato, InStr(DxElaborato, "DXCC:") + 6, 4).Trim
+                Dim DXCCvalue As Integer = Mid(DxElaborato, InStr(DxElaborato, "DXCC:") + 6, 4).Trim
 
                 Dim stringacalldx As String
 
@@ -432,8 +432,7 @@ Partial Public Class Form1
                     For Each item In conferme
 
 
-                        ' DXCCn is compared with a string, so it must use the same text form, with
-                        ' no leading zeros or padding.
+                        ' DXCCn is compared as a number, so its zero padding does not matter.
                         If item.DXCCn = DXCCvalue And item.banda = banda And item.modo = modo Then
                             ColoreDX = Color.White
                             Exit For

@@ -210,12 +210,13 @@ Partial Public Class Form1
 
             ' This takes the text from after the first ":" up to column 24. Example: with ":" at 5
             ' it reads 19 characters, positions 6 to 24.
-            LVqrg = Mid(testoDX, InStr(testoDX, ":") + 1, 24 - InStr(testoDX, ":")).Trim.Replace(".", ",")
+            LVqrg = Mid(testoDX, InStr(testoDX, ":") + 1, 24 - InStr(testoDX, ":")).Trim.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
 
             Dim bandSPOT
             bandSPOT = ElaborazioneFrequenza(LVqrg)
 
             LVbanda = bandSPOT(0)
+            LVmode = bandSPOT(1)
 
             If testoDX.Contains("< LOTW <") And testoDX.Contains("DXCC:") Then
 
@@ -257,7 +258,7 @@ Partial Public Class Form1
 
                     ConfermeBande += 1
 
-                    If confEntita.DXCCn.Contains(DXCC) Then
+                    If Val(confEntita.DXCCn) = Val(DXCC) Then
                         If Not CheckBanda.Contains(confEntita.banda) Then
                             CheckBanda.Add(confEntita.banda)
                         End If
@@ -373,7 +374,7 @@ Partial Public Class Form1
 
                 For Each confEntita As QSL In conferme
 
-                    If confEntita.DXCCn.Contains(DXCCv) Then
+                    If Val(confEntita.DXCCn) = Val(DXCCv) Then
                         If Not CheckBandav.Contains(confEntita.banda) Then
                             CheckBandav.Add(confEntita.banda)
                         End If
@@ -504,7 +505,7 @@ Partial Public Class Form1
 
         If IsNumeric(LVqrg) Then
 
-            Dim myfreq As Decimal = CDec(LVqrg.Trim.Replace(".", ","))
+            Dim myfreq As Decimal = CDec(LVqrg.Trim.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
 
             ' Frequencies are in kHz. Exactly 10000 matches neither case, and a non-numeric LVqrg
             ' skips the Select. In both cases impostaMODO keeps whatever value it held before,

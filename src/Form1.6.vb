@@ -68,7 +68,7 @@ Partial Public Class Form1
             If DXCC_Number <> Nothing Then
 
                 For Each SINGLEQSL As QSL In conferme
-                    If SINGLEQSL.DXCCn.Contains(CStr(DXCC_Number)) Then
+                    If Val(SINGLEQSL.DXCCn) = DXCC_Number Then
 
                         If ListaBande.Contains(SINGLEQSL.banda) = False Then
                             ListaBande.Add(SINGLEQSL.banda)
@@ -597,7 +597,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' The sender's text is parsed, so the menu item must read like "Tune VFO-A: 14074,5 kHz FT8",
-    ''' with a comma and "kHz " in it. The part up to one digit after the comma becomes Hz:
+    ''' with the culture's decimal separator and "kHz " in it. The part up to one digit after it becomes Hz:
     ''' "14074,5" gives 14074500. Further decimals are dropped. The mode is everything after "kHz ".
     ''' </summary>
     Private Sub SintonizzaSPOT(sender As Object, e As EventArgs) Handles TuneVFOAToolStrip.Click, TuneVFOBToolStripMenuItem.Click
@@ -607,9 +607,9 @@ Partial Public Class Form1
         Dim caratteri_modo As String = sender.ToString
 
 
-        Dim pos = InStr(caratteri_frequenza, ",")
+        Dim pos = InStr(caratteri_frequenza, Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
         caratteri_frequenza = caratteri_frequenza.Remove(pos + 1)
-        caratteri_frequenza = caratteri_frequenza.Replace(",", "") & "00"
+        caratteri_frequenza = caratteri_frequenza.Replace(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator, "") & "00"
 
         pos = InStr(caratteri_modo, "kHz ")
         caratteri_modo = caratteri_modo.Substring(pos + 3) & " 0"

@@ -27,6 +27,7 @@ Public Class LogBook
         ' Any log imported earlier is overwritten.
         File.Copy(arquivo, CartellaROAMING + "\logbook.adi", True)
         ElaboraDXCC()
+        Visualizza()
         ' If LOTW was checked, unchecking it raises its CheckedChanged and enables Button1.
         RadioButtonMIX.Checked = True
         My.Settings.MIXadif = True
@@ -44,6 +45,7 @@ Public Class LogBook
         End Select
 
         If IO.File.Exists(CartellaROAMING + "\logbook.adi") Then
+            Visualizza()
         Else
             ' Relies on ListView2 having at least one row from the designer resources. "NO DATA"
             ' goes into that row's second column.
@@ -139,9 +141,10 @@ Public Class LogBook
                         End If
 
                         ' Without a COUNTRY field the entity comes from the call sign. call_ stays
-                        ' "X" when the record has no CALL field.
+                        ' "X" when the record has no CALL field, and an unknown call (as the text after
+                        ' the last <EOR>) gives "X" too, which is never listed.
                         Dim entit = ElaboraNominativi(call_)
-                        ENTITA = entit(1)
+                        ENTITA = If(entit(1), "X")
                     End If
 
                     '++++++++++++++++++++++++++++++++++++++++++

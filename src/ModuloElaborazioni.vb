@@ -59,9 +59,9 @@ Module ModuloElaborazioni
                 ElseIf Frequenza >= 5354 And Frequenza < 5366 Then
                     band = "PHONE"
                     csPH += 1
-                ElseIf Frequenza <= 3566 Then
+                ElseIf Frequenza >= 5366 Then
                     band = "DATA"
-                    csPH += 1
+                    csRY += 1
                 End If
 
             Case 6000 To 7500

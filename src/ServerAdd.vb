@@ -5,7 +5,7 @@ Public Class ServerAdd
     Dim Destinazione As String = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.Replace(Application.ProductVersion, "Files")
     Dim riga As String
 
-    Private Sub serverAdd_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub serverAdd_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         ServerList.Show()
     End Sub
 

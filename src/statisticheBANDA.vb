@@ -30,10 +30,10 @@ Public Class statisticheBANDA
             Dim s As String = sPos.Trim
             Dim valore As Decimal
             If IsNumeric(s) Then
-                ' CDec parses with the current culture, so the dot is turned into a comma before
-                ' conversion. The thresholds below read valore as kHz, so 14074 lands in the 20
+                ' CDec parses with the current culture, so the dot is turned into its decimal
+                ' separator before conversion. The thresholds below read valore as kHz, so 14074 lands in the 20
                 ' Meter band.
-                valore = CDec(s.Replace(".", ","))
+                valore = CDec(s.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
             Else
                 ' A non-numeric field becomes 0, which the first branch below counts as 160 Meter
                 ' CW.

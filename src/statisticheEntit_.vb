@@ -26,8 +26,8 @@ Public Class statisticheEntità
             Dim khz As Decimal
             If IsNumeric(freq) = True Then
                 ' CDec parses with the current culture's decimal separator, so the dot is swapped
-                ' for a comma first. The value is taken as kHz.
-                khz = CDec(freq.Replace(".", ","))
+                ' for it first. The value is taken as kHz.
+                khz = CDec(freq.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
             Else
                 ' A non-numeric frequency becomes 0, which falls in the first band branch and
                 ' counts as CW.
