@@ -312,6 +312,7 @@ Partial Public Class Form1
 #Region "CAT"
 
     ''' <summary>
+    ''' Index 0 connects to the rigctld already running at the HAMLIB slave address, without starting one.
     ''' Index 1 is a fixed preset: model 214 on the serial port from the HRDvCOM1 setting, at 9600
     ''' baud, with the daemon on port 4532. Index 2 and above maps to ListaRadioUtente(index - 2),
     ''' so user radios follow two fixed entries.
@@ -324,7 +325,9 @@ Partial Public Class Form1
         If choose = -1 Then
             MsgBox("Please select a radio!")
         Else
-            If choose = 1 Then
+            If choose = 0 Then
+                ConnessioneCAT(Nothing, My.Settings.HamLibSlaveIP, My.Settings.HamLibSlavePort)
+            ElseIf choose = 1 Then
                 Dim argomento As String = "--model=214 --rig-file=" & My.Settings.HRDvCOM1 & " --serial-speed=9600 --port=4532 --set-conf=stop_bits=1,dtr_state=ON,rts_state=ON -v"
                 ConnessioneCAT(argomento)
             ElseIf choose >= 2 Then
@@ -354,7 +357,8 @@ Partial Public Class Form1
         For Each pr As Process In ListaProcessi
 
             pr.CloseMainWindow()
-            pr.Kill()
+            ' Under Mono CloseMainWindow already ends the process, and Kill would then throw.
+            If Not pr.HasExited Then pr.Kill()
         Next
 
 

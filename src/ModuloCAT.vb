@@ -52,29 +52,34 @@ Module ModuloCAT
             Form1.StatusLabelRadio.ForeColor = colorRed
         End Try
     End Sub
-    Sub ConnessioneCAT(ByVal impostazioni As String)
-        ' The list index is the combo index minus 2, so selections 0 and 1 would give a negative
-        ' index; 4800-baud rigs are polled more slowly.
-        If Form1.ListaRadioUtente(Form1.ComboBoxRadio.SelectedIndex - 2).Velocità = 4800 Then
+    ''' <summary>
+    ''' Without settings (HAMLIB slave) rigctld already runs at host:porta and is not started here.
+    ''' </summary>
+    Sub ConnessioneCAT(ByVal impostazioni As String, Optional ByVal host As String = "localhost", Optional ByVal porta As String = "4532")
+        ' User radios sit at combo index 2 and up (list index + 2), the two presets below them;
+        ' 4800-baud rigs are polled more slowly.
+        If Form1.ComboBoxRadio.SelectedIndex >= 2 AndAlso Form1.ListaRadioUtente(Form1.ComboBoxRadio.SelectedIndex - 2).Velocità = 4800 Then
             Form1.TimerHAMLIB.Interval = 1999
         Else
             Form1.TimerHAMLIB.Interval = 1111
         End If
         'Avvio rigctld.exe
         Dim rigctldID As Process() = Process.GetProcessesByName("rigctld")
-        If rigctldID.Length > 0 Then
+        If rigctldID.Length > 0 And impostazioni <> Nothing Then
             MsgBox("Un istanza di HAMLIB è gia aperta da un altro software")
         Else
             Dim rigctldStartInfo As New System.Diagnostics.ProcessStartInfo("hamlib\bin\rigctld.exe", impostazioni)
             rigctldStartInfo.WindowStyle = ProcessWindowStyle.Hidden
-            Process.Start(rigctldStartInfo)
-            ' Gives rigctld time to open its port before connecting.
-            System.Threading.Thread.Sleep(999)
+            If impostazioni <> Nothing Then
+                Process.Start(rigctldStartInfo)
+                ' Gives rigctld time to open its port before connecting.
+                System.Threading.Thread.Sleep(999)
+            End If
             Form1.ClientHL = New System.Net.Sockets.TcpClient
             Form1.StatusLabelRadio.Text = "Connecting to radio..."
             Try
                 Application.DoEvents()
-                Form1.ClientHL.Connect("localhost", 4532)
+                Form1.ClientHL.Connect(host, porta)
             Catch ex As Exception
                 Form1.RichTextBoxTerminale.AppendText("Connessione alla radio fallita..." & vbCrLf)
                 Form1.StatusLabelRadio.Text = "..."

@@ -9,6 +9,8 @@ Public Class impRADIO
     Private Sub APERTURA(sender As Object, e As EventArgs) Handles MyBase.Load
         For Each porta As String In My.Computer.Ports.SerialPortNames
             ComboBoxPortaSeriale.Items.Add(porta)
+            ComboBoxHRDvCOM1.Items.Add(porta)
+            ComboBoxHRDvCOM2.Items.Add(porta)
         Next
         If IO.File.Exists("hamlib\bin\lista.txt") Then
             Dim strfromfile As String = My.Computer.FileSystem.ReadAllText("hamlib\bin\lista.txt")
@@ -101,6 +103,12 @@ Public Class impRADIO
     Private Sub SalvaHLslave(sender As Object, e As EventArgs) Handles ButtonHLslaveSave.Click
         My.Settings.HamLibSlavePort = TextBoxHamlibPort.Text
         My.Settings.HamLibSlaveIP = TextBoxHmlibIP.Text
+        MsgBox("OK")
+    End Sub
+
+    Private Sub SalvaHRD(sender As Object, e As EventArgs) Handles ButtonHRDsave.Click
+        My.Settings.HRDvCOM1 = ComboBoxHRDvCOM1.Text
+        My.Settings.HRDvCOM2 = ComboBoxHRDvCOM2.Text
         MsgBox("OK")
     End Sub
 

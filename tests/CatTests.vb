@@ -1,0 +1,104 @@
+''' <summary>
+''' The radio (CAT) through rigctld, as the toolbar and Settings › Radios join it. The stand-in of
+''' stubs/hamlib runs Hamlib's Dummy rig, which starts on VFO A at 145 MHz.
+''' </summary>
+Public Class CatTests
+
+    Private Shared Function Rigctld() As Integer
+        Return Process.GetProcessesByName("rigctld").Length
+    End Function
+
+    ''' <summary>Connects the toolbar's radio at the index given and waits for VFO A's reading.</summary>
+    Private Shared Sub Connetti(principale As Form1, indice As Integer)
+        principale.ComboBoxRadio.SelectedIndex = indice
+        principale.ButtonCATconnect.PerformClick()
+        Assert.True(ProgramHost.Attendi(Function() principale.LabelVFOA.Text = "145.000,000", 10000))
+    End Sub
+
+    ''' <summary>Disconnects, ends any rigctld left, and takes the radio list away.</summary>
+    Private Shared Sub Ripristina(principale As Form1)
+        If principale.ButtonCATdisconnect.Enabled Then principale.ButtonCATdisconnect.PerformClick()
+        For Each processo In Process.GetProcessesByName("rigctld")
+            processo.Kill()
+        Next
+        principale.ListaRadioUtente.Clear()
+        principale.ComboBoxRadio.Items.Clear()
+        IO.File.Delete(IO.Path.Combine(ProgramHost.CartellaDati, "listaradio.xml"))
+    End Sub
+
+    <Fact>
+    Public Sub UserRadio_ConnectsSetsTunesAndDisconnects()
+        Dim principale = ProgramHost.Principale()
+        Try
+            principale.RadiosCATToolStripMenuItem.PerformClick()
+            Dim radio = My.Forms.impRADIO
+            radio.ComboBoxNOME.SelectedItem = radio.ComboBoxNOME.Items.Cast(Of String).First(Function(nome) nome.EndsWith(" Dummy"))
+            radio.ComboBoxPortaSeriale.SelectedItem = "/dev/ttyS0"
+            radio.ComboBoxVelocitàHL.SelectedIndex = 1
+            radio.ButtonHL.PerformClick()
+            radio.Close()
+            Connetti(principale, 2)
+
+            principale.TabControlMAIN.SelectedTab = principale.TabPageRADIO
+            principale.TextBoxQRG.Text = "14074.5"
+            principale.CBmode.SelectedItem = "USB"
+            principale.ButtonSETa.PerformClick()
+            Assert.True(ProgramHost.Attendi(Function() principale.LabelVFOA.Text = "14.074,500" And principale.LabelModeA.Text.StartsWith("USB"), 10000))
+
+            Using cluster As New ClusterDiProva
+                cluster.Connetti(principale)
+                cluster.Invia("DX de IK2ABC:    14025.0  JA1CAT       CW 599                         1234Z")
+                Assert.True(ProgramHost.Attendi(Function() principale.myListViewAllDX.Items.Cast(Of ListViewItem).Any(Function(v) v.Text.Contains("JA1CAT"))))
+            End Using
+            Dim spot = principale.myListViewAllDX.Items.Cast(Of ListViewItem).Last(Function(v) v.Text.Contains("JA1CAT"))
+            spot.Focused = True
+            spot.Selected = True
+            principale.ContextMenuStripListBox.Show(principale.myListViewAllDX, Drawing.Point.Empty)
+            principale.ContextMenuStripListBox.Close()
+            principale.TuneVFOAToolStrip.PerformClick()
+            Assert.True(ProgramHost.Attendi(Function() principale.LabelVFOA.Text = "14.025,000" And principale.LabelModeA.Text.StartsWith("CW"), 10000))
+
+            principale.ButtonCATdisconnect.PerformClick()
+            Assert.True(ProgramHost.Attendi(Function() Rigctld() = 0))
+        Finally
+            Ripristina(principale)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HrdPresetAndHamlibSlave_ConnectToRigctld()
+        Dim principale = ProgramHost.Principale()
+        ' A radio list, even an empty one, puts the two presets in the toolbar's list.
+        IO.File.WriteAllText(IO.Path.Combine(ProgramHost.CartellaDati, "listaradio.xml"), "<ArrayOfRadioUtente />")
+        Try
+            principale.RadiosCATToolStripMenuItem.PerformClick()
+            Dim radio = My.Forms.impRADIO
+            Using messaggi As New ChiudiMessaggi
+                radio.ComboBoxHRDvCOM1.SelectedItem = "/dev/ttyS0"
+                radio.ButtonHRDsave.PerformClick()
+                radio.ButtonDefault.PerformClick()
+                radio.TextBoxHamlibPort.Text = "4533"
+                radio.ButtonHLslaveSave.PerformClick()
+                Assert.Equal(2, messaggi.Chiusi)
+            End Using
+            radio.Close()
+            Assert.Equal("/dev/ttyS0", My.Settings.HRDvCOM1)
+
+            Connetti(principale, 1)
+            principale.ButtonCATdisconnect.PerformClick()
+            Assert.True(ProgramHost.Attendi(Function() Rigctld() = 0))
+
+            ' The slave reaches a rigctld that another program runs on this machine, and starts none.
+            Process.Start(IO.Path.Combine("hamlib", "bin", "rigctld.exe"), "--port=4533")
+            Assert.True(ProgramHost.Attendi(Function() Rigctld() = 1))
+            Threading.Thread.Sleep(500)
+            Connetti(principale, 0)
+            Assert.Equal(1, Rigctld())
+        Finally
+            Ripristina(principale)
+            My.Settings.HRDvCOM1 = ""
+            My.Settings.HamLibSlavePort = "4532"
+        End Try
+    End Sub
+
+End Class
