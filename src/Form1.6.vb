@@ -68,7 +68,7 @@ Partial Public Class Form1
             If DXCC_Number <> Nothing Then
 
                 For Each SINGLEQSL As QSL In conferme
-                    If SINGLEQSL.DXCCn.Contains(CStr(DXCC_Number)) Then
+                    If Val(SINGLEQSL.DXCCn) = DXCC_Number Then
 
                         If ListaBande.Contains(SINGLEQSL.banda) = False Then
                             ListaBande.Add(SINGLEQSL.banda)
@@ -312,6 +312,7 @@ Partial Public Class Form1
 #Region "CAT"
 
     ''' <summary>
+    ''' Index 0 connects to the rigctld already running at the HAMLIB slave address, without starting one.
     ''' Index 1 is a fixed preset: model 214 on the serial port from the HRDvCOM1 setting, at 9600
     ''' baud, with the daemon on port 4532. Index 2 and above maps to ListaRadioUtente(index - 2),
     ''' so user radios follow two fixed entries.
@@ -324,7 +325,9 @@ Partial Public Class Form1
         If choose = -1 Then
             MsgBox("Please select a radio!")
         Else
-            If choose = 1 Then
+            If choose = 0 Then
+                ConnessioneCAT(Nothing, My.Settings.HamLibSlaveIP, My.Settings.HamLibSlavePort)
+            ElseIf choose = 1 Then
                 Dim argomento As String = "--model=214 --rig-file=" & My.Settings.HRDvCOM1 & " --serial-speed=9600 --port=4532 --set-conf=stop_bits=1,dtr_state=ON,rts_state=ON -v"
                 ConnessioneCAT(argomento)
             ElseIf choose >= 2 Then
@@ -354,7 +357,8 @@ Partial Public Class Form1
         For Each pr As Process In ListaProcessi
 
             pr.CloseMainWindow()
-            pr.Kill()
+            ' Under Mono CloseMainWindow already ends the process, and Kill would then throw.
+            If Not pr.HasExited Then pr.Kill()
         Next
 
 
@@ -597,7 +601,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' The sender's text is parsed, so the menu item must read like "Tune VFO-A: 14074,5 kHz FT8",
-    ''' with a comma and "kHz " in it. The part up to one digit after the comma becomes Hz:
+    ''' with the culture's decimal separator and "kHz " in it. The part up to one digit after it becomes Hz:
     ''' "14074,5" gives 14074500. Further decimals are dropped. The mode is everything after "kHz ".
     ''' </summary>
     Private Sub SintonizzaSPOT(sender As Object, e As EventArgs) Handles TuneVFOAToolStrip.Click, TuneVFOBToolStripMenuItem.Click
@@ -607,9 +611,9 @@ Partial Public Class Form1
         Dim caratteri_modo As String = sender.ToString
 
 
-        Dim pos = InStr(caratteri_frequenza, ",")
+        Dim pos = InStr(caratteri_frequenza, Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
         caratteri_frequenza = caratteri_frequenza.Remove(pos + 1)
-        caratteri_frequenza = caratteri_frequenza.Replace(",", "") & "00"
+        caratteri_frequenza = caratteri_frequenza.Replace(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator, "") & "00"
 
         pos = InStr(caratteri_modo, "kHz ")
         caratteri_modo = caratteri_modo.Substring(pos + 3) & " 0"
