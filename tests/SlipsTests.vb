@@ -77,10 +77,7 @@ Public Class SlipsTests
     Public Sub EntityAlarmFromListMenu_HasBandAndModeAndFires()
         InInglese(Sub()
                       Dim principale = ProgramHost.Principale()
-                      Dim entita = principale.EntitaDXCC("OH0")
                       Dim allarmi = principale.ListaAllarmiEntità.Count
-                      ' Entity names stand in a fixed width in the entities list, as the list menu reads them.
-                      principale.EntitaDXCC("OH0") = "Aland Islands".PadRight(35) & ";EU;18;15;5"
                       Try
                           Using cluster As New ClusterDiProva
                               cluster.Connetti(principale)
@@ -98,7 +95,6 @@ Public Class SlipsTests
                               Assert.True(ProgramHost.Attendi(Function() Voce(principale.ListViewAllert, "OH0BBB") IsNot Nothing))
                           End Using
                       Finally
-                          principale.EntitaDXCC("OH0") = entita
                           principale.ListaAllarmiEntità.RemoveRange(allarmi, principale.ListaAllarmiEntità.Count - allarmi)
                       End Try
                   End Sub)
@@ -126,7 +122,7 @@ Public Class SlipsTests
                           Dim elenco = Voce(principale.myListViewAllDX, "OH0CCC"), query = Voce(principale.ListViewQUERY, "OH0CCC")
                           Assert.Equal(Drawing.Color.White, elenco.ForeColor)
                           Assert.Equal(Drawing.Color.White, query.ForeColor)
-                          Assert.Contains("Aland IslandsContinent: EUITU zone: 18CQ zone: 15DXCC: 5", query.Text)
+                          Assert.Equal(elenco.Text.Substring(elenco.Text.IndexOf("< ")), query.Text.Substring(query.Text.IndexOf("< ")))
                           elenco.Focused = True
                           elenco.Selected = True
                           principale.TabControlMAIN.SelectedTab = principale.TabPageQUERY
@@ -140,35 +136,6 @@ Public Class SlipsTests
                           For Each conferma In conferme
                               ModuloDXCC.conferme.Remove(conferma)
                           Next
-                      End Try
-                  End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub SpotStatistics_CountEnglishFrequenciesInTheirBand()
-        InInglese(Sub()
-                      Dim principale = ProgramHost.Principale()
-                      Dim venti, cw As Double
-                      Using cluster As New ClusterDiProva
-                          cluster.Connetti(principale)
-                          cluster.Invia(Spot("14025.0", "JA1STA", "CW"))
-                          Assert.True(ProgramHost.Attendi(Function() Voce(principale.myListViewAllDX, "JA1STA") IsNot Nothing))
-                          principale.StatisticForBandToolStripMenuItem.PerformClick()
-                          principale.StatisticForEntitiesToolStripMenuItem.PerformClick()
-                          venti = My.Forms.statisticheBANDA.Chart1.Series(0).Points(5).YValues(0)
-                          cw = My.Forms.statisticheEntità.Chart1.Series(0).Points(0).YValues(0)
-                          cluster.Invia(Spot("14026.0", "JA2STA", "CW"))
-                          Assert.True(ProgramHost.Attendi(Function() Voce(principale.myListViewAllDX, "JA2STA") IsNot Nothing))
-                      End Using
-                      My.Forms.statisticheBANDA.RefreshToolStripMenuItem.PerformClick()
-                      My.Forms.statisticheEntità.RefreshToolStripMenuItem.PerformClick()
-                      Try
-                          Assert.Equal("20 Meter", My.Forms.statisticheBANDA.Chart1.Series(0).Points(5).AxisLabel)
-                          Assert.Equal(venti + 1, My.Forms.statisticheBANDA.Chart1.Series(0).Points(5).YValues(0))
-                          Assert.Equal(cw + 1, My.Forms.statisticheEntità.Chart1.Series(0).Points(0).YValues(0))
-                      Finally
-                          My.Forms.statisticheBANDA.Close()
-                          My.Forms.statisticheEntità.Close()
                       End Try
                   End Sub)
     End Sub

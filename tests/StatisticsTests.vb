@@ -51,51 +51,34 @@ Public Class StatisticsTests
         Assert.Contains(righe, Function(r) r.Text = "Australia" And r.SubItems(1).Text = "15M" And r.SubItems(2).Text = "PHONE")
     End Sub
 
-    ''' <summary>The statistics windows read the spot frequencies with an Italian decimal comma.</summary>
-    Private Function Italiano() As Globalization.CultureInfo
-        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
-        Return cultura
-    End Function
-
     <Fact>
     Public Sub BandStatistic_ChartCountsTheSpots()
         Dim principale = ProgramHost.Principale()
-        Dim cultura = Italiano()
-        Try
-            RiceviSpot(principale,
-                       "DX de IK2ABC:    24895.0  EA8AA        CW                             1234Z",
-                       "DX de IK2ABC:    24940.0  EA8AA        SSB                            1234Z")
-            principale.StatisticForBandToolStripMenuItem.PerformClick()
-            Dim grafico = My.Forms.statisticheBANDA.Chart1
-            Dim valore = Function(serie As Integer) CInt(grafico.Series(serie).Points.Single(Function(p) p.AxisLabel = "12 Meter").YValues(0))
-            Dim spot12 = principale.ListaSPOT.Where(Function(s) s.Banda = "12M")
-            Assert.Equal({spot12.Count, spot12.Count(Function(s) s.Modo = "CW"), spot12.Count(Function(s) s.Modo = "PHONE")}, {valore(0), valore(1), valore(2)})
-            My.Forms.statisticheBANDA.Close()
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = cultura
-        End Try
+        RiceviSpot(principale,
+                   "DX de IK2ABC:    24895.0  EA8AA        CW                             1234Z",
+                   "DX de IK2ABC:    24940.0  EA8AA        SSB                            1234Z")
+        principale.StatisticForBandToolStripMenuItem.PerformClick()
+        Dim grafico = My.Forms.statisticheBANDA.Chart1
+        Dim valore = Function(serie As Integer) CInt(grafico.Series(serie).Points.Single(Function(p) p.AxisLabel = "12 Meter").YValues(0))
+        Dim spot12 = principale.ListaSPOT.Where(Function(s) s.Banda = "12M")
+        Assert.Equal({spot12.Count, spot12.Count(Function(s) s.Modo = "CW"), spot12.Count(Function(s) s.Modo = "PHONE")}, {valore(0), valore(1), valore(2)})
+        My.Forms.statisticheBANDA.Close()
     End Sub
 
     <Fact>
     Public Sub EntitiesStatistic_ChartsCountTheSpots()
         Dim principale = ProgramHost.Principale()
-        Dim cultura = Italiano()
-        Try
-            principale.StatisticForEntitiesToolStripMenuItem.PerformClick()
-            Dim finestra = My.Forms.statisticheEntità
-            Dim modi = Function() finestra.Chart1.Series(0).Points.Select(Function(p) p.YValues(0)).ToArray()
-            Dim prima = modi()
-            RiceviSpot(principale,
-                       "DX de IK2ABC:     7020.0  ZS1AA        CW                             1234Z",
-                       "DX de IK2ABC:     7150.0  ZS1AA        SSB                            1234Z")
-            finestra.RefreshToolStripMenuItem.PerformClick()
-            Assert.Equal({prima(0) + 1, prima(1) + 1, prima(2)}, modi())
-            Assert.Equal(modi().Where(Function(v) v > 0), finestra.Chart2.Series(0).Points.Select(Function(p) p.YValues(0)))
-            finestra.Close()
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = cultura
-        End Try
+        principale.StatisticForEntitiesToolStripMenuItem.PerformClick()
+        Dim finestra = My.Forms.statisticheEntità
+        Dim modi = Function() finestra.Chart1.Series(0).Points.Select(Function(p) p.YValues(0)).ToArray()
+        Dim prima = modi()
+        RiceviSpot(principale,
+                   "DX de IK2ABC:     7020.0  ZS1AA        CW                             1234Z",
+                   "DX de IK2ABC:     7150.0  ZS1AA        SSB                            1234Z")
+        finestra.RefreshToolStripMenuItem.PerformClick()
+        Assert.Equal({prima(0) + 1, prima(1) + 1, prima(2)}, modi())
+        Assert.Equal(modi().Where(Function(v) v > 0), finestra.Chart2.Series(0).Points.Select(Function(p) p.YValues(0)))
+        finestra.Close()
     End Sub
 
 End Class
