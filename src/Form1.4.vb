@@ -255,6 +255,24 @@ Partial Public Class Form1
         ShowCALL.BringToFront()
     End Sub
 
+    ''' <summary>
+    ''' The auto-send timers, started and stopped from AutoSEND (BYE stops both): each tick sends
+    ''' the spot or the announcement set there and counts it in the status bar.
+    ''' </summary>
+    Private Sub TimerAutoSPOT_Tick(sender As Object, e As EventArgs) Handles TimerAutoSPOT.Tick
+        TextBoxCOMMAND.Text = "DX " & autoSPOTtxt(0) & " " & autoSPOTtxt(1) & " " & autoSPOTtxt(2)
+        InvioComando(sender, e)
+        autoSPOTcount += 1
+        StatusAutoSPOT.Text = "Auto SPOT: " & autoSPOTcount & " sent"
+    End Sub
+
+    Private Sub TimerAutoANN_Tick(sender As Object, e As EventArgs) Handles TimerAutoANN.Tick
+        TextBoxCOMMAND.Text = "ANNOUNCE " & autoSPOTtxt(3)
+        InvioComando(sender, e)
+        autoANNcount += 1
+        StatusAutoANN.Text = "Auto ANN: " & autoANNcount & " sent"
+    End Sub
+
     Private Sub sendSHDX(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDX.Click
         TextBoxCOMMAND.Text = "sh/dx"
         InvioComando(sender, e)
