@@ -16,7 +16,8 @@ Public Class AutoSEND
     ''' <summary>
     ''' A running timer keeps its fields as they are sent and its button stops it; a stopped one
     ''' starts only with callsign and frequency (spot) or a text (announcement). Activated catches
-    ''' the timers stopped by BYE while the window was open.
+    ''' the timers stopped by BYE while the window was open; where it does not come (Mono with no
+    ''' window manager), a click on the stale "Stop" only brings the window up to date.
     ''' </summary>
     Private Sub AggiornaPulsanti() Handles TextBoxCALL.TextChanged, TextBoxFREQ.TextChanged, TextBoxANN.TextChanged, MyBase.Activated
         Dim spot As Boolean = Form1.TimerAutoSPOT.Enabled
@@ -37,7 +38,7 @@ Public Class AutoSEND
         If Form1.TimerAutoSPOT.Enabled Then
             Form1.TimerAutoSPOT.Enabled = False
             Form1.StatusAutoSPOT.Enabled = False
-        Else
+        ElseIf ButtonSPOT.Text = "Start" Then
             Form1.autoSPOTtxt(0) = TextBoxFREQ.Text.Trim
             Form1.autoSPOTtxt(1) = TextBoxCALL.Text.Trim
             Form1.autoSPOTtxt(2) = TextBoxCOMMENTO.Text
@@ -55,7 +56,7 @@ Public Class AutoSEND
         If Form1.TimerAutoANN.Enabled Then
             Form1.TimerAutoANN.Enabled = False
             Form1.StatusAutoANN.Enabled = False
-        Else
+        ElseIf ButtonANN.Text = "Start" Then
             Form1.autoSPOTtxt(3) = TextBoxANN.Text
             Form1.autoANNcount = 0
             Form1.StatusAutoANN.Text = "Auto ANN: 0 sent"

@@ -82,6 +82,10 @@ Public Class SendWindowsTests
             principale.ButtonBYE.PerformClick()
             Assert.False(principale.TimerAutoANN.Enabled)
             Assert.False(principale.StatusAutoANN.Enabled)
+            ' The window still shows "Stop" for the timer BYE stopped: the click must not start it again.
+            finestra.ButtonANN.PerformClick()
+            Assert.False(principale.TimerAutoANN.Enabled)
+            Assert.Equal("Start", finestra.ButtonANN.Text)
             finestra.Close()
         End Using
     End Sub
