@@ -9,11 +9,13 @@ Partial Public Class Form1
     Private Sub doRead(ByVal ar As IAsyncResult)
         Dim received As Integer
         Try
-            ' If EndRead fails, received stays 0 and nothing is displayed, but the read is still
-            ' re-armed below.
+            ' If EndRead fails, received stays 0 and nothing is displayed.
             received = client.GetStream().EndRead(ar)
         Catch RE As Exception
         End Try
+        ' No bytes: the connection is closed (or this read belongs to an earlier one), so the loop
+        ' ends here rather than re-arming, at once and forever, on whichever client is current.
+        If received = 0 Then Exit Sub
         If received > 0 Then
             ' The whole buffer is decoded, not just the received byte count, so whatever sits past
             ' the new data ends up in the message too.

@@ -143,8 +143,7 @@ Partial Public Class Form1
             Dim Processi As Process() = Process.GetProcessesByName("rigctld")
             If Processi.Length > 0 Then
                 For Each currentProcess As Process In Process.GetProcessesByName("rigctld")
-                    currentProcess.CloseMainWindow()
-                    currentProcess.Kill()
+                    If Not currentProcess.CloseMainWindow() Then currentProcess.Kill()
                 Next
             End If
         End If

@@ -356,9 +356,8 @@ Partial Public Class Form1
 
         For Each pr As Process In ListaProcessi
 
-            pr.CloseMainWindow()
-            ' Under Mono CloseMainWindow already ends the process, and Kill would then throw.
-            If Not pr.HasExited Then pr.Kill()
+            ' Under Mono CloseMainWindow already ends a process with no window, and Kill would then throw.
+            If Not pr.CloseMainWindow() Then pr.Kill()
         Next
 
 

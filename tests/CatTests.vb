@@ -19,7 +19,8 @@ Public Class CatTests
     Private Shared Sub Ripristina(principale As Form1)
         If principale.ButtonCATdisconnect.Enabled Then principale.ButtonCATdisconnect.PerformClick()
         For Each processo In Process.GetProcessesByName("rigctld")
-            processo.Kill()
+            ' One ended by the disconnect may still be listed.
+            If Not processo.HasExited Then processo.Kill()
         Next
         principale.ListaRadioUtente.Clear()
         principale.ComboBoxRadio.Items.Clear()

@@ -4,11 +4,6 @@
 ''' </summary>
 Public Class FiltersAlarmsTests
 
-    ''' <summary>A spot line in the columns a cluster sends.</summary>
-    Private Shared Function Spot(frequenza As String, nominativo As String, commento As String) As String
-        Return "DX de IK2ABC:" & frequenza.PadLeft(11) & "  " & nominativo.PadRight(13) & commento.PadRight(31) & "1234Z"
-    End Function
-
     Private Shared Function Contiene(lista As ListView, nominativo As String) As Boolean
         Return lista.Items.Cast(Of ListViewItem).Any(Function(voce) voce.Text.Contains(nominativo))
     End Function
@@ -28,8 +23,8 @@ Public Class FiltersAlarmsTests
             filtri.ComboBoxCountry.SelectedItem = "Spain"
             filtri.ButtonAddCountry.PerformClick()
             Assert.Equal({"9A1F"}, My.Settings.FilterCALL.Cast(Of String))
-            cluster.Invia(Spot("14025.0", "9A1FLT", "CQ"))
-            cluster.Invia(Spot("14025.0", "EA1FLT", "CQ"))
+            cluster.Invia(RigaSpot("14025.0", "9A1FLT", "CQ"))
+            cluster.Invia(RigaSpot("14025.0", "EA1FLT", "CQ"))
             Assert.True(ProgramHost.Attendi(Function() Contiene(principale.ListViewIgnored, "9A1FLT") And Contiene(principale.ListViewIgnored, "EA1FLT")))
             Assert.False(Contiene(principale.myListViewAllDX, "9A1FLT") Or Contiene(principale.myListViewAllDX, "EA1FLT"))
 
@@ -39,8 +34,8 @@ Public Class FiltersAlarmsTests
             filtri.ButtonRemoveCountry.PerformClick()
             Assert.Empty(My.Settings.FilterCALL)
             Assert.Empty(My.Settings.FilterCountry)
-            cluster.Invia(Spot("14025.0", "9A1FLU", "CQ"))
-            cluster.Invia(Spot("14025.0", "EA1FLU", "CQ"))
+            cluster.Invia(RigaSpot("14025.0", "9A1FLU", "CQ"))
+            cluster.Invia(RigaSpot("14025.0", "EA1FLU", "CQ"))
             Assert.True(ProgramHost.Attendi(Function() Contiene(principale.myListViewAllDX, "9A1FLU") And Contiene(principale.myListViewAllDX, "EA1FLU")))
         End Using
         filtri.Close()
@@ -55,13 +50,13 @@ Public Class FiltersAlarmsTests
         Using cluster As New ClusterDiProva
             cluster.Connetti(principale)
             filtri.CheckBoxCNFD.Checked = True
-            cluster.Invia(Spot("14025.0", "JA1CNF", "CQ"))
-            cluster.Invia(Spot("14250.0", "JA1CNG", "CQ"))
+            cluster.Invia(RigaSpot("14025.0", "JA1CNF", "CQ"))
+            cluster.Invia(RigaSpot("14250.0", "JA1CNG", "CQ"))
             Assert.True(ProgramHost.Attendi(Function() Contiene(principale.myListViewAllDX, "JA1CNG")))
             Assert.False(Contiene(principale.myListViewAllDX, "JA1CNF"))
             filtri.CheckBoxCNFD.Checked = False
             Assert.False(My.Settings.ignoreCNFD)
-            cluster.Invia(Spot("14025.0", "JA1CNH", "CQ"))
+            cluster.Invia(RigaSpot("14025.0", "JA1CNH", "CQ"))
             Assert.True(ProgramHost.Attendi(Function() Contiene(principale.myListViewAllDX, "JA1CNH")))
         End Using
         filtri.Close()
@@ -97,9 +92,9 @@ Public Class FiltersAlarmsTests
                 Assert.Equal({New Allarme With {.Entity = "Japan", .Band = "15M", .Mode = "CW"}}, DirectCast(lettore.Deserialize(flusso), List(Of Allarme)))
             End Using
 
-            cluster.Invia(Spot("14025.0", "VK2ALM", "CQ"))
-            cluster.Invia(Spot("14025.0", "OH1ALM", "dxpedition qrv"))
-            cluster.Invia(Spot("21025.0", "JA2ALM", "CQ"))
+            cluster.Invia(RigaSpot("14025.0", "VK2ALM", "CQ"))
+            cluster.Invia(RigaSpot("14025.0", "OH1ALM", "dxpedition qrv"))
+            cluster.Invia(RigaSpot("21025.0", "JA2ALM", "CQ"))
             Assert.True(ProgramHost.Attendi(Function() {"VK2ALM", "OH1ALM", "JA2ALM"}.All(Function(n) Contiene(principale.ListViewAllert, n))))
 
             allarmi.ListBoxCALL.SelectedIndex = 0

@@ -39,4 +39,60 @@ Public Class MainWindowTests
         Assert.Same(principale.TabPageCUSTOM, principale.TabControlSPOT.SelectedTab)
     End Sub
 
+    <Fact>
+    Public Sub CleanUp_RemovesConfirmedNonLotwByContinentAndAll()
+        Dim principale = ProgramHost.Principale()
+        Dim elenco = Function(nominativo As String) principale.myListViewAllDX.Items.Cast(Of ListViewItem).Any(Function(v) v.Text.Contains(nominativo))
+        principale.ClearAllToolStripMenuItem.PerformClick()
+        Assert.Equal({0, 0}, {principale.myListViewAllDX.Items.Count, principale.ListaSPOT.Count})
+        Using cluster As New ClusterDiProva()
+            cluster.Connetti(principale)
+            ' Japan 20 m CW is confirmed in the test report; W1ABC uses LOTW, OH9CLN does not. One write,
+            ' so that the three lines come in one read.
+            cluster.Invia(String.Join(vbCrLf, {"JA9CLN", "W1ABC", "OH9CLN"}.Select(Function(nominativo) RigaSpot("14025.0", nominativo, "CW"))))
+            Assert.True(ProgramHost.Attendi(Function() elenco("OH9CLN")))
+            principale.SPOTConfirmedInBandAndModeToolStripMenuItem.PerformClick()
+            Assert.Equal({False, True, True}, {elenco("JA9CLN"), elenco("W1ABC"), elenco("OH9CLN")})
+            principale.SPOTNotLOTWUserToolStripMenuItem.PerformClick()
+            Assert.Equal({True, False}, {elenco("W1ABC"), elenco("OH9CLN")})
+            principale.NorthAmericaToolStripMenuItem.PerformClick()
+            Assert.False(elenco("W1ABC"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SniperMode_HidesTheWindowUntilResumed_AlwaysOnTop()
+        Dim principale = ProgramHost.Principale()
+        principale.SniperModeToolStripMenuItem.PerformClick()
+        Assert.False(principale.Visible)
+        ' The tray menu's item (also the tray icon's double-click) brings the window back.
+        principale.ModeToolStripMenuItem.PerformClick()
+        Assert.True(principale.Visible)
+        principale.CheckBoxPrimoPiano.Checked = True
+        Assert.True(principale.TopMost)
+        principale.CheckBoxPrimoPiano.Checked = False
+    End Sub
+
+    <Fact>
+    Public Sub CopyCall_PastedInLotwLookUp_ShowsEntity()
+        Dim principale = ProgramHost.Principale()
+        Using cluster As New ClusterDiProva()
+            cluster.Connetti(principale)
+            cluster.Invia(RigaSpot("14025.0", "K1ABC", "CW"))
+            Assert.True(ProgramHost.Attendi(Function() principale.myListViewAllDX.Items.Cast(Of ListViewItem).Any(Function(v) v.Text.Contains("K1ABC"))))
+            Dim voce = principale.myListViewAllDX.Items.Cast(Of ListViewItem).Last(Function(v) v.Text.Contains("K1ABC"))
+            voce.Focused = True
+            voce.Selected = True
+            principale.ContextMenuStripListBox.Show(principale.myListViewAllDX, Drawing.Point.Empty)
+            principale.ContextMenuStripListBox.Close()
+            principale.LBCopy.PerformClick()
+            principale.TabControlMAIN.SelectedTab = principale.TabPageHELPER
+            principale.ButtonLOTWpaste.PerformClick()
+        End Using
+        Assert.Equal("K1ABC", principale.TextBoxLoTWsearch.Text)
+        Assert.StartsWith("LOTW user, last upload", principale.TextBoxLOTWinfo1.Text)
+        Assert.Contains("United States of America - Continent: NA", principale.TextBoxLOTWinfo1.Text)
+        principale.TextBoxLoTWsearch.Text = ""
+    End Sub
+
 End Class

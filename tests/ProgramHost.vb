@@ -28,6 +28,11 @@ Public Module ProgramHost
         Return My.Forms.Form1
     End Function
 
+    ''' <summary>A spot line as a cluster sends it: frequency up to column 24, comment from 40, time at 71.</summary>
+    Public Function RigaSpot(frequenza As String, nominativo As String, commento As String) As String
+        Return ("DX de IK2ABC:" & frequenza.PadLeft(11) & "  " & nominativo).PadRight(39) & commento.PadRight(31) & "1234Z"
+    End Function
+
     ''' <summary>Pumps the UI thread until the condition holds or the time runs out.</summary>
     Public Function Attendi(condizione As Func(Of Boolean), Optional millisecondi As Integer = 5000) As Boolean
         Dim limite = Date.Now.AddMilliseconds(millisecondi)

@@ -5,11 +5,6 @@
 ''' </summary>
 Public Class SlipsTests
 
-    ''' <summary>A spot line as a cluster sends it: frequency up to column 24, comment from 40, time at 71.</summary>
-    Private Shared Function Spot(frequenza As String, nominativo As String, commento As String) As String
-        Return ("DX de IK2ABC:" & frequenza.PadLeft(11) & "  " & nominativo).PadRight(39) & commento.PadRight(31) & "1234Z"
-    End Function
-
     Private Shared Function Voce(lista As ListView, nominativo As String) As ListViewItem
         Return lista.Items.Cast(Of ListViewItem).LastOrDefault(Function(v) v.Text.Contains(nominativo))
     End Function
@@ -81,7 +76,7 @@ Public Class SlipsTests
                       Try
                           Using cluster As New ClusterDiProva
                               cluster.Connetti(principale)
-                              cluster.Invia(Spot("14025.0", "OH0AAA", "CW"))
+                              cluster.Invia(RigaSpot("14025.0", "OH0AAA", "CW"))
                               Assert.True(ProgramHost.Attendi(Function() Voce(principale.myListViewAllDX, "OH0AAA") IsNot Nothing))
                               Voce(principale.myListViewAllDX, "OH0AAA").Focused = True
                               Voce(principale.myListViewAllDX, "OH0AAA").Selected = True
@@ -91,7 +86,7 @@ Public Class SlipsTests
                               principale.LBaddCountryAlarms.PerformClick()
                               Dim allarme = principale.ListaAllarmiEntità.Last
                               Assert.Equal({"Aland Islands", "20M", "CW"}, {allarme.Entity, allarme.Band, allarme.Mode})
-                              cluster.Invia(Spot("14030.0", "OH0BBB", "CW"))
+                              cluster.Invia(RigaSpot("14030.0", "OH0BBB", "CW"))
                               Assert.True(ProgramHost.Attendi(Function() Voce(principale.ListViewAllert, "OH0BBB") IsNot Nothing))
                           End Using
                       Finally
@@ -111,7 +106,7 @@ Public Class SlipsTests
                       Try
                           Using cluster As New ClusterDiProva
                               cluster.Connetti(principale)
-                              cluster.Invia(Spot("14025.0", "OH0CCC", "CW"))
+                              cluster.Invia(RigaSpot("14025.0", "OH0CCC", "CW"))
                               Assert.True(ProgramHost.Attendi(Function() Voce(principale.myListViewAllDX, "OH0CCC") IsNot Nothing))
                               principale.ButtonINVIA.PerformClick()
                               principale.ButtonDX.PerformClick()
@@ -145,7 +140,7 @@ Public Class SlipsTests
         Dim principale = ProgramHost.Principale()
         Using cluster As New ClusterDiProva
             cluster.Connetti(principale)
-            cluster.Invia(Spot("5367.0", "OH0FT8", "FT8"))
+            cluster.Invia(RigaSpot("5367.0", "OH0FT8", "FT8"))
             Assert.True(ProgramHost.Attendi(Function() Voce(principale.MyListViewRY, "OH0FT8") IsNot Nothing))
         End Using
     End Sub

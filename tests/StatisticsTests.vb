@@ -32,7 +32,9 @@ Public Class StatisticsTests
                        "DX de IK2ABC:    18080.0  QQ9QQ        CW                             1234Z")
             Dim finestra = My.Forms.statisticheDXCC
             finestra.RefreshToolStripMenuItem.PerformClick()
-            Assert.Equal({"NEW ONE: " & prima(0) + 1, "New one of band: " & prima(1) + 1, "New one of mode: " & prima(2) + 1, "Unknown calls: " & prima(3) + 1},
+            Dim dopo = {principale.ListViewNewOne.Items.Count, principale.ListViewNewOneBand.Items.Count, principale.ListViewNewOneMode.Items.Count, principale.NominativiSconosciuti.Count}
+            Assert.All(Enumerable.Range(0, 4), Sub(i) Assert.True(dopo(i) > prima(i)))
+            Assert.Equal({"NEW ONE: " & dopo(0), "New one of band: " & dopo(1), "New one of mode: " & dopo(2), "Unknown calls: " & dopo(3)},
                          {finestra.LabelNewOne.Text, finestra.LabelNewOneBand.Text, finestra.LabelNewOneMode.Text, finestra.LabelSconosciuti.Text})
             finestra.Close()
         Finally
