@@ -327,4 +327,43 @@ Module ModuloElaborazioni
         End If
     End Sub
 
+    ''' <summary>
+    ''' The entity names of entities.ini, once each, as ElaboraNominativi gives them: the text before
+    ''' the first ";" (for the entity boxes of the filters and alarms windows).
+    ''' </summary>
+    Public Function NomiEntita() As Object()
+        Return Form1.EntitaDXCC.Values.Select(Function(valore) valore.Split(";")(0).Trim).Distinct().ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Shows a list of the settings (filters, alarms) in a list box.
+    ''' </summary>
+    Public Sub MostraElenco(lista As ListBox, elenco As System.Collections.Specialized.StringCollection)
+        lista.Items.Clear()
+        For Each voce As String In elenco
+            lista.Items.Add(voce)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Adds an entry to a list of the settings and saves them. An empty entry is not added (every
+    ''' callsign contains the empty text, so as a call filter it would hide every spot), nor a duplicate.
+    ''' </summary>
+    Public Sub AggiungiVoce(elenco As System.Collections.Specialized.StringCollection, voce As String)
+        If voce <> "" AndAlso Not elenco.Contains(voce) Then
+            elenco.Add(voce)
+            My.Settings.Save()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Removes the selected entry (Nothing when none is selected) from a list of the settings and saves them.
+    ''' </summary>
+    Public Sub RimuoviVoce(elenco As System.Collections.Specialized.StringCollection, voce As Object)
+        If voce IsNot Nothing Then
+            elenco.Remove(CStr(voce))
+            My.Settings.Save()
+        End If
+    End Sub
+
 End Module

@@ -6,24 +6,14 @@
 Public Class impALLARMI
 
     Private Sub impALLARMI_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Entity names as ElaboraNominativi gives them: the text before the first ";" in entities.ini.
-        For Each valore As String In Form1.EntitaDXCC.Values
-            Dim nome As String = valore.Split(";")(0).Trim
-            If Not ComboBoxEntity.Items.Contains(nome) Then ComboBoxEntity.Items.Add(nome)
-        Next
+        ComboBoxEntity.Items.AddRange(NomiEntita())
         Visualizzazione()
     End Sub
 
     ' The entity rows follow the order of ListaAllarmiEntità, so a row's index is the alarm's index.
     Private Sub Visualizzazione()
-        ListBoxCALL.Items.Clear()
-        For Each nominativo As String In My.Settings.ListAlarmCALL
-            ListBoxCALL.Items.Add(nominativo)
-        Next
-        ListBoxCommento.Items.Clear()
-        For Each parola As String In My.Settings.ListAlarmComment
-            ListBoxCommento.Items.Add(parola)
-        Next
+        MostraElenco(ListBoxCALL, My.Settings.ListAlarmCALL)
+        MostraElenco(ListBoxCommento, My.Settings.ListAlarmComment)
         ListViewEntity.Items.Clear()
         For Each voceAllarme As Allarme In Form1.ListaAllarmiEntità
             Dim riga As New ListViewItem(voceAllarme.Entity)
@@ -33,44 +23,29 @@ Public Class impALLARMI
         Next
     End Sub
 
-    ''' <summary>
-    ''' Empty entries and duplicates are not added.
-    ''' </summary>
-    Private Sub Aggiungi(elenco As System.Collections.Specialized.StringCollection, voce As String)
-        If voce <> "" AndAlso Not elenco.Contains(voce) Then
-            elenco.Add(voce)
-            My.Settings.Save()
-        End If
-        Visualizzazione()
-    End Sub
-
-    Private Sub Rimuovi(elenco As System.Collections.Specialized.StringCollection, voce As Object)
-        If voce IsNot Nothing Then
-            elenco.Remove(CStr(voce))
-            My.Settings.Save()
-        End If
-        Visualizzazione()
-    End Sub
-
     Private Sub ButtonAddCALL_Click(sender As Object, e As EventArgs) Handles ButtonAddCALL.Click
-        Aggiungi(My.Settings.ListAlarmCALL, TextBoxCALL.Text.Trim.ToUpper)
+        AggiungiVoce(My.Settings.ListAlarmCALL, TextBoxCALL.Text.Trim.ToUpper)
+        Visualizzazione()
         TextBoxCALL.Clear()
     End Sub
 
     Private Sub ButtonRemoveCALL_Click(sender As Object, e As EventArgs) Handles ButtonRemoveCALL.Click
-        Rimuovi(My.Settings.ListAlarmCALL, ListBoxCALL.SelectedItem)
+        RimuoviVoce(My.Settings.ListAlarmCALL, ListBoxCALL.SelectedItem)
+        Visualizzazione()
     End Sub
 
     ''' <summary>
     ''' ElaboraSPOT compares the words of the upper-cased comment, so the word is stored upper-case.
     ''' </summary>
     Private Sub ButtonAddCommento_Click(sender As Object, e As EventArgs) Handles ButtonAddCommento.Click
-        Aggiungi(My.Settings.ListAlarmComment, TextBoxCommento.Text.Trim.ToUpper)
+        AggiungiVoce(My.Settings.ListAlarmComment, TextBoxCommento.Text.Trim.ToUpper)
+        Visualizzazione()
         TextBoxCommento.Clear()
     End Sub
 
     Private Sub ButtonRemoveCommento_Click(sender As Object, e As EventArgs) Handles ButtonRemoveCommento.Click
-        Rimuovi(My.Settings.ListAlarmComment, ListBoxCommento.SelectedItem)
+        RimuoviVoce(My.Settings.ListAlarmComment, ListBoxCommento.SelectedItem)
+        Visualizzazione()
     End Sub
 
     ''' <summary>
