@@ -42,6 +42,8 @@ Public Class SlipsTests
                                               End If
                                           End Sub
                 orologio.Start()
+                ' The dialog opens where it was last left, or on the Desktop, which this machine may lack.
+                finestra.OpenFileDialog1.InitialDirectory = IO.Path.GetTempPath()
                 finestra.ToolStripButton1.PerformClick()
             End Using
             Assert.Equal({"JAPAN", "UNITED STATES OF AMERICA"}, finestra.ListBoxMIXED.Items.Cast(Of String))
