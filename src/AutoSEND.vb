@@ -26,11 +26,19 @@ Public Class AutoSEND
         TextBoxFREQ.Enabled = Not spot
         TextBoxCOMMENTO.Enabled = Not spot
         NumericUpDownSPOT.Enabled = Not spot
-        ButtonSPOT.Text = If(spot, "Stop", "Start")
+        If spot Then
+            ButtonSPOT.Text = "Stop"
+        Else
+            ButtonSPOT.Text = "Start"
+        End If
         ButtonSPOT.Enabled = spot Or (TextBoxCALL.Text.Trim <> "" And TextBoxFREQ.Text.Trim <> "")
         TextBoxANN.Enabled = Not ann
         NumericUpDownANN.Enabled = Not ann
-        ButtonANN.Text = If(ann, "Stop", "Start")
+        If ann Then
+            ButtonANN.Text = "Stop"
+        Else
+            ButtonANN.Text = "Start"
+        End If
         ButtonANN.Enabled = ann Or TextBoxANN.Text.Trim <> ""
     End Sub
 
@@ -45,7 +53,7 @@ Public Class AutoSEND
             Form1.autoSPOTcount = 0
             Form1.StatusAutoSPOT.Text = "Auto SPOT: 0 sent"
             Form1.StatusAutoSPOT.Enabled = True
-            ' Ogni tick di TimerAutoSPOT (Form1.4.vb) invia lo spot e lo conta.
+            ' Ogni tick di TimerAutoSPOT invia lo spot e lo conta.
             Form1.TimerAutoSPOT.Interval = NumericUpDownSPOT.Value * 60000
             Form1.TimerAutoSPOT.Enabled = True
         End If

@@ -144,7 +144,8 @@ Public Class LogBook
                         ' "X" when the record has no CALL field, and an unknown call (as the text after
                         ' the last <EOR>) gives "X" too, which is never listed.
                         Dim entit = ElaboraNominativi(call_)
-                        ENTITA = If(entit(1), "X")
+                        ENTITA = entit(1)
+                        If ENTITA Is Nothing Then ENTITA = "X"
                     End If
 
                     '++++++++++++++++++++++++++++++++++++++++++

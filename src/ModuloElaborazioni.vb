@@ -332,7 +332,12 @@ Module ModuloElaborazioni
     ''' the first ";" (for the entity boxes of the filters and alarms windows).
     ''' </summary>
     Public Function NomiEntita() As Object()
-        Return Form1.EntitaDXCC.Values.Select(Function(valore) valore.Split(";")(0).Trim).Distinct().ToArray()
+        Dim nomi As New List(Of Object)
+        For Each valore As String In Form1.EntitaDXCC.Values
+            Dim nome As String = valore.Split(";")(0).Trim
+            If Not nomi.Contains(nome) Then nomi.Add(nome)
+        Next
+        Return nomi.ToArray
     End Function
 
     ''' <summary>

@@ -4,8 +4,22 @@
 ''' </summary>
 Public Class CatTests
 
-    Private Shared Function Rigctld() As Integer
-        Return Process.GetProcessesByName("rigctld").Length
+    ''' <summary>The rigctld processes that ran before the test (another program's): counted out and left alone.</summary>
+    Private ReadOnly Prima As New List(Of Integer)
+
+    Public Sub New()
+        For Each processo In Process.GetProcessesByName("rigctld")
+            Prima.Add(processo.Id)
+        Next
+    End Sub
+
+    ''' <summary>The rigctld processes started since the test began.</summary>
+    Private Function Nuovi() As List(Of Process)
+        Return Process.GetProcessesByName("rigctld").Where(Function(processo) Not Prima.Contains(processo.Id)).ToList()
+    End Function
+
+    Private Function Rigctld() As Integer
+        Return Nuovi().Count
     End Function
 
     ''' <summary>Connects the toolbar's radio at the index given and waits for VFO A's reading.</summary>
@@ -15,10 +29,10 @@ Public Class CatTests
         Assert.True(ProgramHost.Attendi(Function() principale.LabelVFOA.Text = "145.000,000", 10000))
     End Sub
 
-    ''' <summary>Disconnects, ends any rigctld left, and takes the radio list away.</summary>
-    Private Shared Sub Ripristina(principale As Form1)
+    ''' <summary>Disconnects, ends any rigctld the test started and left, and takes the radio list away.</summary>
+    Private Sub Ripristina(principale As Form1)
         If principale.ButtonCATdisconnect.Enabled Then principale.ButtonCATdisconnect.PerformClick()
-        For Each processo In Process.GetProcessesByName("rigctld")
+        For Each processo In Nuovi()
             ' One ended by the disconnect may still be listed.
             If Not processo.HasExited Then processo.Kill()
         Next

@@ -114,4 +114,31 @@ Public Class FiltersAlarmsTests
         allarmi.Close()
     End Sub
 
+    <Fact>
+    Public Sub EntityAlarmFromListMenu_HasBandAndModeAndFires()
+        InInglese(Sub()
+                      Dim principale = ProgramHost.Principale()
+                      Dim allarmi = principale.ListaAllarmiEntità.Count
+                      Try
+                          Using cluster As New ClusterDiProva
+                              cluster.Connetti(principale)
+                              cluster.Invia(RigaSpot("14025.0", "OH0AAA", "CW"))
+                              Assert.True(ProgramHost.Attendi(Function() Voce(principale.myListViewAllDX, "OH0AAA") IsNot Nothing))
+                              Voce(principale.myListViewAllDX, "OH0AAA").Focused = True
+                              Voce(principale.myListViewAllDX, "OH0AAA").Selected = True
+                              principale.ContextMenuStripListBox.Show(principale.myListViewAllDX, Drawing.Point.Empty)
+                              principale.ContextMenuStripListBox.Close()
+                              Assert.Equal("Tune VFO-A: 14025.0 kHz CW", principale.TuneVFOAToolStrip.Text)
+                              principale.LBaddCountryAlarms.PerformClick()
+                              Dim allarme = principale.ListaAllarmiEntità.Last
+                              Assert.Equal({"Aland Islands", "20M", "CW"}, {allarme.Entity, allarme.Band, allarme.Mode})
+                              cluster.Invia(RigaSpot("14030.0", "OH0BBB", "CW"))
+                              Assert.True(ProgramHost.Attendi(Function() Voce(principale.ListViewAllert, "OH0BBB") IsNot Nothing))
+                          End Using
+                      Finally
+                          principale.ListaAllarmiEntità.RemoveRange(allarmi, principale.ListaAllarmiEntità.Count - allarmi)
+                      End Try
+                  End Sub)
+    End Sub
+
 End Class

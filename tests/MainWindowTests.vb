@@ -15,6 +15,51 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    ''' <summary>Presses keys on the display as a user does (xdotool), for the window that has the focus.</summary>
+    Private Shared Sub Tasti(ParamArray argomenti As String())
+        Using xdotool = Process.Start("xdotool", String.Join(" ", argomenti))
+            xdotool.WaitForExit()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CommandBox_EnterSendsUpRecalls_ClusterCommandsButtonSends()
+        Dim principale = ProgramHost.Principale()
+        Using cluster As New ClusterDiProva()
+            cluster.Connetti(principale)
+            principale.Activate()
+            principale.TextBoxCOMMAND.Focus()
+            principale.TextBoxCOMMAND.Text = "sh/dx 20"
+            Tasti("key", "Return")
+            Assert.True(cluster.Ricevuta("sh/dx 20"))
+            Assert.True(ProgramHost.Attendi(Function() principale.TextBoxCOMMAND.Text = ""))
+            ' The history is read from the key held down while the box handles it.
+            Tasti("keydown", "Up")
+            Try
+                Assert.True(ProgramHost.Attendi(Function() principale.TextBoxCOMMAND.Text = "sh/dx 20"))
+            Finally
+                Tasti("keyup", "Up")
+            End Try
+            principale.CommandToolStripMenuItem.PerformClick()
+            My.Forms.clusterCommmands.ButtonSHwcy.PerformClick()
+            Assert.True(cluster.Ricevuta("show/wcy"))
+            My.Forms.clusterCommmands.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Bye_EndsTheSession()
+        Dim principale = ProgramHost.Principale()
+        Using cluster As New ClusterDiProva()
+            cluster.Connetti(principale)
+            principale.ButtonINVIA.PerformClick()
+            principale.ButtonBYE.PerformClick()
+            Assert.True(cluster.Ricevuta("bye"))
+            Assert.False(principale.ButtonINVIA.Enabled Or principale.TextBoxCOMMAND.Enabled Or principale.ButtonBYE.Enabled)
+            Assert.Contains("Discon", principale.RichTextBoxTerminale.Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub DxSpot_LandsInAllBandsAndCWLists()
         Dim principale = ProgramHost.Principale()
@@ -26,6 +71,32 @@ Public Class MainWindowTests
             Assert.DoesNotContain(principale.MyListViewPH.Items.Cast(Of ListViewItem), Function(i) i.Text.Contains("JA1XYZ"))
             Assert.StartsWith("All bands and modes (", principale.TabPageAllbm.Text)
         End Using
+        ' The entity comes from entities.ini.
+        Dim spot = principale.ListaSPOT.Last(Function(s) s.Nominativo = "JA1XYZ")
+        Assert.Equal({"Japan", "AS", "339"}, {spot.Entità.Trim, spot.Continente.Trim, spot.DXCCn.ToString})
+    End Sub
+
+    <Fact>
+    Public Sub CustomWindow_SavedBandsAndModesFillTheCustomLists()
+        Dim principale = ProgramHost.Principale()
+        Using cluster As New ClusterDiProva()
+            cluster.Connetti(principale)
+            cluster.Invia(String.Join(vbCrLf, {RigaSpot("7150.0", "JA7PHN", "SSB"), RigaSpot("7010.0", "JA7CWX", "CW"), RigaSpot("14250.0", "JA2PHN", "SSB")}))
+            Assert.True(ProgramHost.Attendi(Function() Voce(principale.myListViewAllDX, "JA2PHN") IsNot Nothing))
+        End Using
+        principale.CustomBandModeToolStripMenuItem.PerformClick()
+        Dim custom = My.Forms.impCUSTOM
+        ' Only 40 m and phone.
+        For Each casella In custom.GroupBox1.Controls.OfType(Of CheckBox).Concat(custom.GroupBox2.Controls.OfType(Of CheckBox))
+            casella.Checked = casella Is custom.CheckBox40 Or casella Is custom.CheckBoxPH
+        Next
+        Using messaggi As New ChiudiMessaggi
+            custom.ButtonSAVE.PerformClick()
+        End Using
+        custom.Close()
+        Assert.NotNull(Voce(principale.MyListViewCustomPH, "JA7PHN"))
+        Assert.Null(Voce(principale.MyListViewCustom, "JA7CWX"))
+        Assert.Null(Voce(principale.MyListViewCustom, "JA2PHN"))
     End Sub
 
     <Fact>

@@ -33,6 +33,22 @@ Public Module ProgramHost
         Return ("DX de IK2ABC:" & frequenza.PadLeft(11) & "  " & nominativo).PadRight(39) & commento.PadRight(31) & "1234Z"
     End Function
 
+    ''' <summary>The last row of a spot list that holds the call, or Nothing.</summary>
+    Public Function Voce(lista As ListView, nominativo As String) As ListViewItem
+        Return lista.Items.Cast(Of ListViewItem).LastOrDefault(Function(v) v.Text.Contains(nominativo))
+    End Function
+
+    ''' <summary>Runs the test body under the English culture (a "." decimal separator), as a user with English settings runs the program.</summary>
+    Public Sub InInglese(corpo As Action)
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            corpo()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+    End Sub
+
     ''' <summary>Pumps the UI thread until the condition holds or the time runs out.</summary>
     Public Function Attendi(condizione As Func(Of Boolean), Optional millisecondi As Integer = 5000) As Boolean
         Dim limite = Date.Now.AddMilliseconds(millisecondi)

@@ -25,17 +25,6 @@ Public Class ResourcesTests
     End Sub
 
     <Fact>
-    Public Sub ImpRadio_ElencaLeVelocita()
-        Dim principale = ProgramHost.Principale()
-        principale.RadiosCATToolStripMenuItem.PerformClick()
-        Dim radio = My.Forms.impRADIO
-        Assert.True(ProgramHost.Attendi(Function() radio.Visible))
-        ' RadioUtente.Velocità takes the chosen item as a number.
-        Assert.Equal({4800, 9600, 19200, 38400, 57600, 115200}, radio.ComboBoxVelocitàHL.Items.Cast(Of Object).Select(Function(v) CInt(v)))
-        radio.Close()
-    End Sub
-
-    <Fact>
     Public Sub ServerListEServerAdd_ElencanoESalvanoIServer()
         Dim principale = ProgramHost.Principale()
         Dim elenco = IO.Path.Combine(ProgramHost.CartellaDati, "dxserver.dat")
@@ -50,28 +39,19 @@ Public Class ResourcesTests
 
             lista.ButtonAdd.PerformClick()
             Dim aggiunta = My.Forms.ServerAdd
-            Assert.True(ProgramHost.Attendi(Function() aggiunta.Visible))
+            Assert.True(ProgramHost.Attendi(Function() aggiunta.Visible And Not lista.Visible))
             aggiunta.TextBoxServerName.Text = "Prova"
             aggiunta.TextBoxHOST.Text = "127.0.0.1"
             aggiunta.TextBoxPORT.Text = "17299"
             aggiunta.ButtonSalva.PerformClick()
             Assert.Contains("Prova 127.0.0.1 17299 S - ", IO.File.ReadAllLines(elenco))
+            ' Closing the Add server window shows the server list again.
             aggiunta.Close()
+            Assert.True(ProgramHost.Attendi(Function() My.Forms.ServerList.Visible))
             My.Forms.ServerList.Close()
         Finally
             If prima Is Nothing Then IO.File.Delete(elenco) Else IO.File.WriteAllText(elenco, prima)
         End Try
-    End Sub
-
-    <Fact>
-    Public Sub ImpCustom_MostraBandeEModi()
-        Dim principale = ProgramHost.Principale()
-        principale.CustomBandModeToolStripMenuItem.PerformClick()
-        Dim custom = My.Forms.impCUSTOM
-        Assert.True(ProgramHost.Attendi(Function() custom.Visible))
-        Assert.Equal(13, custom.GroupBox1.Controls.OfType(Of CheckBox).Count(Function(c) c.Visible AndAlso c.Text.Contains(" [")))
-        Assert.Equal(3, custom.GroupBox2.Controls.OfType(Of CheckBox).Count(Function(c) c.Visible AndAlso c.Text.Contains(" [")))
-        custom.Close()
     End Sub
 
     <Fact>

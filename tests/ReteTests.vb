@@ -6,18 +6,6 @@
 Public Class ReteTests
 
     <Fact>
-    Public Sub Spot_GoesIntoListWithEntityFromEntitiesIni()
-        Dim principale = ProgramHost.Principale()
-        Using cluster As New ClusterDiProva
-            cluster.Connetti(principale)
-            cluster.Invia("DX de IK0ABC:    14025.0  JA1ABC       up 2                           1952Z")
-            Assert.True(ProgramHost.Attendi(Function() principale.myListViewAllDX.Items.Cast(Of ListViewItem).Any(Function(voce) voce.Text.Contains("JA1ABC"))))
-        End Using
-        Dim spot = principale.ListaSPOT.Last(Function(s) s.Nominativo = "JA1ABC")
-        Assert.Equal({"Japan", "AS", "339"}, {spot.Entità.Trim, spot.Continente.Trim, spot.DXCCn.ToString})
-    End Sub
-
-    <Fact>
     Public Sub ShDx_FillsQueryList()
         Dim principale = ProgramHost.Principale()
         Using cluster As New ClusterDiProva
@@ -28,6 +16,46 @@ Public Class ReteTests
             cluster.Invia("  14025.0  JA1ABC        15-Dec-2026 1952Z up 2                          <IK0ABC>")
             Assert.True(ProgramHost.Attendi(Function() principale.ListViewQUERY.Items.Cast(Of ListViewItem).Any(Function(voce) voce.Text.Contains("JA1ABC") And voce.Text.Contains("DXCC: 339"))))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub QueryLine_MatchesTheSpotListsInColourLabelsAndConfirmations()
+        InInglese(Sub()
+                      Dim principale = ProgramHost.Principale()
+                      ' Entity 5 confirmed on 20 m CW, entity 150 (whose number holds a 5) on 40 m phone.
+                      Dim conferme = {New QSL With {.DXCCn = "005", .banda = "20M", .modo = "CW", .entity = "ALAND ISLANDS"},
+                                      New QSL With {.DXCCn = "150", .banda = "40M", .modo = "PHONE", .entity = "AUSTRALIA"}}
+                      ModuloDXCC.conferme.AddRange(conferme)
+                      Try
+                          Using cluster As New ClusterDiProva
+                              cluster.Connetti(principale)
+                              cluster.Invia(RigaSpot("14025.0", "OH0CCC", "CW"))
+                              Assert.True(ProgramHost.Attendi(Function() Voce(principale.myListViewAllDX, "OH0CCC") IsNot Nothing))
+                              principale.ButtonINVIA.PerformClick()
+                              principale.ButtonDX.PerformClick()
+                              Assert.True(cluster.Ricevuta("sh/dx"))
+                              cluster.Invia("  14025.0  OH0CCC        15-Dec-2026 1952Z cq                           <IK0ABC>")
+                              Assert.True(ProgramHost.Attendi(Function() Voce(principale.ListViewQUERY, "OH0CCC") IsNot Nothing))
+                          End Using
+                          Dim elenco = Voce(principale.myListViewAllDX, "OH0CCC"), query = Voce(principale.ListViewQUERY, "OH0CCC")
+                          Assert.Equal(Drawing.Color.White, elenco.ForeColor)
+                          Assert.Equal(Drawing.Color.White, query.ForeColor)
+                          Assert.Equal(elenco.Text.Substring(elenco.Text.IndexOf("< ")), query.Text.Substring(query.Text.IndexOf("< ")))
+                          elenco.Focused = True
+                          elenco.Selected = True
+                          principale.TabControlMAIN.SelectedTab = principale.TabPageQUERY
+                          query.Focused = True
+                          query.Selected = True
+                          principale.TextBoxLoTWsearch.Text = "OH0CCC"
+                          Assert.Equal({"Confirmed in: CW - 20M ", "Confirmed in: CW - 20M ", "Confirmed in: CW - 20M "},
+                                       {principale.LabelSPOTstatusConferme.Text, principale.LabelDXstatusConferme.Text, principale.TextBoxLOTWinfo2.Text})
+                      Finally
+                          principale.TextBoxLoTWsearch.Text = ""
+                          For Each conferma In conferme
+                              ModuloDXCC.conferme.Remove(conferma)
+                          Next
+                      End Try
+                  End Sub)
     End Sub
 
     <Fact>

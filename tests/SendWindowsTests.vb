@@ -1,5 +1,5 @@
 ''' <summary>
-''' The windows that send a spot, a SH/STA and a TALK, and the auto-send with its timers, opened from
+''' The windows that send a spot, an announcement, a SH/STA and a TALK, and the auto-send with its timers, opened from
 ''' the main window's buttons and menu once the user has logged in.
 ''' </summary>
 Public Class SendWindowsTests
@@ -40,6 +40,21 @@ Public Class SendWindowsTests
             My.Forms.ShowCALL.TextBoxCALL.Text = "JA1XYZ"
             My.Forms.ShowCALL.ButtonINVIA.PerformClick()
             Assert.True(cluster.Ricevuta("show/sta JA1XYZ"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SendANN_SendsAnnounce_FullWhenTicked()
+        Using cluster As New ClusterDiProva()
+            Dim principale = Collegato(cluster)
+            For Each tutti In {False, True}
+                principale.ButtonAnnounce.PerformClick()
+                My.Forms.sendANN.TextBox1.Text = "QRV 20m"
+                My.Forms.sendANN.CheckBox1.Checked = tutti
+                My.Forms.sendANN.ButtonINVIA.PerformClick()
+            Next
+            Assert.True(cluster.Ricevuta("ANNOUNCE QRV 20m"))
+            Assert.True(cluster.Ricevuta("ANNOUNCE/FULL QRV 20m"))
         End Using
     End Sub
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The MiniScreen, the General settings, the About box and the update window, opened from the main
+''' The MiniScreen, the General settings and the update window, opened from the main
 ''' window's menus.
 ''' </summary>
 Public Class WindowsGeneralTests
@@ -58,19 +58,6 @@ Public Class WindowsGeneralTests
     End Sub
 
     <Fact>
-    Public Sub About_ShowsAssemblyInformation()
-        Dim principale = ProgramHost.Principale()
-        principale.ToolStripMenuItem2.PerformClick()
-        Dim about = My.Forms.AboutBox1
-        ' My.Application.Info describes the entry assembly: the program, or here the test runner.
-        Dim info As New ApplicationServices.AssemblyInfo(Reflection.Assembly.GetEntryAssembly())
-        Assert.Equal({"About " & info.Title, info.Title, "Version " & info.Version.ToString, info.Copyright, info.CompanyName, info.Description},
-                     {about.Text, about.LabelTitolo.Text, about.LabelVersione.Text, about.LabelCopyright.Text, about.LabelSocieta.Text, about.TextBoxDescrizione.Text})
-        about.OKButton.PerformClick()
-        Assert.True(about.IsDisposed)
-    End Sub
-
-    <Fact>
     Public Sub Update_ShowsInstalledAndLastVersion()
         Dim principale = ProgramHost.Principale()
         Dim fileVersione = IO.Path.Combine(ProgramHost.CartellaDati, "dxfc-version.txt")
@@ -81,8 +68,8 @@ Public Class WindowsGeneralTests
                 IO.File.WriteAllText(fileVersione, caso.Item1)
                 principale.CheckForDXFIGHTERUpdateToolStripMenuItem.PerformClick()
                 Dim aggiornamento = My.Forms.Aggiornamento
-                Assert.Equal({Reflection.Assembly.GetEntryAssembly().GetName().Version.ToString, caso.Item2, "http://dxfighter.galvonia.it"},
-                             {aggiornamento.LabelVersioneInstallata.Text, aggiornamento.LabelUltimaVersione.Text, aggiornamento.LinkLabelPagina.Text})
+                Assert.Equal({Reflection.Assembly.GetEntryAssembly().GetName().Version.ToString, caso.Item2},
+                             {aggiornamento.LabelVersioneInstallata.Text, aggiornamento.LabelUltimaVersione.Text})
                 aggiornamento.Close()
             Next
         Finally

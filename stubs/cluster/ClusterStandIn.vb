@@ -3,7 +3,7 @@
 ''' Plain lines over TCP, ended by CR LF: it asks for a callsign at login, then takes the commands
 ''' the program sends. DX spots go to every connected user in the columns ElaboraSPOT reads,
 ''' SH/DX lists the stored spots in the columns ElaboraDX reads, ANNOUNCE, TALK and WWV reach the
-''' users, SH/WWV and SH/STA answer from what the node holds, BYE closes.
+''' users, SH/ANN, SH/WWV and SH/STA answer from what the node holds, BYE closes.
 ''' Start: ClusterStandIn.exe [port] (7300 when not given).
 ''' </summary>
 Module ClusterStandIn
@@ -13,6 +13,7 @@ Module ClusterStandIn
     Private ReadOnly Utenti As New List(Of Utente)
     Private ReadOnly Spots As New List(Of Spot)
     Private ReadOnly RigheWWV As New List(Of String)
+    Private ReadOnly Annunci As New List(Of String)
 
     ''' <summary>Bands for SH/DX &lt;band&gt;: name, lowest and highest frequency in kHz.</summary>
     Private ReadOnly Bande As New Dictionary(Of String, Decimal()) From {
@@ -142,12 +143,19 @@ Module ClusterStandIn
                     Next
                 End If
 
-            Case verbo = "ANN" Or verbo.StartsWith("ANNOUNCE")
+            Case verbo.StartsWith("ANNOUNCE")
                 If resto = "" Then
                     Rispondi(utente, "Error: usage is ANNOUNCE <text>")
                 Else
-                    ATutti("To ALL de " & utente.Nominativo & " <" & ora & ">: " & resto)
+                    Dim annuncio As String = "To ALL de " & utente.Nominativo & " <" & ora & ">: " & resto
+                    SyncLock Annunci
+                        Annunci.Add(annuncio)
+                    End SyncLock
+                    ATutti(annuncio)
                 End If
+
+            Case verbo.StartsWith("SH/ANN")
+                Ultime(utente, Annunci, "No announcements")
 
             Case verbo = "TALK"
                 Dim campi As String() = resto.Split(New Char() {" "c}, 2, StringSplitOptions.RemoveEmptyEntries)
@@ -172,14 +180,7 @@ Module ClusterStandIn
                 End If
 
             Case verbo = "SH/WWV"
-                Dim elenco As List(Of String)
-                SyncLock RigheWWV
-                    elenco = Enumerable.Reverse(RigheWWV).Take(10).ToList()
-                End SyncLock
-                If elenco.Count = 0 Then Rispondi(utente, "No WWV")
-                For Each r As String In elenco
-                    Rispondi(utente, r)
-                Next
+                Ultime(utente, RigheWWV, "No WWV")
 
             Case verbo.StartsWith("SH/STA")
                 Dim cercato As Utente = Trova(resto)
@@ -191,18 +192,30 @@ Module ClusterStandIn
                     Rispondi(utente, cercato.Nominativo & " is connected to " & Nodo & " since " & cercato.Connesso.ToString("d-MMM-yyyy HHmm", Inglese) & "Z")
                 End If
 
-            Case verbo = "BYE" Or verbo = "QUIT"
+            Case verbo = "BYE"
                 Rispondi(utente, "73 de " & Nodo & ", bye " & utente.Nominativo)
                 Return False
 
             Case verbo = "HELP"
-                Rispondi(utente, "Commands: DX <freq> <call> <comment>, SH/DX [band], ANNOUNCE[/FULL] <text>, TALK <call> <text>, WWV <text>, SH/WWV, SH/STA <call>, BYE")
+                Rispondi(utente, "Commands: DX <freq> <call> <comment>, SH/DX [band], ANNOUNCE[/FULL] <text>, SH/ANN, TALK <call> <text>, WWV <text>, SH/WWV, SH/STA <call>, BYE")
 
             Case Else
                 Rispondi(utente, "Sorry, " & parti(0) & " is not known to this node, type HELP")
         End Select
         Return True
     End Function
+
+    ''' <summary>Sends the last ten lines of those the node keeps, newest first.</summary>
+    Private Sub Ultime(utente As Utente, righe As List(Of String), nessuna As String)
+        Dim elenco As List(Of String)
+        SyncLock righe
+            elenco = Enumerable.Reverse(righe).Take(10).ToList()
+        End SyncLock
+        If elenco.Count = 0 Then Rispondi(utente, nessuna)
+        For Each r As String In elenco
+            Rispondi(utente, r)
+        Next
+    End Sub
 
     Private Function Trova(nominativo As String) As Utente
         SyncLock Utenti
