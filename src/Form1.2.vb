@@ -44,6 +44,9 @@ Partial Public Class Form1
         MyListViewCW.Items.Clear()
         MyListViewPH.Items.Clear()
         MyListViewRY.Items.Clear()
+        ListViewNewOne.Items.Clear()
+        ListViewNewOneBand.Items.Clear()
+        ListViewNewOneMode.Items.Clear()
         ' All band buttons are first reset to regular. Only those enabled in the settings are set
         ' bold again after the spots are sorted.
         Dim FontNORMAL As New System.Drawing.Font(ToolStripSplitButtonShowCUSTOM.Font, System.Drawing.FontStyle.Regular)
@@ -370,11 +373,11 @@ Partial Public Class Form1
         ' and Gray add nothing.
         If custom Then
             If ColoreSPOT = Color.Green Or ColoreSPOT = Color.Orange Then
-                ListViewNewOneMode.Items.Add(SpotElaborato)
+                ListViewNewOneMode.Items.Add(testoSPOT)
             ElseIf ColoreSPOT = Color.Yellow Then
-                ListViewNewOneBand.Items.Add(SpotElaborato)
+                ListViewNewOneBand.Items.Add(testoSPOT)
             ElseIf ColoreSPOT = Color.Red Then
-                ListViewNewOne.Items.Add(SpotElaborato)
+                ListViewNewOne.Items.Add(testoSPOT)
             End If
         End If
     End Sub

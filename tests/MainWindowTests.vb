@@ -95,4 +95,20 @@ Public Class MainWindowTests
         principale.TextBoxLoTWsearch.Text = ""
     End Sub
 
+    <Fact>
+    Public Sub ShowCustom_RebuildListsEachNewOneOnce()
+        Dim principale = ProgramHost.Principale()
+        principale.ClearAllToolStripMenuItem.PerformClick()
+        My.Settings.custom20 = True
+        Using cluster As New ClusterDiProva()
+            cluster.Connetti(principale)
+            ' Finland is confirmed nowhere in the test report: both spots are new ones.
+            cluster.Invia(RigaSpot("14025.0", "OH1NEW", "CW"))
+            cluster.Invia(RigaSpot("14026.0", "OH2NEW", "CW"))
+            Assert.True(ProgramHost.Attendi(Function() principale.ListViewNewOne.Items.Count = 2))
+        End Using
+        principale.ToolStripSplitButtonShowCUSTOM.PerformButtonClick()
+        Assert.Equal({"OH1NEW", "OH2NEW"}, principale.ListViewNewOne.Items.Cast(Of ListViewItem).Select(Function(v) v.Text.Substring(26, 6)))
+    End Sub
+
 End Class
