@@ -335,12 +335,15 @@ Partial Public Class Form1
                 ConnessioneCAT(argomento)
             End If
 
-            ButtonCATconnect.Enabled = False
-            ButtonCATdisconnect.Enabled = True
-            PanelRADIO.Enabled = True
-            TuneVFOAToolStrip.Enabled = True
-            TuneVFOBToolStripMenuItem.Enabled = True
-            GroupBox12.Enabled = True
+            ' ConnessioneCAT starts the polling timer only once it has connected.
+            If TimerHAMLIB.Enabled Then
+                ButtonCATconnect.Enabled = False
+                ButtonCATdisconnect.Enabled = True
+                PanelRADIO.Enabled = True
+                TuneVFOAToolStrip.Enabled = True
+                TuneVFOBToolStripMenuItem.Enabled = True
+                GroupBox12.Enabled = True
+            End If
         End If
 
     End Sub
@@ -601,7 +604,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' The sender's text is parsed, so the menu item must read like "Tune VFO-A: 14074,5 kHz FT8",
     ''' with the culture's decimal separator and "kHz " in it. The part up to one digit after it becomes Hz:
-    ''' "14074,5" gives 14074500. Further decimals are dropped. The mode is everything after "kHz ".
+    ''' "14074,5" gives 14074500. Further decimals are dropped. The mode is the word after "kHz "; a
+    ''' spot in a digital segment (ModoRTTY) is tuned moved by the RTTY offset (RTTYtune, in Hz).
     ''' </summary>
     Private Sub SintonizzaSPOT(sender As Object, e As EventArgs) Handles TuneVFOAToolStrip.Click, TuneVFOBToolStripMenuItem.Click
 
@@ -615,7 +619,7 @@ Partial Public Class Form1
         caratteri_frequenza = caratteri_frequenza.Replace(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator, "") & "00"
 
         pos = InStr(caratteri_modo, "kHz ")
-        caratteri_modo = caratteri_modo.Substring(pos + 3) & " 0"
+        caratteri_modo = caratteri_modo.Substring(pos + 3).Split(" "c)(0) & " 0"
 
         ' Only tags "A" and "B" build a command. Any other tag leaves bArray as a lone CRLF, which
         ' is still written.
@@ -623,9 +627,11 @@ Partial Public Class Form1
 
             Case "A"
                 caratteri_frequenza = caratteri_frequenza.Replace("Tune VFO-A: ", "")
+                If ModoRTTY Then caratteri_frequenza = CStr(CLng(caratteri_frequenza) + My.Settings.RTTYtune)
                 bArray = System.Text.Encoding.UTF8.GetBytes("-V VFOA -F " & caratteri_frequenza & " -M " & caratteri_modo & vbCrLf)
             Case "B"
                 caratteri_frequenza = caratteri_frequenza.Replace("Tune VFO-B: ", "")
+                If ModoRTTY Then caratteri_frequenza = CStr(CLng(caratteri_frequenza) + My.Settings.RTTYtune)
                 bArray = System.Text.Encoding.UTF8.GetBytes("-V VFOB" & " -F " & caratteri_frequenza & " -M " & caratteri_modo & vbCrLf)
         End Select
 

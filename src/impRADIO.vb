@@ -139,11 +139,10 @@ Public Class impRADIO
             Exit Sub
         End If
 
-        ' This stays "0" when no name matches. When several names contain the selection, the last
-        ' one wins.
+        ' This stays "0" when no name matches.
         Dim HLModel As String = "0"
         For Each radio As RadioUtente In HLradio
-            If radio.Nome.Contains(ComboBoxNOME.SelectedItem.trim) Then
+            If radio.Nome = ComboBoxNOME.SelectedItem.trim Then
                 HLModel = radio.Model
             End If
         Next

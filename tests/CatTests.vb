@@ -38,6 +38,7 @@ Public Class CatTests
             radio.ComboBoxVelocitàHL.SelectedIndex = 1
             radio.ButtonHL.PerformClick()
             radio.Close()
+            Assert.StartsWith("--model=1 ", principale.ListaRadioUtente.Last.HamLib)
             Connetti(principale, 2)
 
             principale.TabControlMAIN.SelectedTab = principale.TabPageRADIO
@@ -49,20 +50,55 @@ Public Class CatTests
             Using cluster As New ClusterDiProva
                 cluster.Connetti(principale)
                 cluster.Invia("DX de IK2ABC:    14025.0  JA1CAT       CW 599                         1234Z")
-                Assert.True(ProgramHost.Attendi(Function() principale.myListViewAllDX.Items.Cast(Of ListViewItem).Any(Function(v) v.Text.Contains("JA1CAT"))))
+                cluster.Invia(RigaSpot("14074.0", "JA1FT8", "FT8"))
+                Assert.True(ProgramHost.Attendi(Function() principale.myListViewAllDX.Items.Cast(Of ListViewItem).Any(Function(v) v.Text.Contains("JA1FT8"))))
             End Using
-            Dim spot = principale.myListViewAllDX.Items.Cast(Of ListViewItem).Last(Function(v) v.Text.Contains("JA1CAT"))
-            spot.Focused = True
-            spot.Selected = True
-            principale.ContextMenuStripListBox.Show(principale.myListViewAllDX, Drawing.Point.Empty)
-            principale.ContextMenuStripListBox.Close()
-            principale.TuneVFOAToolStrip.PerformClick()
+            Dim sintonizza = Sub(nominativo As String)
+                                 Dim spot = principale.myListViewAllDX.Items.Cast(Of ListViewItem).Last(Function(v) v.Text.Contains(nominativo))
+                                 spot.Focused = True
+                                 spot.Selected = True
+                                 principale.ContextMenuStripListBox.Show(principale.myListViewAllDX, Drawing.Point.Empty)
+                                 principale.ContextMenuStripListBox.Close()
+                                 principale.TuneVFOAToolStrip.PerformClick()
+                             End Sub
+            sintonizza("JA1CAT")
             Assert.True(ProgramHost.Attendi(Function() principale.LabelVFOA.Text = "14.025,000" And principale.LabelModeA.Text.StartsWith("CW"), 10000))
+            ' A spot in a digital segment: USB, moved by the RTTY offset of the General window (-1000 Hz).
+            sintonizza("JA1FT8")
+            Assert.True(ProgramHost.Attendi(Function() principale.LabelVFOA.Text = "14.073,000" And principale.LabelModeA.Text.StartsWith("USB"), 10000))
 
             principale.ButtonCATdisconnect.PerformClick()
             Assert.True(ProgramHost.Attendi(Function() Rigctld() = 0))
         Finally
             Ripristina(principale)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FailedConnect_LeavesTheRadioPanelOff()
+        Dim principale = ProgramHost.Principale()
+        IO.File.WriteAllText(IO.Path.Combine(ProgramHost.CartellaDati, "listaradio.xml"), "<ArrayOfRadioUtente />")
+        Dim spento = Function() Not (principale.ButtonCATdisconnect.Enabled Or principale.PanelRADIO.Enabled)
+        Try
+            principale.RadiosCATToolStripMenuItem.PerformClick()
+            My.Forms.impRADIO.Close()
+            ' Nothing listens at the slave's port.
+            My.Settings.HamLibSlavePort = "4539"
+            principale.ComboBoxRadio.SelectedIndex = 0
+            principale.ButtonCATconnect.PerformClick()
+            Assert.True(spento())
+            ' Another program's rigctld already runs: the program says so and starts none.
+            Process.Start(IO.Path.Combine("hamlib", "bin", "rigctld.exe"), "--port=4533")
+            Assert.True(ProgramHost.Attendi(Function() Rigctld() = 1))
+            Using messaggi As New ChiudiMessaggi
+                principale.ComboBoxRadio.SelectedIndex = 1
+                principale.ButtonCATconnect.PerformClick()
+                Assert.Equal(1, messaggi.Chiusi)
+            End Using
+            Assert.True(spento())
+        Finally
+            Ripristina(principale)
+            My.Settings.HamLibSlavePort = "4532"
         End Try
     End Sub
 
