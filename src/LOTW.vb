@@ -234,6 +234,25 @@ Public Class LOTW
     End Sub
 
     Private Sub Visualizza()
+        ' The lists are filled by adding, so the ones of an earlier report or redraw are emptied.
+        ListBoxMIXED.Items.Clear()
+        ListBoxCW.Items.Clear()
+        ListBoxPHONE.Items.Clear()
+        ListBoxDIGI.Items.Clear()
+        ListBoxWAS.Items.Clear()
+        ListBox3play.Items.Clear()
+        ListBox160.Items.Clear()
+        ListBox80.Items.Clear()
+        ListBox60.Items.Clear()
+        ListBox40.Items.Clear()
+        ListBox30.Items.Clear()
+        ListBox20.Items.Clear()
+        ListBox17.Items.Clear()
+        ListBox15.Items.Clear()
+        ListBox12.Items.Clear()
+        ListBox10.Items.Clear()
+        ListBox6.Items.Clear()
+        ListBox4.Items.Clear()
         Try
 
             If System.IO.File.Exists(CartellaROAMING & "\lotwreport.adi") Then
@@ -293,9 +312,6 @@ Public Class LOTW
                             dxccnumber = "0" & dxccnumber
                         End While
 
-                        elaboraWAS()
-
-
                         If country <> Nothing Then
 
                             If Not ListBoxMIXED.Items.Contains(country) Then ListBoxMIXED.Items.Add(country)
@@ -325,6 +341,7 @@ Public Class LOTW
                         End Select
 
 
+                        state = Nothing
                         ' The length prefixes must match the text exactly: "UNITED STATES OF
                         ' AMERICA" has 24 characters and "ALASKA" has 6.
                         If record.Contains("<COUNTRY:24>UNITED STATES OF AMERICA") Or record.Contains("<COUNTRY:6>ALASKA") Then
@@ -334,6 +351,7 @@ Public Class LOTW
                                 If line2.Contains("<STATE:2>") Then state = Mid(line2, InStr(line2, ">") + 1).Trim
                             Next
                         End If
+                        elaboraWAS()
 
 
                         ' The inner loop also stops at the EOF marker, so the outer loop ends here
@@ -544,21 +562,6 @@ Public Class LOTW
     End Sub
 
     Private Sub CheckBoxCW_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBoxCW.CheckedChanged, CheckBoxRY.CheckedChanged, CheckBoxPH.CheckedChanged
-
-        ' The band lists are cleared because Visualizza only adds entries. The mode lists are not
-        ' cleared and rely on the Contains checks.
-        ListBox160.Items.Clear()
-        ListBox80.Items.Clear()
-        ListBox60.Items.Clear()
-        ListBox40.Items.Clear()
-        ListBox30.Items.Clear()
-        ListBox20.Items.Clear()
-        ListBox17.Items.Clear()
-        ListBox15.Items.Clear()
-        ListBox12.Items.Clear()
-        ListBox10.Items.Clear()
-        ListBox6.Items.Clear()
-        ListBox4.Items.Clear()
 
         Visualizza()
 
@@ -774,7 +777,7 @@ Public Class LOTW
     Private Sub ListBoxDIGI_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBoxDIGI.SelectedIndexChanged
         Dim bande As New List(Of String)
         For Each conferma As QSL In conferme
-            If conferma.entity = ListBoxDIGI.SelectedItem And conferma.modo = "DATA" Or conferma.modo = "IMMAGE" Then
+            If conferma.entity = ListBoxDIGI.SelectedItem And (conferma.modo = "DATA" Or conferma.modo = "IMAGE") Then
                 If Not bande.Contains(conferma.banda) Then bande.Add(conferma.banda)
             End If
         Next

@@ -42,8 +42,8 @@ Module ModuloDXCC
                 Dim fullText As String = objReader.ReadToEnd
                 Dim ar As String() = Regex.Split(fullText, "<EOR>")
 
-                ' Text after the last upper-case <EOR> counts as one more piece.
-                LOGBOOKcount = ar.Length
+                ' Text after the last upper-case <EOR> is one more piece, not a record.
+                LOGBOOKcount = ar.Length - 1
 
             End Using
 
