@@ -402,9 +402,9 @@ Partial Public Class Form1
                     DxElaborato = Riga & "        < " & tooltiptext
                 End If
 
-                ' Skips the 5-character "DXCC:" label plus one space, then reads up to 4 digits.
-                ' For example, "DXCC: 291" gives "291".
-                Dim DXCCvalue As Integer = Mid(DxElaborato, InStr(DxElaborato, "DXCC:") + 6, 4).Trim
+                ' The entity's number that the row shows after "DXCC: ", and 0 for an unknown call,
+                ' whose row has none.
+                Dim DXCCvalue As Integer = nominativiDX(5)
 
                 Dim stringacalldx As String
 

@@ -115,6 +115,7 @@ Partial Public Class Form1
         Else
             ' This has the same precondition as the restore in the Catch: the backup exists only
             ' if entities.ini existed before the click.
+            If File.Exists(CartellaROAMING & "\entities.ini") Then My.Computer.FileSystem.DeleteFile(CartellaROAMING & "\entities.ini")
             My.Computer.FileSystem.RenameFile(CartellaROAMING & "\entities-old.ini", "entities.ini")
 
         End If

@@ -140,6 +140,8 @@ Partial Public Class Form1
                     MiniScreen.RichTextBox1.SelectionColor = Color.Cyan
                     RichTextBoxTerminale.AppendText(s)
                     MiniScreen.RichTextBox1.AppendText(s)
+                    ' The piece's leading LF is dropped for the ANN list and the fixed columns below.
+                    s = s.Trim(vbLf)
                     RichTextBoxANN.AppendText(s.Trim(vbCr) & vbCrLf)
                     ANNrx += 1
                     ' ANNrx is the running total shown in the counters; ANNur is shown in the tab
@@ -171,6 +173,7 @@ Partial Public Class Form1
                     MiniScreen.RichTextBox1.SelectionColor = Color.Cyan
                     RichTextBoxTerminale.AppendText(s)
                     MiniScreen.RichTextBox1.AppendText(s)
+                    s = s.Trim(vbLf)
                     RichTextBoxANN.AppendText(s.Trim(vbCr) & vbCrLf)
                     ANNrx += 1
                     ANNur += 1

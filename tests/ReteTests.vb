@@ -27,17 +27,25 @@ Public Class ReteTests
             Assert.True(cluster.Ricevuta("sh/dx"))
             cluster.Invia("  14025.0  JA1ABC        15-Dec-2026 1952Z up 2                          <IK0ABC>")
             Assert.True(ProgramHost.Attendi(Function() principale.ListViewQUERY.Items.Cast(Of ListViewItem).Any(Function(voce) voce.Text.Contains("JA1ABC") And voce.Text.Contains("DXCC: 339"))))
+            ' A call of no entity is Gray, as in the spot lists.
+            cluster.Invia("  14025.0  Q0ZZZ         15-Dec-2026 1953Z cq                           <IK0ABC>")
+            Assert.True(ProgramHost.Attendi(Function() principale.ListViewQUERY.Items.Cast(Of ListViewItem).Any(Function(voce) voce.Text.Contains("Q0ZZZ") And voce.ForeColor = Drawing.Color.Gray)))
         End Using
     End Sub
 
     <Fact>
     Public Sub Announce_ReachesAnnTab()
         Dim principale = ProgramHost.Principale()
-        Using cluster As New ClusterDiProva
+        Using cluster As New ClusterDiProva, messaggi As New ChiudiMessaggi
             cluster.Connetti(principale)
             cluster.Invia("To ALL de IK0ABC <1952Z>: QRV on 20m tonight")
             Assert.True(ProgramHost.Attendi(Function() principale.RichTextBoxANN.Text.Contains("QRV on 20m tonight")))
+            ' Not the first line of a read, and naming the station: the box names the announcer.
+            cluster.Invia("Welcome" & vbCrLf & "To ALL de JA1AAA <1953Z>: IK0TST qrv?")
+            Assert.True(ProgramHost.Attendi(Function() messaggi.Chiusi = 1))
+            Assert.StartsWith("JA1AAA ti ha citato", messaggi.Testi(0))
         End Using
+        Assert.DoesNotContain(vbLf & vbLf, principale.RichTextBoxANN.Text)
     End Sub
 
     <Fact>
@@ -74,6 +82,19 @@ Public Class ReteTests
         End Using
         Assert.Equal("Test Island;OC;1;1;999", principale.EntitaDXCC("ZZ9"))
         Assert.Equal("Japan;AS;45;25;339", String.Join(";", principale.EntitaDXCC("JA").Split(";"c).Select(Function(campo) campo.Trim)))
+    End Sub
+
+    <Fact>
+    Public Sub DxccEntitiesList_FailedDownloadKeepsTheList()
+        Dim principale = ProgramHost.Principale()
+        Dim elenco = IO.Path.Combine(ProgramHost.CartellaDati, "entities.ini")
+        Dim prima = IO.File.ReadAllText(elenco)
+        Using sito As New SitoDiProva("Not found", 404)
+            My.Settings.URLentita = sito.Indirizzo & "files/missing.ini"
+            principale.DXCCEntitiesListToolStripMenuItem.PerformClick()
+            Assert.True(ProgramHost.Attendi(Function() Not IO.File.Exists(IO.Path.Combine(ProgramHost.CartellaDati, "entities-old.ini"))))
+        End Using
+        Assert.Equal(prima, IO.File.ReadAllText(elenco))
     End Sub
 
     <Fact>
@@ -177,15 +198,17 @@ Public Class SitoDiProva
 
 End Class
 
-''' <summary>Closes, and counts, the message boxes the program opens while it is alive.</summary>
+''' <summary>Closes, counts and keeps the texts of the message boxes the program opens while it is alive.</summary>
 Public Class ChiudiMessaggi
     Implements IDisposable
 
     Private WithEvents Orologio As New Timer With {.Interval = 50, .Enabled = True}
     Public Chiusi As Integer
+    Public ReadOnly Testi As New List(Of String)
 
     Private Sub Orologio_Tick(sender As Object, e As EventArgs) Handles Orologio.Tick
         For Each finestra In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList()
+            Testi.Add(CStr(finestra.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(finestra)))
             finestra.Close()
             Chiusi += 1
         Next
