@@ -596,8 +596,10 @@ Partial Public Class Form1
         ' added then.
         If LVentita = Nothing Then
             LBaddCountryAlarms.Enabled = False
+            LBIgnoreCountry.Enabled = False
         Else
             LBaddCountryAlarms.Enabled = True
+            LBIgnoreCountry.Enabled = True
         End If
 
     End Sub

@@ -41,6 +41,23 @@ Public Class FiltersAlarmsTests
         filtri.Close()
     End Sub
 
+    <Fact>
+    Public Sub ListMenu_IgnoreEntity_OffForASpotOfNoEntity()
+        Dim principale = ProgramHost.Principale()
+        Using cluster As New ClusterDiProva
+            cluster.Connetti(principale)
+            cluster.Invia(RigaSpot("14025.0", "Q0IGN", "CQ"))
+            Assert.True(ProgramHost.Attendi(Function() Contiene(principale.myListViewAllDX, "Q0IGN")))
+        End Using
+        Dim spot = principale.myListViewAllDX.Items.Cast(Of ListViewItem).Last(Function(voce) voce.Text.Contains("Q0IGN"))
+        spot.Focused = True
+        spot.Selected = True
+        principale.ContextMenuStripListBox.Show(principale.myListViewAllDX, Drawing.Point.Empty)
+        principale.ContextMenuStripListBox.Close()
+        principale.LBIgnoreCountry.PerformClick()
+        Assert.Empty(My.Settings.FilterCountry)
+    End Sub
+
     ''' <summary>The LOTW report of the tests confirms Japan on 20M CW.</summary>
     <Fact>
     Public Sub Filters_IgnoreConfirmed_HidesSpotConfirmedInBandAndMode()
