@@ -6,23 +6,7 @@
 Public Class ReteTests
 
     <Fact>
-    Public Sub ShDx_FillsQueryList()
-        Dim principale = ProgramHost.Principale()
-        Using cluster As New ClusterDiProva
-            cluster.Connetti(principale)
-            principale.ButtonINVIA.PerformClick()
-            principale.ButtonDX.PerformClick()
-            Assert.True(cluster.Ricevuta("sh/dx"))
-            cluster.Invia("  14025.0  JA1ABC        15-Dec-2026 1952Z up 2                          <IK0ABC>")
-            Assert.True(ProgramHost.Attendi(Function() principale.ListViewQUERY.Items.Cast(Of ListViewItem).Any(Function(voce) voce.Text.Contains("JA1ABC") And voce.Text.Contains("DXCC: 339"))))
-            ' A call of no entity is Gray, as in the spot lists.
-            cluster.Invia("  14025.0  Q0ZZZ         15-Dec-2026 1953Z cq                           <IK0ABC>")
-            Assert.True(ProgramHost.Attendi(Function() principale.ListViewQUERY.Items.Cast(Of ListViewItem).Any(Function(voce) voce.Text.Contains("Q0ZZZ") And voce.ForeColor = Drawing.Color.Gray)))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub QueryLine_MatchesTheSpotListsInColourLabelsAndConfirmations()
+    Public Sub ShDx_FillsQueryListAsTheSpotListsInColourLabelsAndConfirmations()
         InInglese(Sub()
                       Dim principale = ProgramHost.Principale()
                       ' Entity 5 confirmed on 20 m CW, entity 150 (whose number holds a 5) on 40 m phone.
@@ -39,6 +23,10 @@ Public Class ReteTests
                               Assert.True(cluster.Ricevuta("sh/dx"))
                               cluster.Invia("  14025.0  OH0CCC        15-Dec-2026 1952Z cq                           <IK0ABC>")
                               Assert.True(ProgramHost.Attendi(Function() Voce(principale.ListViewQUERY, "OH0CCC") IsNot Nothing))
+                              ' A call of no entity is Gray, as in the spot lists.
+                              cluster.Invia("  14025.0  Q0ZZZ         15-Dec-2026 1953Z cq                           <IK0ABC>")
+                              Assert.True(ProgramHost.Attendi(Function() Voce(principale.ListViewQUERY, "Q0ZZZ") IsNot Nothing))
+                              Assert.Equal(Drawing.Color.Gray, Voce(principale.ListViewQUERY, "Q0ZZZ").ForeColor)
                           End Using
                           Dim elenco = Voce(principale.myListViewAllDX, "OH0CCC"), query = Voce(principale.ListViewQUERY, "OH0CCC")
                           Assert.Equal(Drawing.Color.White, elenco.ForeColor)
