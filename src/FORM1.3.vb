@@ -186,49 +186,49 @@ Partial Public Class Form1
         ' Redraw is suspended during the bulk removal. Every False call must be followed by True,
         ' or the lists stay frozen.
         TogliMettiLV(False)
-        For Each lvi As ListViewItem In MyListViewCustom.Items
+        For Each lvi As ListViewItem In New ArrayList(MyListViewCustom.Items)
             If lvi.ForeColor = Color.White Then
                 MyListViewCustom.Items.Remove(lvi)
             End If
         Next
 
-        For Each lvi As ListViewItem In MyListViewCustomCW.Items
+        For Each lvi As ListViewItem In New ArrayList(MyListViewCustomCW.Items)
             If lvi.ForeColor = Color.White Then
                 MyListViewCustomCW.Items.Remove(lvi)
             End If
         Next
 
-        For Each lvi As ListViewItem In MyListViewCustomRY.Items
+        For Each lvi As ListViewItem In New ArrayList(MyListViewCustomRY.Items)
             If lvi.ForeColor = Color.White Then
                 MyListViewCustomRY.Items.Remove(lvi)
             End If
         Next
 
-        For Each lvi As ListViewItem In MyListViewCustomPH.Items
+        For Each lvi As ListViewItem In New ArrayList(MyListViewCustomPH.Items)
             If lvi.ForeColor = Color.White Then
                 MyListViewCustomPH.Items.Remove(lvi)
             End If
         Next
 
-        For Each lvi As ListViewItem In myListViewAllDX.Items
+        For Each lvi As ListViewItem In New ArrayList(myListViewAllDX.Items)
             If lvi.ForeColor = Color.White Then
                 myListViewAllDX.Items.Remove(lvi)
             End If
         Next
 
-        For Each lvi As ListViewItem In MyListViewCW.Items
+        For Each lvi As ListViewItem In New ArrayList(MyListViewCW.Items)
             If lvi.ForeColor = Color.White Then
                 MyListViewCW.Items.Remove(lvi)
             End If
         Next
 
-        For Each lvi As ListViewItem In MyListViewRY.Items
+        For Each lvi As ListViewItem In New ArrayList(MyListViewRY.Items)
             If lvi.ForeColor = Color.White Then
                 MyListViewRY.Items.Remove(lvi)
             End If
         Next
 
-        For Each lvi As ListViewItem In MyListViewPH.Items
+        For Each lvi As ListViewItem In New ArrayList(MyListViewPH.Items)
             If lvi.ForeColor = Color.White Then
                 MyListViewPH.Items.Remove(lvi)
             End If
@@ -246,49 +246,49 @@ Partial Public Class Form1
 
         TogliMettiLV(False)
 
-        For Each lvi As ListViewItem In MyListViewCustom.Items
+        For Each lvi As ListViewItem In New ArrayList(MyListViewCustom.Items)
             If (lvi.Text.Contains(" < LOTW < ") = False) Then
                 MyListViewCustom.Items.Remove(lvi)
             End If
         Next
 
-        For Each lvi As ListViewItem In MyListViewCustomCW.Items
+        For Each lvi As ListViewItem In New ArrayList(MyListViewCustomCW.Items)
             If (lvi.Text.Contains(" < LOTW < ") = False) Then
                 MyListViewCustomCW.Items.Remove(lvi)
             End If
         Next
 
-        For Each lvi As ListViewItem In MyListViewCustomRY.Items
+        For Each lvi As ListViewItem In New ArrayList(MyListViewCustomRY.Items)
             If (lvi.Text.Contains(" < LOTW < ") = False) Then
                 MyListViewCustomRY.Items.Remove(lvi)
             End If
         Next
 
-        For Each lvi As ListViewItem In MyListViewCustomPH.Items
+        For Each lvi As ListViewItem In New ArrayList(MyListViewCustomPH.Items)
             If (lvi.Text.Contains(" < LOTW < ") = False) Then
                 MyListViewCustomPH.Items.Remove(lvi)
             End If
         Next
 
-        For Each lvi As ListViewItem In myListViewAllDX.Items
+        For Each lvi As ListViewItem In New ArrayList(myListViewAllDX.Items)
             If (lvi.Text.Contains(" < LOTW < ") = False) Then
                 myListViewAllDX.Items.Remove(lvi)
             End If
         Next
 
-        For Each lvi As ListViewItem In MyListViewCW.Items
+        For Each lvi As ListViewItem In New ArrayList(MyListViewCW.Items)
             If (lvi.Text.Contains(" < LOTW < ") = False) Then
                 MyListViewCW.Items.Remove(lvi)
             End If
         Next
 
-        For Each lvi As ListViewItem In MyListViewRY.Items
+        For Each lvi As ListViewItem In New ArrayList(MyListViewRY.Items)
             If (lvi.Text.Contains(" < LOTW < ") = False) Then
                 MyListViewRY.Items.Remove(lvi)
             End If
         Next
 
-        For Each lvi As ListViewItem In MyListViewPH.Items
+        For Each lvi As ListViewItem In New ArrayList(MyListViewPH.Items)
             If (lvi.Text.Contains(" < LOTW < ") = False) Then
                 MyListViewPH.Items.Remove(lvi)
             End If

@@ -317,7 +317,7 @@ Partial Public Class Form1
 
         End If
 
-        For Each item As ListViewItem In MyListViewCustom.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustom.Items)
 
             Dim filtro_stringa = item.Text
             ' Takes the characters from position 7 up to, but not including, the first colon. With
@@ -351,7 +351,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewCustomCW.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustomCW.Items)
 
             Dim filtro_stringa = item.Text
             Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
@@ -372,7 +372,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewCustomRY.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustomRY.Items)
 
             Dim filtro_stringa = item.Text
             Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
@@ -393,7 +393,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewCustomPH.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustomPH.Items)
 
             Dim filtro_stringa = item.Text
             Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
@@ -414,7 +414,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In myListViewAllDX.Items
+        For Each item As ListViewItem In New ArrayList(myListViewAllDX.Items)
 
             Dim filtro_stringa = item.Text
             Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
@@ -436,7 +436,7 @@ Partial Public Class Form1
         Next
 
 
-        For Each item As ListViewItem In MyListViewCW.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCW.Items)
 
             Dim filtro_stringa = item.Text
             Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
@@ -457,7 +457,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewRY.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewRY.Items)
 
             Dim filtro_stringa = item.Text
             Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
@@ -478,7 +478,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewPH.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewPH.Items)
 
             Dim filtro_stringa = item.Text
             Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
@@ -542,7 +542,7 @@ Partial Public Class Form1
         End If
 
 
-        For Each item As ListViewItem In MyListViewCustom.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustom.Items)
 
             ' Contains is ordinal and case-sensitive, so the leading space and "Continent: " must
             ' match the item text exactly. Every handled sender sets cancella; if it were still
@@ -555,7 +555,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewCustomCW.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustomCW.Items)
 
             If item.Text.Contains(cancella) Then
 
@@ -565,7 +565,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewCustomRY.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustomRY.Items)
 
             If item.Text.Contains(cancella) Then
 
@@ -575,7 +575,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewCustomPH.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustomPH.Items)
 
             If item.Text.Contains(cancella) Then
 
@@ -585,7 +585,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In myListViewAllDX.Items
+        For Each item As ListViewItem In New ArrayList(myListViewAllDX.Items)
 
             If item.Text.Contains(cancella) Then
 
@@ -595,7 +595,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewCW.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCW.Items)
 
             If item.Text.Contains(cancella) Then
 
@@ -605,7 +605,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewRY.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewRY.Items)
 
             If item.Text.Contains(cancella) Then
 
@@ -615,7 +615,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewPH.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewPH.Items)
 
             If item.Text.Contains(cancella) Then
 

@@ -47,14 +47,14 @@ Public Class MainWindowTests
         Assert.Equal({0, 0}, {principale.myListViewAllDX.Items.Count, principale.ListaSPOT.Count})
         Using cluster As New ClusterDiProva()
             cluster.Connetti(principale)
-            ' Japan 20 m CW is confirmed in the test report; W1ABC uses LOTW, OH9CLN does not. One write,
-            ' so that the three lines come in one read.
-            cluster.Invia(String.Join(vbCrLf, {"JA9CLN", "W1ABC", "OH9CLN"}.Select(Function(nominativo) RigaSpot("14025.0", nominativo, "CW"))))
-            Assert.True(ProgramHost.Attendi(Function() elenco("OH9CLN")))
+            ' Japan 20 m CW is confirmed in the test report; W1ABC uses LOTW, OH9CLN and OH8CLN (adjacent)
+            ' do not. One write, so that the four lines come in one read.
+            cluster.Invia(String.Join(vbCrLf, {"JA9CLN", "W1ABC", "OH9CLN", "OH8CLN"}.Select(Function(nominativo) RigaSpot("14025.0", nominativo, "CW"))))
+            Assert.True(ProgramHost.Attendi(Function() elenco("OH8CLN")))
             principale.SPOTConfirmedInBandAndModeToolStripMenuItem.PerformClick()
             Assert.Equal({False, True, True}, {elenco("JA9CLN"), elenco("W1ABC"), elenco("OH9CLN")})
             principale.SPOTNotLOTWUserToolStripMenuItem.PerformClick()
-            Assert.Equal({True, False}, {elenco("W1ABC"), elenco("OH9CLN")})
+            Assert.Equal({True, False, False}, {elenco("W1ABC"), elenco("OH9CLN"), elenco("OH8CLN")})
             principale.NorthAmericaToolStripMenuItem.PerformClick()
             Assert.False(elenco("W1ABC"))
         End Using
