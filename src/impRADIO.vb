@@ -51,6 +51,8 @@ Public Class impRADIO
         ' Clearing the source first forces the grid to rebind. Assigning the same list object
         ' again would not show rows added or removed since the last bind.
         DataGridView1.DataSource = Nothing
+        ' A new binding context, as the old one's position may lie past the end after a removal.
+        DataGridView1.BindingContext = New BindingContext()
         DataGridView1.AllowUserToAddRows = True
         DataGridView1.DataSource = Form1.ListaRadioUtente
         DataGridView1.Refresh()

@@ -37,6 +37,12 @@ Public Class CatTests
             radio.ComboBoxPortaSeriale.SelectedItem = "/dev/ttyS0"
             radio.ComboBoxVelocitàHL.SelectedIndex = 1
             radio.ButtonHL.PerformClick()
+            ' A second radio, selected in its row and removed: the toolbar keeps the first.
+            radio.ButtonHL.PerformClick()
+            radio.DataGridView1.CurrentCell = radio.DataGridView1.Rows(1).Cells(0)
+            GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(radio.DataGridView1, {New DataGridViewCellEventArgs(0, 1)})
+            radio.RemoveToolStripMenuItem.PerformClick()
+            Assert.Equal(3, principale.ComboBoxRadio.Items.Count)
             radio.Close()
             Connetti(principale, 2)
 
