@@ -25,8 +25,18 @@ Public Class impGENERALI
     ''' </summary>
     Public Sub CambioDimensioniTesto()
         Dim carattere As New Font(Form1.RichTextBoxTerminale.Font.FontFamily, My.Settings.FontSize)
-        Form1.RichTextBoxTerminale.Font = carattere
-        MiniScreen.RichTextBox1.Font = carattere
+        ' Under Mono, setting Font gives every line the box's own colour (and, with text selected,
+        ' breaks SelectionColor): the text takes the font by selection and is kept as RTF across it,
+        ' with the caret at the end (an empty box has nothing to keep).
+        For Each riquadro As RichTextBox In {Form1.RichTextBoxTerminale, MiniScreen.RichTextBox1}
+            riquadro.Select(0, riquadro.TextLength)
+            riquadro.SelectionFont = carattere
+            Dim testo As String = riquadro.Rtf
+            riquadro.Select(riquadro.TextLength, 0)
+            riquadro.Font = carattere
+            If riquadro.TextLength > 0 Then riquadro.Rtf = testo
+            riquadro.ScrollToCaret()
+        Next
         For Each lista As ListView In {Form1.myListViewAllDX, Form1.MyListViewCW, Form1.MyListViewPH, Form1.MyListViewRY,
                                        Form1.MyListViewCustom, Form1.MyListViewCustomCW, Form1.MyListViewCustomPH, Form1.MyListViewCustomRY,
                                        Form1.ListViewNewOne, Form1.ListViewNewOneBand, Form1.ListViewNewOneMode,

@@ -44,8 +44,21 @@ Public Class WindowsGeneralTests
         Dim principale = ProgramHost.Principale()
         Dim prima = (My.Settings.UTC, My.Settings.FontSize, My.Settings.RTTYtune)
         Try
+            Using cluster As New ClusterDiProva
+                cluster.Connetti(principale)
+                cluster.Invia("WWV de W1AW <18>:   SFI=150, A=5, K=1")
+                Assert.True(ProgramHost.Attendi(Function() principale.RichTextBoxTerminale.Text.Contains("SFI=150")))
+            End Using
             SalvaGenerali(principale, True, 15, -500)
             Assert.Equal({15.0F, 15.0F, 15.0F}, {principale.RichTextBoxTerminale.Font.Size, My.Forms.MiniScreen.RichTextBox1.Font.Size, principale.MyListViewCW.Font.Size})
+            ' The WWV line keeps its colour in the terminal and the MiniScreen (read by selecting it).
+            Dim colore = Function(riquadro As RichTextBox)
+                             riquadro.Select(riquadro.Text.LastIndexOf("SFI=150"), 7)
+                             Dim argb = riquadro.SelectionColor.ToArgb()
+                             riquadro.Select(riquadro.TextLength, 0)
+                             Return argb
+                         End Function
+            Assert.Equal({Drawing.Color.HotPink.ToArgb(), Drawing.Color.HotPink.ToArgb()}, {colore(principale.RichTextBoxTerminale), colore(My.Forms.MiniScreen.RichTextBox1)})
             Assert.True(ProgramHost.Attendi(Function() principale.Text.Contains(" UTC : ") And My.Forms.MiniScreen.Text.EndsWith(" UTC")))
             ' What was saved is what the next start reads.
             My.Settings.Reload()
