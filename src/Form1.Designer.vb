@@ -908,6 +908,7 @@ Partial Class Form1
         Me.ToolStripTextBox1.Name = "ToolStripTextBox1"
         Me.ToolStripTextBox1.ReadOnly = True
         Me.ToolStripTextBox1.Text = "Send TALK"
+        AddHandler Me.ToolStripTextBox1.TextBox.Click, AddressOf ButtonTALK_Click
         '
         'ToolStripSeparator17
         '
