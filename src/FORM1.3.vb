@@ -105,6 +105,8 @@ Partial Public Class Form1
         End If
 
         ' Resize errors are swallowed so they cannot interrupt the caller.
+        ' The lists show their header (Nonclickable): without one, Mono's ListView scrolls no wider
+        ' than the list itself.
         Try
             myListViewAllDX.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
 
@@ -451,6 +453,7 @@ Partial Public Class Form1
                 End If
 
                 ListViewQUERY.Items.Add(DxElaborato).ForeColor = ColoreDX
+                ListViewQUERY.AutoResizeColumns(ColumnHeaderAutoResizeStyle.ColumnContent)
                 TabPageQUERY.Text = "QUERY(" + ListViewQUERY.Items.Count.ToString + ")"
 
             End If

@@ -1188,7 +1188,7 @@ Partial Class Form1
         Me.myListViewAllDX.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.myListViewAllDX.ForeColor = System.Drawing.Color.White
         Me.myListViewAllDX.FullRowSelect = True
-        Me.myListViewAllDX.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.myListViewAllDX.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.myListViewAllDX.MultiSelect = False
         Me.myListViewAllDX.Name = "myListViewAllDX"
         Me.myListViewAllDX.UseCompatibleStateImageBehavior = False
@@ -1214,7 +1214,7 @@ Partial Class Form1
         Me.MyListViewCW.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MyListViewCW.ForeColor = System.Drawing.Color.White
         Me.MyListViewCW.FullRowSelect = True
-        Me.MyListViewCW.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.MyListViewCW.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.MyListViewCW.MultiSelect = False
         Me.MyListViewCW.Name = "MyListViewCW"
         Me.MyListViewCW.UseCompatibleStateImageBehavior = False
@@ -1240,7 +1240,7 @@ Partial Class Form1
         Me.MyListViewPH.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MyListViewPH.ForeColor = System.Drawing.Color.White
         Me.MyListViewPH.FullRowSelect = True
-        Me.MyListViewPH.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.MyListViewPH.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.MyListViewPH.MultiSelect = False
         Me.MyListViewPH.Name = "MyListViewPH"
         Me.MyListViewPH.UseCompatibleStateImageBehavior = False
@@ -1266,7 +1266,7 @@ Partial Class Form1
         Me.MyListViewRY.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MyListViewRY.ForeColor = System.Drawing.Color.White
         Me.MyListViewRY.FullRowSelect = True
-        Me.MyListViewRY.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.MyListViewRY.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.MyListViewRY.MultiSelect = False
         Me.MyListViewRY.Name = "MyListViewRY"
         Me.MyListViewRY.UseCompatibleStateImageBehavior = False
@@ -1304,7 +1304,7 @@ Partial Class Form1
         Me.MyListViewCustom.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MyListViewCustom.ForeColor = System.Drawing.Color.White
         Me.MyListViewCustom.FullRowSelect = True
-        Me.MyListViewCustom.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.MyListViewCustom.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.MyListViewCustom.MultiSelect = False
         Me.MyListViewCustom.Name = "MyListViewCustom"
         Me.MyListViewCustom.UseCompatibleStateImageBehavior = False
@@ -1330,7 +1330,7 @@ Partial Class Form1
         Me.MyListViewCustomCW.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MyListViewCustomCW.ForeColor = System.Drawing.Color.White
         Me.MyListViewCustomCW.FullRowSelect = True
-        Me.MyListViewCustomCW.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.MyListViewCustomCW.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.MyListViewCustomCW.MultiSelect = False
         Me.MyListViewCustomCW.Name = "MyListViewCustomCW"
         Me.MyListViewCustomCW.UseCompatibleStateImageBehavior = False
@@ -1356,7 +1356,7 @@ Partial Class Form1
         Me.MyListViewCustomPH.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MyListViewCustomPH.ForeColor = System.Drawing.Color.White
         Me.MyListViewCustomPH.FullRowSelect = True
-        Me.MyListViewCustomPH.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.MyListViewCustomPH.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.MyListViewCustomPH.MultiSelect = False
         Me.MyListViewCustomPH.Name = "MyListViewCustomPH"
         Me.MyListViewCustomPH.UseCompatibleStateImageBehavior = False
@@ -1382,7 +1382,7 @@ Partial Class Form1
         Me.MyListViewCustomRY.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MyListViewCustomRY.ForeColor = System.Drawing.Color.White
         Me.MyListViewCustomRY.FullRowSelect = True
-        Me.MyListViewCustomRY.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.MyListViewCustomRY.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.MyListViewCustomRY.MultiSelect = False
         Me.MyListViewCustomRY.Name = "MyListViewCustomRY"
         Me.MyListViewCustomRY.UseCompatibleStateImageBehavior = False
@@ -1416,7 +1416,7 @@ Partial Class Form1
         Me.ListViewNewOne.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ListViewNewOne.ForeColor = System.Drawing.Color.White
         Me.ListViewNewOne.FullRowSelect = True
-        Me.ListViewNewOne.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.ListViewNewOne.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.ListViewNewOne.MultiSelect = False
         Me.ListViewNewOne.Name = "ListViewNewOne"
         Me.ListViewNewOne.UseCompatibleStateImageBehavior = False
@@ -1442,7 +1442,7 @@ Partial Class Form1
         Me.ListViewNewOneBand.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ListViewNewOneBand.ForeColor = System.Drawing.Color.White
         Me.ListViewNewOneBand.FullRowSelect = True
-        Me.ListViewNewOneBand.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.ListViewNewOneBand.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.ListViewNewOneBand.MultiSelect = False
         Me.ListViewNewOneBand.Name = "ListViewNewOneBand"
         Me.ListViewNewOneBand.UseCompatibleStateImageBehavior = False
@@ -1468,7 +1468,7 @@ Partial Class Form1
         Me.ListViewNewOneMode.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ListViewNewOneMode.ForeColor = System.Drawing.Color.White
         Me.ListViewNewOneMode.FullRowSelect = True
-        Me.ListViewNewOneMode.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.ListViewNewOneMode.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.ListViewNewOneMode.MultiSelect = False
         Me.ListViewNewOneMode.Name = "ListViewNewOneMode"
         Me.ListViewNewOneMode.UseCompatibleStateImageBehavior = False
@@ -1488,7 +1488,7 @@ Partial Class Form1
         Me.ListViewAllert.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ListViewAllert.ForeColor = System.Drawing.Color.White
         Me.ListViewAllert.FullRowSelect = True
-        Me.ListViewAllert.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.ListViewAllert.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.ListViewAllert.MultiSelect = False
         Me.ListViewAllert.Name = "ListViewAllert"
         Me.ListViewAllert.UseCompatibleStateImageBehavior = False
@@ -1508,7 +1508,7 @@ Partial Class Form1
         Me.ListViewIgnored.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ListViewIgnored.ForeColor = System.Drawing.Color.White
         Me.ListViewIgnored.FullRowSelect = True
-        Me.ListViewIgnored.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.ListViewIgnored.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.ListViewIgnored.MultiSelect = False
         Me.ListViewIgnored.Name = "ListViewIgnored"
         Me.ListViewIgnored.UseCompatibleStateImageBehavior = False
@@ -1539,7 +1539,7 @@ Partial Class Form1
         Me.ListViewQUERY.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ListViewQUERY.ForeColor = System.Drawing.Color.White
         Me.ListViewQUERY.FullRowSelect = True
-        Me.ListViewQUERY.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.None
+        Me.ListViewQUERY.HeaderStyle = System.Windows.Forms.ColumnHeaderStyle.Nonclickable
         Me.ListViewQUERY.MultiSelect = False
         Me.ListViewQUERY.Name = "ListViewQUERY"
         Me.ListViewQUERY.UseCompatibleStateImageBehavior = False
