@@ -318,7 +318,7 @@ Partial Public Class Form1
 
         End If
 
-        For Each item As ListViewItem In MyListViewCustom.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustom.Items)
 
             Dim filtro_stringa = item.Text
             ' Takes the characters from position 7 up to, but not including, the first colon. With
@@ -352,7 +352,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewCustomCW.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustomCW.Items)
 
             Dim filtro_stringa = item.Text
             Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
@@ -373,7 +373,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewCustomRY.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustomRY.Items)
 
             Dim filtro_stringa = item.Text
             Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
@@ -394,7 +394,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewCustomPH.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustomPH.Items)
 
             Dim filtro_stringa = item.Text
             Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
@@ -415,7 +415,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In myListViewAllDX.Items
+        For Each item As ListViewItem In New ArrayList(myListViewAllDX.Items)
 
             Dim filtro_stringa = item.Text
             Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
@@ -437,7 +437,7 @@ Partial Public Class Form1
         Next
 
 
-        For Each item As ListViewItem In MyListViewCW.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCW.Items)
 
             Dim filtro_stringa = item.Text
             Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
@@ -458,7 +458,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewRY.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewRY.Items)
 
             Dim filtro_stringa = item.Text
             Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
@@ -479,7 +479,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewPH.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewPH.Items)
 
             Dim filtro_stringa = item.Text
             Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
@@ -543,7 +543,7 @@ Partial Public Class Form1
         End If
 
 
-        For Each item As ListViewItem In MyListViewCustom.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustom.Items)
 
             ' Contains is ordinal and case-sensitive, so the leading space and "Continent: " must
             ' match the item text exactly. Every handled sender sets cancella; if it were still
@@ -556,7 +556,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewCustomCW.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustomCW.Items)
 
             If item.Text.Contains(cancella) Then
 
@@ -566,7 +566,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewCustomRY.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustomRY.Items)
 
             If item.Text.Contains(cancella) Then
 
@@ -576,7 +576,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewCustomPH.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCustomPH.Items)
 
             If item.Text.Contains(cancella) Then
 
@@ -586,7 +586,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In myListViewAllDX.Items
+        For Each item As ListViewItem In New ArrayList(myListViewAllDX.Items)
 
             If item.Text.Contains(cancella) Then
 
@@ -596,7 +596,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewCW.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewCW.Items)
 
             If item.Text.Contains(cancella) Then
 
@@ -606,7 +606,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewRY.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewRY.Items)
 
             If item.Text.Contains(cancella) Then
 
@@ -616,7 +616,7 @@ Partial Public Class Form1
 
         Next
 
-        For Each item As ListViewItem In MyListViewPH.Items
+        For Each item As ListViewItem In New ArrayList(MyListViewPH.Items)
 
             If item.Text.Contains(cancella) Then
 
