@@ -71,20 +71,14 @@ Public Class CatTests
                 cluster.Connetti(principale)
                 cluster.Invia("DX de IK2ABC:    14025.0  JA1CAT       CW 599                         1234Z")
                 cluster.Invia(RigaSpot("14074.0", "JA1FT8", "FT8"))
-                Assert.True(ProgramHost.Attendi(Function() principale.myListViewAllDX.Items.Cast(Of ListViewItem).Any(Function(v) v.Text.Contains("JA1FT8"))))
+                Assert.True(ProgramHost.Attendi(Function() Voce(principale.myListViewAllDX, "JA1FT8") IsNot Nothing))
             End Using
-            Dim sintonizza = Sub(nominativo As String)
-                                 Dim spot = principale.myListViewAllDX.Items.Cast(Of ListViewItem).Last(Function(v) v.Text.Contains(nominativo))
-                                 spot.Focused = True
-                                 spot.Selected = True
-                                 principale.ContextMenuStripListBox.Show(principale.myListViewAllDX, Drawing.Point.Empty)
-                                 principale.ContextMenuStripListBox.Close()
-                                 principale.TuneVFOAToolStrip.PerformClick()
-                             End Sub
-            sintonizza("JA1CAT")
+            MenuDelloSpot(principale, principale.myListViewAllDX, "JA1CAT")
+            principale.TuneVFOAToolStrip.PerformClick()
             Assert.True(ProgramHost.Attendi(Function() principale.LabelVFOA.Text = "14.025,000" And principale.LabelModeA.Text.StartsWith("CW"), 10000))
             ' A spot in a digital segment: USB, moved by the RTTY offset of the General window (-1000 Hz).
-            sintonizza("JA1FT8")
+            MenuDelloSpot(principale, principale.myListViewAllDX, "JA1FT8")
+            principale.TuneVFOAToolStrip.PerformClick()
             Assert.True(ProgramHost.Attendi(Function() principale.LabelVFOA.Text = "14.073,000" And principale.LabelModeA.Text.StartsWith("USB"), 10000))
 
             principale.ButtonCATdisconnect.PerformClick()

@@ -49,11 +49,7 @@ Public Class FiltersAlarmsTests
             cluster.Invia(RigaSpot("14025.0", "Q0IGN", "CQ"))
             Assert.True(ProgramHost.Attendi(Function() Contiene(principale.myListViewAllDX, "Q0IGN")))
         End Using
-        Dim spot = principale.myListViewAllDX.Items.Cast(Of ListViewItem).Last(Function(voce) voce.Text.Contains("Q0IGN"))
-        spot.Focused = True
-        spot.Selected = True
-        principale.ContextMenuStripListBox.Show(principale.myListViewAllDX, Drawing.Point.Empty)
-        principale.ContextMenuStripListBox.Close()
+        MenuDelloSpot(principale, principale.myListViewAllDX, "Q0IGN")
         principale.LBIgnoreCountry.PerformClick()
         Assert.Empty(My.Settings.FilterCountry)
     End Sub
@@ -141,10 +137,7 @@ Public Class FiltersAlarmsTests
                               cluster.Connetti(principale)
                               cluster.Invia(RigaSpot("14025.0", "OH0AAA", "CW"))
                               Assert.True(ProgramHost.Attendi(Function() Voce(principale.myListViewAllDX, "OH0AAA") IsNot Nothing))
-                              Voce(principale.myListViewAllDX, "OH0AAA").Focused = True
-                              Voce(principale.myListViewAllDX, "OH0AAA").Selected = True
-                              principale.ContextMenuStripListBox.Show(principale.myListViewAllDX, Drawing.Point.Empty)
-                              principale.ContextMenuStripListBox.Close()
+                              MenuDelloSpot(principale, principale.myListViewAllDX, "OH0AAA")
                               Assert.Equal("Tune VFO-A: 14025.0 kHz CW", principale.TuneVFOAToolStrip.Text)
                               principale.LBaddCountryAlarms.PerformClick()
                               Dim allarme = principale.ListaAllarmiEntità.Last

@@ -1,39 +1,61 @@
 ''' <summary>
-''' The LOTW window's award lists from a downloaded report, and the LogBook window with the log of the data folder.
+''' The LOTW window with a report downloaded from a site on the loopback (SitoDiProva), and the LogBook window with
+''' the log of the data folder.
 ''' </summary>
 Public Class LotwLogBookTests
+
+    ''' <summary>
+    ''' Downloads the LOTW report through the LOTW window, the site answering as given, and checks the
+    ''' outcome; returns the address asked. The report of the tests is put back afterwards.
+    ''' </summary>
+    Private Function ScaricaReport(risposta As String, verifica As Action) As String
+        Dim principale = ProgramHost.Principale()
+        Try
+            Using sito As New SitoDiProva(risposta), messaggi As New ChiudiMessaggi
+                My.Settings.URLreportLOTW = sito.Indirizzo & "lotwuser/lotwreport.adi?"
+                My.Forms.LOTW = Nothing
+                principale.LOTWToolStripMenuItem.PerformClick()
+                My.Forms.LOTW.TextBoxUser.Text = "IK0TST"
+                My.Forms.LOTW.MaskedTextBox1.Text = "pa&ss"
+                My.Forms.LOTW.ButtonDownloadReport.PerformClick()
+                Assert.True(ProgramHost.Attendi(Function() messaggi.Chiusi = 1))
+                verifica()
+                Return sito.Richieste(0)
+            End Using
+        Finally
+            My.Forms.LOTW.Close()
+            IO.File.Copy(IO.Path.Combine(ProgramHost.CartellaTest, "data", "lotwreport.adi"), IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi"), True)
+            ModuloDXCC.ElaboraDXCC()
+        End Try
+    End Function
 
     ''' <summary>
     ''' The report downloaded replaces the test report's Japan; its US and Alaska QSOs carry their
     ''' states, and Italy has a DATA QSO on 40 m and an IMAGE one on 20 m.
     ''' </summary>
     <Fact>
-    Public Sub Lotw_DownloadedReportFillsAwardsAndPairsEachStateWithItsMode()
-        Dim principale = ProgramHost.Principale()
+    Public Sub LotwReport_RightAccountReplacesReport_FillsAwardsAndPairsEachStateWithItsMode()
         Dim report = IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaTest, "data", "lotwwas.adi"))
-        Try
-            Using sito As New SitoDiProva(report), messaggi As New ChiudiMessaggi
-                My.Settings.URLreportLOTW = sito.Indirizzo & "lotwreport.adi?"
-                My.Forms.LOTW = Nothing
-                principale.LOTWToolStripMenuItem.PerformClick()
-                My.Forms.LOTW.TextBoxUser.Text = "IK0TST"
-                My.Forms.LOTW.MaskedTextBox1.Text = "secret"
-                My.Forms.LOTW.ButtonDownloadReport.PerformClick()
-                Assert.True(ProgramHost.Attendi(Function() messaggi.Chiusi = 1))
-            End Using
-            Dim finestra = My.Forms.LOTW
-            ' A redraw through a mode box.
-            finestra.CheckBoxCW.Checked = False
-            finestra.CheckBoxCW.Checked = True
-            Assert.Equal({"AK - PHONE", "CA - CW", "CT - DATA", "CT - PHONE"}, finestra.ListBox3play.Items.Cast(Of String))
-            Assert.Equal({"3", "3/50"}, {finestra.ListViewAwards.Items(0).SubItems(1).Text, finestra.ListViewAwards.Items(16).SubItems(1).Text})
-            finestra.ListBoxDIGI.SelectedItem = "ITALY"
-            Assert.Equal("Digital, confirmed in: 20M 40M", finestra.StatusLabelDXCC.Text)
-        Finally
-            My.Forms.LOTW.Close()
-            IO.File.Copy(IO.Path.Combine(ProgramHost.CartellaTest, "data", "lotwreport.adi"), IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi"), True)
-            ModuloDXCC.ElaboraDXCC()
-        End Try
+        Dim indirizzo = ScaricaReport(report, Sub()
+                                                  Dim finestra = My.Forms.LOTW
+                                                  Assert.Equal(report, IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi")))
+                                                  Assert.Equal("6", finestra.ListView2.Items(5).SubItems(1).Text)
+                                                  ' A redraw through a mode box.
+                                                  finestra.CheckBoxCW.Checked = False
+                                                  finestra.CheckBoxCW.Checked = True
+                                                  Assert.Equal({"AK - PHONE", "CA - CW", "CT - DATA", "CT - PHONE"}, finestra.ListBox3play.Items.Cast(Of String))
+                                                  Assert.Equal({"3", "3/50"}, {finestra.ListViewAwards.Items(0).SubItems(1).Text, finestra.ListViewAwards.Items(16).SubItems(1).Text})
+                                                  finestra.ListBoxDIGI.SelectedItem = "ITALY"
+                                                  Assert.Equal("Digital, confirmed in: 20M 40M", finestra.StatusLabelDXCC.Text)
+                                              End Sub)
+        Assert.Equal("/lotwuser/lotwreport.adi?login=IK0TST&password=pa%26ss&qso_query=1&qso_qslsince=1900-01-01&qso_qsldetail=yes", indirizzo)
+    End Sub
+
+    <Fact>
+    Public Sub LotwReport_WrongAccountKeepsReport()
+        Dim prima = IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaTest, "data", "lotwreport.adi"))
+        ScaricaReport("<html><body><p>Username/password incorrect</p></body></html>",
+                      Sub() Assert.Equal(prima, IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi"))))
     End Sub
 
     <Fact>

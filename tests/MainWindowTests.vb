@@ -150,12 +150,8 @@ Public Class MainWindowTests
         Using cluster As New ClusterDiProva()
             cluster.Connetti(principale)
             cluster.Invia(RigaSpot("14025.0", "K1ABC", "CW"))
-            Assert.True(ProgramHost.Attendi(Function() principale.myListViewAllDX.Items.Cast(Of ListViewItem).Any(Function(v) v.Text.Contains("K1ABC"))))
-            Dim voce = principale.myListViewAllDX.Items.Cast(Of ListViewItem).Last(Function(v) v.Text.Contains("K1ABC"))
-            voce.Focused = True
-            voce.Selected = True
-            principale.ContextMenuStripListBox.Show(principale.myListViewAllDX, Drawing.Point.Empty)
-            principale.ContextMenuStripListBox.Close()
+            Assert.True(ProgramHost.Attendi(Function() Voce(principale.myListViewAllDX, "K1ABC") IsNot Nothing))
+            MenuDelloSpot(principale, principale.myListViewAllDX, "K1ABC")
             principale.LBCopy.PerformClick()
             principale.TabControlMAIN.SelectedTab = principale.TabPageHELPER
             principale.ButtonLOTWpaste.PerformClick()

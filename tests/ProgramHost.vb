@@ -38,6 +38,15 @@ Public Module ProgramHost
         Return lista.Items.Cast(Of ListViewItem).LastOrDefault(Function(v) v.Text.Contains(nominativo))
     End Function
 
+    ''' <summary>Selects the last row of the list that holds the call and opens the list menu on it, as a right-click does.</summary>
+    Public Sub MenuDelloSpot(principale As Form1, lista As ListView, nominativo As String)
+        Dim spot = Voce(lista, nominativo)
+        spot.Focused = True
+        spot.Selected = True
+        principale.ContextMenuStripListBox.Show(lista, Drawing.Point.Empty)
+        principale.ContextMenuStripListBox.Close()
+    End Sub
+
     ''' <summary>Runs the test body under the English culture (a "." decimal separator), as a user with English settings runs the program.</summary>
     Public Sub InInglese(corpo As Action)
         Dim cultura = Threading.Thread.CurrentThread.CurrentCulture

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The jobs that reach a DX cluster or a web site, through the main window, the LOTW window and the
+''' The jobs that reach a DX cluster or a web site, through the main window and the
 ''' server list: a cluster (ClusterDiProva) and a web site (SitoDiProva) on the loopback stand for them,
 ''' and the download addresses are pointed at the site through their settings.
 ''' </summary>
@@ -125,53 +125,6 @@ Public Class ReteTests
         Dim elenco = My.Forms.ServerList.ListView1.Items
         My.Forms.ServerList.Close()
         Assert.Equal({"127.0.0.1", "localhost"}, {elenco(0).SubItems(1).Text, elenco(1).SubItems(1).Text})
-    End Sub
-
-    Private Const ReportScaricato As String = "ARRL Logbook of the World Status Report" & vbCrLf & "Generated at 2026-12-06 08:00:00" & vbCrLf &
-        "<APP_LoTW_LASTQSL:19>2026-12-05 09:30:00" & vbCrLf & "<APP_LoTW_NUMREC:1>2" & vbCrLf & "<eoh>" & vbCrLf &
-        "<CALL:6>JA1XYZ" & vbCrLf & "<BAND:3>20M" & vbCrLf & "<APP_LoTW_MODEGROUP:2>CW" & vbCrLf & "<DXCC:3>339" & vbCrLf & "<COUNTRY:5>JAPAN" & vbCrLf & "<eor>" & vbCrLf &
-        "<CALL:5>K1ABC" & vbCrLf & "<BAND:3>40M" & vbCrLf & "<APP_LoTW_MODEGROUP:5>PHONE" & vbCrLf & "<DXCC:3>291" & vbCrLf & "<COUNTRY:24>UNITED STATES OF AMERICA" & vbCrLf & "<eor>" & vbCrLf &
-        "<APP_LoTW_EOF>" & vbCrLf
-
-    ''' <summary>
-    ''' Downloads the LOTW report through the LOTW window, the site answering as given, and checks the
-    ''' outcome; returns the address asked. The report of the tests is put back afterwards.
-    ''' </summary>
-    Private Function ScaricaReport(risposta As String, verifica As Action) As String
-        Dim principale = ProgramHost.Principale()
-        Try
-            Using sito As New SitoDiProva(risposta), messaggi As New ChiudiMessaggi
-                My.Settings.URLreportLOTW = sito.Indirizzo & "lotwuser/lotwreport.adi?"
-                My.Forms.LOTW = Nothing
-                principale.LOTWToolStripMenuItem.PerformClick()
-                My.Forms.LOTW.TextBoxUser.Text = "IK0TST"
-                My.Forms.LOTW.MaskedTextBox1.Text = "pa&ss"
-                My.Forms.LOTW.ButtonDownloadReport.PerformClick()
-                Assert.True(ProgramHost.Attendi(Function() messaggi.Chiusi = 1))
-                verifica()
-                Return sito.Richieste(0)
-            End Using
-        Finally
-            My.Forms.LOTW.Close()
-            IO.File.Copy(IO.Path.Combine(ProgramHost.CartellaTest, "data", "lotwreport.adi"), IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi"), True)
-            ModuloDXCC.ElaboraDXCC()
-        End Try
-    End Function
-
-    <Fact>
-    Public Sub LotwReport_RightAccountReplacesReport()
-        Dim indirizzo = ScaricaReport(ReportScaricato, Sub()
-                                                           Assert.Equal(ReportScaricato, IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi")))
-                                                           Assert.Equal("2", My.Forms.LOTW.ListView2.Items(5).SubItems(1).Text)
-                                                       End Sub)
-        Assert.Equal("/lotwuser/lotwreport.adi?login=IK0TST&password=pa%26ss&qso_query=1&qso_qslsince=1900-01-01&qso_qsldetail=yes", indirizzo)
-    End Sub
-
-    <Fact>
-    Public Sub LotwReport_WrongAccountKeepsReport()
-        Dim prima = IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaTest, "data", "lotwreport.adi"))
-        ScaricaReport("<html><body><p>Username/password incorrect</p></body></html>",
-                      Sub() Assert.Equal(prima, IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi"))))
     End Sub
 
 End Class
