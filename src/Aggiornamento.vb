@@ -21,7 +21,7 @@ Public Class Aggiornamento
     End Sub
 
     Private Sub LinkLabelPagina_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabelPagina.LinkClicked
-        Process.Start(LinkLabelPagina.Text)
+        ApriIndirizzo(LinkLabelPagina.Text)
     End Sub
 
 End Class

@@ -17,9 +17,8 @@ Partial Public Class Form1
         ' ends here rather than re-arming, at once and forever, on whichever client is current.
         If received = 0 Then Exit Sub
         If received > 0 Then
-            ' The whole buffer is decoded, not just the received byte count, so whatever sits past
-            ' the new data ends up in the message too.
-            Dim receivedMessage As String = Encoding.UTF8.GetString(readBuffer, 0, BYTES_TO_READ)
+            ' Only the bytes received are decoded.
+            Dim receivedMessage As String = Encoding.UTF8.GetString(readBuffer, 0, received)
             Try
                 ' The read callback runs off the UI thread, so the display is marshalled through
                 ' Invoke.
@@ -72,7 +71,8 @@ Partial Public Class Form1
             indicecomandi = lastcommand.Count
             Try
                 SendMessage(TextBoxCOMMAND.Text)
-                client.GetStream().BeginRead(readBuffer, 0, BYTES_TO_READ, New AsyncCallback(AddressOf doRead), Nothing)
+                ' doRead alone reads; with no connection GetStream throws, and the message below says so.
+                client.GetStream()
                 ListBoxCOMANDI.Items.Add(Format(Now(), "HH:mm:ss") & "  >> " & TextBoxCOMMAND.Text)
                 TextBoxCOMMAND.Text = ""
             Catch SE As Exception
@@ -306,7 +306,7 @@ Partial Public Class Form1
         If linkUri.Scheme <> Uri.UriSchemeHttp AndAlso linkUri.Scheme <> Uri.UriSchemeHttps Then
             Exit Sub
         End If
-        System.Diagnostics.Process.Start(linkUri.AbsoluteUri)
+        ApriIndirizzo(linkUri.AbsoluteUri)
     End Sub
 
     Private Sub btnBYE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBYE.Click

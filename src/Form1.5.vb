@@ -447,14 +447,14 @@ Partial Public Class Form1
 
         Dim CERCA As String = "http://www.qrz.com/db/" & RichTextBoxTerminale.SelectedText.Trim
 
-        System.Diagnostics.Process.Start(CERCA)
+        ApriIndirizzo(CERCA)
     End Sub
 
     Private Sub ToolStripMenuItemGoogle_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItemGoogle.Click
 
         Dim CERCA As String = "http://www.google.it/search?q=" & RichTextBoxTerminale.SelectedText.Trim
 
-        System.Diagnostics.Process.Start(CERCA)
+        ApriIndirizzo(CERCA)
 
     End Sub
 
@@ -623,7 +623,7 @@ Partial Public Class Form1
 
         If NomeCompleto <> Nothing Then
             ' ToLower also lowercases the callsign part of the address.
-            System.Diagnostics.Process.Start(NomeCompleto.ToLower)
+            ApriIndirizzo(NomeCompleto.ToLower)
         End If
 
     End Sub
@@ -696,7 +696,7 @@ Partial Public Class Form1
 
         Dim CERCA As String = "http://www.qrz.com/db/" & TextBoxLoTWsearch.Text
 
-        System.Diagnostics.Process.Start(CERCA)
+        ApriIndirizzo(CERCA)
 
     End Sub
 

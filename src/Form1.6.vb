@@ -548,9 +548,9 @@ Partial Public Class Form1
 
     Private Sub DonationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DonationToolStripMenuItem.Click
         If linguaggio = "ita" Then
-            Process.Start("http://www.author-site.example/donazioni.html")
+            ApriIndirizzo("http://www.author-site.example/donazioni.html")
         Else
-            Process.Start("http://www.author-site.example/eng/donations.html")
+            ApriIndirizzo("http://www.author-site.example/eng/donations.html")
         End If
     End Sub
 
@@ -596,7 +596,7 @@ Partial Public Class Form1
     Private Sub AvviaURLdaANNunci(sender As Object, e As LinkClickedEventArgs) Handles RichTextBoxANN.LinkClicked
         Dim sURL As String = e.LinkText
         If sURL.StartsWith("http://", StringComparison.OrdinalIgnoreCase) OrElse sURL.StartsWith("https://", StringComparison.OrdinalIgnoreCase) OrElse sURL.StartsWith("www.", StringComparison.OrdinalIgnoreCase) Then
-            Process.Start(sURL)
+            ApriIndirizzo(sURL)
         End If
 
     End Sub

@@ -128,7 +128,7 @@ Partial Public Class Form1
                     ' SPOTur is incremented even when ElaboraSPOT fails to parse the line.
                     SPOTur += 1
                 ElseIf IsNumeric(Mid(vbCrlfcheckDEDX, 1, 9)) Then
-                    ElaboraDX(s)
+                    ElaboraDX(s.Trim(vbLf))
                     RichTextBoxTerminale.SelectionColor = ColoreDX
                     MiniScreen.RichTextBox1.SelectionColor = ColoreDX
                     RichTextBoxTerminale.AppendText(s)

@@ -166,6 +166,8 @@ Public Class LOTW
     Private Sub W_DownloadFileCompleted(sender As Object, e As AsyncCompletedEventArgs) Handles W.DownloadFileCompleted
 
         If e.Error IsNot Nothing Then
+            ' A failed download can leave an empty report: the earlier one is put back.
+            RipristinaReport()
             MessageBox.Show("Si è verificato un errore: " & e.Error.Message, _
                             Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
@@ -368,14 +370,8 @@ Public Class LOTW
             End If
 
         Catch ex As Exception
-            If System.IO.File.Exists(CartellaROAMING & "\lotwreport-old.adi") Then
-
-                If System.IO.File.Exists(CartellaROAMING & "\lotwreport.adi") Then
-                    My.Computer.FileSystem.DeleteFile(CartellaROAMING & "\lotwreport.adi")
-                End If
-
-                My.Computer.FileSystem.RenameFile(CartellaROAMING & "\lotwreport-old.adi", "lotwreport.adi")
-            End If
+            ' A report that can't be read (LOTW's error page) gives way to the earlier one, read again.
+            RipristinaReport()
 
         End Try
 
@@ -640,7 +636,7 @@ Public Class LOTW
     Private Sub ButtonQRZ_Click(sender As System.Object, e As System.EventArgs) Handles ButtonQRZ.Click
         ' The lowercased callsign is appended to the lookup path.
         Dim qrzstring As String = "http://www.qrz.com/db/" + TextBoxCallsing.Text.ToLower
-        Process.Start(qrzstring)
+        ApriIndirizzo(qrzstring)
 
     End Sub
 

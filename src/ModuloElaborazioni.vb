@@ -371,4 +371,18 @@ Module ModuloElaborazioni
         End If
     End Sub
 
+    ''' <summary>
+    ''' Opens an address in the browser: through the shell on Windows; on Linux/Unix through xdg-open (Mono's
+    ''' Process.Start hands it no address), quoted as Mono splits the arguments, and with http:// before an
+    ''' address that starts with "www." (which Windows' shell opens by itself).
+    ''' </summary>
+    Public Sub ApriIndirizzo(indirizzo As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            If indirizzo.StartsWith("www.", StringComparison.OrdinalIgnoreCase) Then indirizzo = "http://" & indirizzo
+            Process.Start("xdg-open", """" & indirizzo & """")
+        Else
+            Process.Start(indirizzo)
+        End If
+    End Sub
+
 End Module

@@ -4,22 +4,16 @@
 ''' </summary>
 Public Class CatTests
 
-    ''' <summary>The rigctld processes that ran before the test (another program's): counted out and left alone.</summary>
-    Private ReadOnly Prima As New List(Of Integer)
-
+    ''' <summary>
+    ''' The program's CAT Disconnect ends every rigctld on the machine, so each test, all of which connect a radio,
+    ''' first checks that no other program's rigctld runs: every one found afterwards is the test's.
+    ''' </summary>
     Public Sub New()
-        For Each processo In Process.GetProcessesByName("rigctld")
-            Prima.Add(processo.Id)
-        Next
+        Assert.True(Rigctld() = 0, "Another program's rigctld runs here; the program's CAT Disconnect would end it.")
     End Sub
 
-    ''' <summary>The rigctld processes started since the test began.</summary>
-    Private Function Nuovi() As List(Of Process)
-        Return Process.GetProcessesByName("rigctld").Where(Function(processo) Not Prima.Contains(processo.Id)).ToList()
-    End Function
-
-    Private Function Rigctld() As Integer
-        Return Nuovi().Count
+    Private Shared Function Rigctld() As Integer
+        Return Process.GetProcessesByName("rigctld").Length
     End Function
 
     ''' <summary>Connects the toolbar's radio at the index given and waits for VFO A's reading.</summary>
@@ -32,7 +26,7 @@ Public Class CatTests
     ''' <summary>Disconnects, ends any rigctld the test started and left, and takes the radio list away.</summary>
     Private Sub Ripristina(principale As Form1)
         If principale.ButtonCATdisconnect.Enabled Then principale.ButtonCATdisconnect.PerformClick()
-        For Each processo In Nuovi()
+        For Each processo In Process.GetProcessesByName("rigctld")
             ' One ended by the disconnect may still be listed.
             If Not processo.HasExited Then processo.Kill()
         Next

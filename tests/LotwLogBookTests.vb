@@ -55,7 +55,11 @@ Public Class LotwLogBookTests
     Public Sub LotwReport_WrongAccountKeepsReport()
         Dim prima = IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaTest, "data", "lotwreport.adi"))
         ScaricaReport("<html><body><p>Username/password incorrect</p></body></html>",
-                      Sub() Assert.Equal(prima, IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi"))))
+                      Sub()
+                          Assert.Equal(prima, IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi")))
+                          ' Its confirmations are read again.
+                          Assert.Contains(ModuloDXCC.conferme, Function(q) q.entity = "JAPAN")
+                      End Sub)
     End Sub
 
     <Fact>

@@ -77,11 +77,35 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub SpotBurstAfterLoginAndCommands_LandsInAllOnceEach()
+        Dim principale = ProgramHost.Principale()
+        principale.ClearAllToolStripMenuItem.PerformClick()
+        ' Fewer bytes than one read takes: a line cut between two reads is lost, as each read is shown whole.
+        Dim nominativi = Enumerable.Range(0, 15).Select(Function(n) "JA1" & ChrW(65 + n) & "BX").ToList()
+        Using cluster As New ClusterDiProva()
+            cluster.Connetti(principale)
+            principale.ButtonINVIA.PerformClick()
+            principale.ButtonWWV.PerformClick()
+            principale.ButtonHELP.PerformClick()
+            Assert.True(cluster.Ricevuta("help"))
+            ' Ten spots, then, once they are read, five more: a later read shows no more than it received.
+            For Each nominativo In nominativi
+                cluster.Invia(RigaSpot("14025.0", nominativo, "CW"))
+                If nominativo = nominativi(9) Then Threading.Thread.Sleep(200)
+            Next
+            ProgramHost.Attendi(Function() principale.myListViewAllDX.Items.Count >= nominativi.Count)
+            ProgramHost.Attendi(Function() False, 300)
+        End Using
+        Assert.Equal(nominativi, principale.myListViewAllDX.Items.Cast(Of ListViewItem).Select(Function(v) v.Text.Substring(26, 6)).OrderBy(Function(n) n))
+    End Sub
+
+    <Fact>
     Public Sub CustomWindow_SavedBandsAndModesFillTheCustomLists()
         Dim principale = ProgramHost.Principale()
         Using cluster As New ClusterDiProva()
             cluster.Connetti(principale)
-            cluster.Invia(String.Join(vbCrLf, {RigaSpot("7150.0", "JA7PHN", "SSB"), RigaSpot("7010.0", "JA7CWX", "CW"), RigaSpot("14250.0", "JA2PHN", "SSB")}))
+            ' Finland is confirmed nowhere in the test report: OH1NEW and OH2NEW are new ones.
+            cluster.Invia(String.Join(vbCrLf, {RigaSpot("7150.0", "JA7PHN", "SSB"), RigaSpot("7010.0", "JA7CWX", "CW"), RigaSpot("7160.0", "OH1NEW", "SSB"), RigaSpot("7170.0", "OH2NEW", "SSB"), RigaSpot("14250.0", "JA2PHN", "SSB")}))
             Assert.True(ProgramHost.Attendi(Function() Voce(principale.myListViewAllDX, "JA2PHN") IsNot Nothing))
         End Using
         principale.CustomBandModeToolStripMenuItem.PerformClick()
@@ -97,6 +121,8 @@ Public Class MainWindowTests
         Assert.NotNull(Voce(principale.MyListViewCustomPH, "JA7PHN"))
         Assert.Null(Voce(principale.MyListViewCustom, "JA7CWX"))
         Assert.Null(Voce(principale.MyListViewCustom, "JA2PHN"))
+        ' The rebuild holds each new one once.
+        Assert.Equal({"OH1NEW", "OH2NEW"}, principale.ListViewNewOne.Items.Cast(Of ListViewItem).Select(Function(v) v.Text.Substring(26, 6)).Where(Function(n) n.EndsWith("NEW")))
     End Sub
 
     <Fact>
@@ -163,19 +189,29 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub ShowCustom_RebuildListsEachNewOneOnce()
+    Public Sub SpotMenuQrz_HandsTheCallsAddressToTheBrowser()
         Dim principale = ProgramHost.Principale()
-        principale.ClearAllToolStripMenuItem.PerformClick()
-        My.Settings.custom20 = True
-        Using cluster As New ClusterDiProva()
-            cluster.Connetti(principale)
-            ' Finland is confirmed nowhere in the test report: both spots are new ones.
-            cluster.Invia(RigaSpot("14025.0", "OH1NEW", "CW"))
-            cluster.Invia(RigaSpot("14026.0", "OH2NEW", "CW"))
-            Assert.True(ProgramHost.Attendi(Function() principale.ListViewNewOne.Items.Count = 2))
-        End Using
-        principale.ToolStripSplitButtonShowCUSTOM.PerformButtonClick()
-        Assert.Equal({"OH1NEW", "OH2NEW"}, principale.ListViewNewOne.Items.Cast(Of ListViewItem).Select(Function(v) v.Text.Substring(26, 6)))
+        ' A browser of the test's own (xdg-open hands it the address where no desktop runs): it writes the address down.
+        Dim aperto = IO.Path.Combine(IO.Path.GetTempPath(), "browser-" & Process.GetCurrentProcess().Id)
+        Dim browser = aperto & ".sh"
+        IO.File.WriteAllText(browser, "#!/bin/sh" & vbLf & "echo ""$1"" > """ & aperto & ".tmp"" && mv """ & aperto & ".tmp"" """ & aperto & """" & vbLf)
+        Process.Start("chmod", "+x """ & browser & """").WaitForExit()
+        Environment.SetEnvironmentVariable("BROWSER", browser)
+        Try
+            Using cluster As New ClusterDiProva()
+                cluster.Connetti(principale)
+                cluster.Invia(RigaSpot("14025.0", "K1QRZ", "CW"))
+                Assert.True(ProgramHost.Attendi(Function() Voce(principale.myListViewAllDX, "K1QRZ") IsNot Nothing))
+                MenuDelloSpot(principale, principale.myListViewAllDX, "K1QRZ")
+                principale.LBcercaQRZ.PerformClick()
+                Assert.True(ProgramHost.Attendi(Function() IO.File.Exists(aperto), 10000))
+            End Using
+            Assert.Equal("http://www.qrz.com/db/k1qrz", IO.File.ReadAllText(aperto).Trim)
+        Finally
+            Environment.SetEnvironmentVariable("BROWSER", Nothing)
+            IO.File.Delete(browser)
+            IO.File.Delete(aperto)
+        End Try
     End Sub
 
 End Class

@@ -21,12 +21,12 @@ Public Class ReteTests
                               principale.ButtonINVIA.PerformClick()
                               principale.ButtonDX.PerformClick()
                               Assert.True(cluster.Ricevuta("sh/dx"))
-                              cluster.Invia("  14025.0  OH0CCC        15-Dec-2026 1952Z cq                           <IK0ABC>")
-                              Assert.True(ProgramHost.Attendi(Function() Voce(principale.ListViewQUERY, "OH0CCC") IsNot Nothing))
-                              ' A call of no entity is Gray, as in the spot lists.
-                              cluster.Invia("  14025.0  Q0ZZZ         15-Dec-2026 1953Z cq                           <IK0ABC>")
+                              ' Two lines in one read; the second, a call of no entity, is Gray as in the spot lists, and has no leading LF.
+                              cluster.Invia("  14025.0  OH0CCC        15-Dec-2026 1952Z cq                           <IK0ABC>" & vbCrLf &
+                                            "  14025.0  Q0ZZZ         15-Dec-2026 1953Z cq                           <IK0ABC>")
                               Assert.True(ProgramHost.Attendi(Function() Voce(principale.ListViewQUERY, "Q0ZZZ") IsNot Nothing))
                               Assert.Equal(Drawing.Color.Gray, Voce(principale.ListViewQUERY, "Q0ZZZ").ForeColor)
+                              Assert.StartsWith("  14025.0  Q0ZZZ", Voce(principale.ListViewQUERY, "Q0ZZZ").Text)
                           End Using
                           Dim elenco = Voce(principale.myListViewAllDX, "OH0CCC"), query = Voce(principale.ListViewQUERY, "OH0CCC")
                           Assert.Equal(Drawing.Color.White, elenco.ForeColor)
