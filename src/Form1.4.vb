@@ -18,7 +18,15 @@ Partial Public Class Form1
         If received = 0 Then Exit Sub
         If received > 0 Then
             ' Only the bytes received are decoded.
-            Dim receivedMessage As String = Encoding.UTF8.GetString(readBuffer, 0, received)
+            Dim receivedMessage As String = restoLettura & Encoding.UTF8.GetString(readBuffer, 0, received)
+            restoLettura = ""
+            ' A full read can end inside a line: the text after its last line break waits for the
+            ' next read.
+            Dim fineRiga As Integer = receivedMessage.LastIndexOf(vbLf) + 1
+            If received = BYTES_TO_READ And fineRiga > 0 Then
+                restoLettura = receivedMessage.Substring(fineRiga)
+                receivedMessage = receivedMessage.Substring(0, fineRiga)
+            End If
             Try
                 ' The read callback runs off the UI thread, so the display is marshalled through
                 ' Invoke.

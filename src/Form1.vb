@@ -15,6 +15,10 @@ Partial Public Class Form1
     ''' </summary>
     ReadOnly readBuffer(1235) As Byte
     ''' <summary>
+    ''' The start of a line cut at the end of a full read, kept for the next read (doRead).
+    ''' </summary>
+    Private restoLettura As String = ""
+    ''' <summary>
     ''' 512 is only the initial capacity, not a limit.
     ''' </summary>
     Public lastcommand As List(Of String) = New List(Of String)(512)
@@ -113,7 +117,9 @@ Partial Public Class Form1
 
                 Dim vbCrlfcheckDEDX As String = Mid(s, 1, 12)
 
-                RichTextBoxTerminale.SelectionStart = RichTextBoxTerminale.Text.Length
+                ' The caret goes to the end with no selection: a search's selection would run past
+                ' the end, and Mono then throws reading SelectionColor.
+                RichTextBoxTerminale.Select(RichTextBoxTerminale.Text.Length, 0)
                 ' The current colours are saved so they can be restored after the line, leaving
                 ' later plain appends unaffected.
                 Dim RichTextBoxTerminaleSelectionColor As Color = RichTextBoxTerminale.SelectionColor
@@ -198,6 +204,7 @@ Partial Public Class Form1
                     MiniScreen.RichTextBox1.SelectionColor = Color.HotPink
                     RichTextBoxTerminale.AppendText(s)
                     MiniScreen.RichTextBox1.AppendText(s)
+                    s = s.Trim(vbLf)
                     ListBoxWWV.Items.Add(s.Trim(vbCr) & vbCrLf)
                     WWVrx += 1
                     WWVur += 1

@@ -165,20 +165,20 @@ Public Class LOTW
 
     Private Sub W_DownloadFileCompleted(sender As Object, e As AsyncCompletedEventArgs) Handles W.DownloadFileCompleted
 
+        ' The download state ends whether or not the download succeeded.
+        ToolStripStatusLabel1.Text = "..."
+
+        ToolStrip1.Enabled = True
+        GroupBox2.Enabled = True
+        GroupBox4.Enabled = True
+        GroupBoxDXCC.Enabled = True
+        ProgressBar1.Style = ProgressBarStyle.Blocks
         If e.Error IsNot Nothing Then
             ' A failed download can leave an empty report: the earlier one is put back.
             RipristinaReport()
             MessageBox.Show("Si è verificato un errore: " & e.Error.Message, _
                             Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
-
-            ToolStripStatusLabel1.Text = "..."
-
-            ToolStrip1.Enabled = True
-            GroupBox2.Enabled = True
-            GroupBox4.Enabled = True
-            GroupBoxDXCC.Enabled = True
-            ProgressBar1.Style = ProgressBarStyle.Blocks
             ' The DXCC data is reprocessed before Visualizza rebuilds the lists and summaries.
             ModuloDXCC.ElaboraDXCC()
             Visualizza()

@@ -8,10 +8,10 @@ Public Class LotwLogBookTests
     ''' Downloads the LOTW report through the LOTW window, the site answering as given, and checks the
     ''' outcome; returns the address asked. The report of the tests is put back afterwards.
     ''' </summary>
-    Private Function ScaricaReport(risposta As String, verifica As Action) As String
+    Private Function ScaricaReport(risposta As String, verifica As Action, Optional stato As Integer = 200) As String
         Dim principale = ProgramHost.Principale()
         Try
-            Using sito As New SitoDiProva(risposta), messaggi As New ChiudiMessaggi
+            Using sito As New SitoDiProva(risposta, stato), messaggi As New ChiudiMessaggi
                 My.Settings.URLreportLOTW = sito.Indirizzo & "lotwuser/lotwreport.adi?"
                 My.Forms.LOTW = Nothing
                 principale.LOTWToolStripMenuItem.PerformClick()
@@ -60,6 +60,15 @@ Public Class LotwLogBookTests
                           ' Its confirmations are read again.
                           Assert.Contains(ModuloDXCC.conferme, Function(q) q.entity = "JAPAN")
                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LotwReport_FailedDownloadKeepsReportAndFreesTheWindow()
+        Dim prima = IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaTest, "data", "lotwreport.adi"))
+        ScaricaReport("Not found", Sub()
+                                       Assert.Equal(prima, IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi")))
+                                       Assert.True(My.Forms.LOTW.ToolStrip1.Enabled AndAlso My.Forms.LOTW.GroupBoxDXCC.Enabled)
+                                   End Sub, 404)
     End Sub
 
     <Fact>

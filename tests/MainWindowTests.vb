@@ -80,19 +80,20 @@ Public Class MainWindowTests
     Public Sub SpotBurstAfterLoginAndCommands_LandsInAllOnceEach()
         Dim principale = ProgramHost.Principale()
         principale.ClearAllToolStripMenuItem.PerformClick()
-        ' Fewer bytes than one read takes: a line cut between two reads is lost, as each read is shown whole.
-        Dim nominativi = Enumerable.Range(0, 15).Select(Function(n) "JA1" & ChrW(65 + n) & "BX").ToList()
+        Dim nominativi = Enumerable.Range(0, 40).Select(Function(n) "JA1" & ChrW(65 + n \ 26) & ChrW(65 + n Mod 26) & "X").ToList()
         Using cluster As New ClusterDiProva()
             cluster.Connetti(principale)
             principale.ButtonINVIA.PerformClick()
             principale.ButtonWWV.PerformClick()
             principale.ButtonHELP.PerformClick()
             Assert.True(cluster.Ricevuta("help"))
-            ' Ten spots, then, once they are read, five more: a later read shows no more than it received.
-            For Each nominativo In nominativi
+            ' Ten spots, then, once they are read, thirty more in one write: a later read shows no more than it
+            ' received, and a line cut at the end of a full read is kept for the next one.
+            For Each nominativo In nominativi.Take(10)
                 cluster.Invia(RigaSpot("14025.0", nominativo, "CW"))
-                If nominativo = nominativi(9) Then Threading.Thread.Sleep(200)
             Next
+            Threading.Thread.Sleep(200)
+            cluster.Invia(String.Join(vbCrLf, nominativi.Skip(10).Select(Function(n) RigaSpot("14025.0", n, "CW"))))
             ProgramHost.Attendi(Function() principale.myListViewAllDX.Items.Count >= nominativi.Count)
             ProgramHost.Attendi(Function() False, 300)
         End Using
@@ -186,6 +187,27 @@ Public Class MainWindowTests
         Assert.StartsWith("LOTW user, last upload", principale.TextBoxLOTWinfo1.Text)
         Assert.Contains("United States of America - Continent: NA", principale.TextBoxLOTWinfo1.Text)
         principale.TextBoxLoTWsearch.Text = ""
+    End Sub
+
+    <Fact>
+    Public Sub SearchInTerminal_FindsTheTextAndSpotsStillArrive()
+        Dim principale = ProgramHost.Principale()
+        Using cluster As New ClusterDiProva(), risposta As New Timer With {.Interval = 50, .Enabled = True}
+            ' The search's input box, answered with a call that is in the terminal.
+            AddHandler risposta.Tick, Sub()
+                                          For Each finestra In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Text = "Enter text to be found").ToList()
+                                              finestra.Controls.OfType(Of TextBox).First().Text = "K1FIND"
+                                              finestra.AcceptButton.PerformClick()
+                                          Next
+                                      End Sub
+            cluster.Connetti(principale)
+            cluster.Invia(RigaSpot("14025.0", "K1FIND", "CW"))
+            Assert.True(ProgramHost.Attendi(Function() Voce(principale.myListViewAllDX, "K1FIND") IsNot Nothing))
+            principale.SearchInTerminalToolStripMenuItem.PerformClick()
+            Assert.Equal("K1FIND", principale.RichTextBoxTerminale.SelectedText)
+            cluster.Invia(RigaSpot("14025.0", "K1NEXT", "CW"))
+            Assert.True(ProgramHost.Attendi(Function() Voce(principale.myListViewAllDX, "K1NEXT") IsNot Nothing))
+        End Using
     End Sub
 
     <Fact>

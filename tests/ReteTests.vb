@@ -57,9 +57,12 @@ Public Class ReteTests
             cluster.Invia("To ALL de IK0ABC <1952Z>: QRV on 20m tonight")
             Assert.True(ProgramHost.Attendi(Function() principale.RichTextBoxANN.Text.Contains("QRV on 20m tonight")))
             ' Not the first line of a read, and naming the station: the box names the announcer.
-            cluster.Invia("Welcome" & vbCrLf & "To ALL de JA1AAA <1953Z>: IK0TST qrv?")
+            cluster.Invia("Welcome" & vbCrLf & "To ALL de JA1AAA <1953Z>: IK0TST qrv?" & vbCrLf & "WWV de W1AW <18>:   SFI=150, A=5, K=1")
             Assert.True(ProgramHost.Attendi(Function() messaggi.Chiusi = 1))
             Assert.StartsWith("JA1AAA ti ha citato", messaggi.Testi(0))
+            ' The WWV line behind them reads whole in the WWV list.
+            Assert.True(ProgramHost.Attendi(Function() principale.ListBoxWWV.Items.Cast(Of String).Any(Function(r) r.Contains("W1AW <18>"))))
+            Assert.StartsWith("WWV de W1AW", principale.ListBoxWWV.Items.Cast(Of String).Last())
         End Using
         Assert.DoesNotContain(vbLf & vbLf, principale.RichTextBoxANN.Text)
     End Sub
