@@ -505,6 +505,8 @@ Partial Public Class Form1
                 End If
 
 
+                ' A connection still open is closed first, with its pending read.
+                If client IsNot Nothing Then client.Close()
                 ' The constructor connects synchronously, so the UI thread waits until the
                 ' connection succeeds or fails.
                 client = New TcpClient(host, CInt(port))

@@ -47,6 +47,8 @@ Partial Public Class Form1
         ListViewNewOne.Items.Clear()
         ListViewNewOneBand.Items.Clear()
         ListViewNewOneMode.Items.Clear()
+        ' The filtered spots are placed in the ignored list again below.
+        ListViewIgnored.Items.Clear()
         ' All band buttons are first reset to regular. Only those enabled in the settings are set
         ' bold again after the spots are sorted.
         Dim FontNORMAL As New System.Drawing.Font(ToolStripSplitButtonShowCUSTOM.Font, System.Drawing.FontStyle.Regular)
@@ -109,6 +111,15 @@ Partial Public Class Form1
                     Exit For
                 End If
             Next
+            ' Ignored countries and, when so set, confirmed spots stay out of the lists too, as
+            ' when they arrived.
+            For Each paese As String In My.Settings.FilterCountry
+                If Not FLAGascolta AndAlso SPOT.Entità <> Nothing AndAlso SPOT.Entità.Trim = paese.Trim Then
+                    FLAGascolta = True
+                    ListViewIgnored.Items.Add(SPOT.testo).ForeColor = ColoreSPOT
+                End If
+            Next
+            If My.Settings.ignoreCNFD And ColoreSPOT = Color.White Then FLAGascolta = True
             ' Filtered spots go only to the ignored list and never to the band, mode, custom or
             ' new-one lists.
             If FLAGascolta = False Then

@@ -58,7 +58,8 @@ Partial Public Class Form1
             writer.Write(msg & vbCrLf)
             writer.Flush()
         Catch SE As Exception
-
+            ' InvioComando shows the failure and does not log the command.
+            Throw
         End Try
     End Sub
 
@@ -224,8 +225,9 @@ Partial Public Class Form1
 
     Private Sub txtCommand_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBoxCOMMAND.KeyDown
         ' History browsing wraps around. With 3 commands and the index at 3, Up gives 2, 1, 0,
-        ' then 2 again.
-        If GetAsyncKeyState(Keys.Up) And (lastcommand.Count > 0) Then
+        ' then 2 again. Only the high bit (the key is down now) counts, not the low bit that a
+        ' press since the last call sets.
+        If (GetAsyncKeyState(Keys.Up) And &H8000) <> 0 And (lastcommand.Count > 0) Then
             If indicecomandi > 0 Then
                 indicecomandi -= 1
             Else
@@ -235,7 +237,7 @@ Partial Public Class Form1
         End If
 
         ' Down only clears the box. The history index is left where it was.
-        If GetAsyncKeyState(Keys.Down) Then
+        If (GetAsyncKeyState(Keys.Down) And &H8000) <> 0 Then
             TextBoxCOMMAND.Text = ""
         End If
     End Sub
@@ -358,7 +360,7 @@ Partial Public Class Form1
                 RichTextBoxTerminale.AppendText(vbCrLf & "Disconnesso, SPOT ricevuti: " & ListaSPOT.Count & " in " & Int(ss.TotalMinutes) & " minuti, nominativi sconosciuti: " & NominativiSconosciuti.Count)
             End If
         Else
-            RichTextBoxTerminale.AppendText(vbCrLf & "Disconected, total SPOT: " & ListaSPOT.Count & " in " & ss.TotalMinutes & " minutes.")
+            RichTextBoxTerminale.AppendText(vbCrLf & "Disconected, total SPOT: " & ListaSPOT.Count & " in " & Int(ss.TotalMinutes) & " minutes.")
         End If
     End Sub
 

@@ -52,7 +52,7 @@ Partial Public Class Form1
                 rowVers = outStream.ReadLine
                 outStream.Close()
 
-                If (rowVers.Contains("DXFC last version is:") = True) Then
+                If rowVers IsNot Nothing AndAlso (rowVers.Contains("DXFC last version is:") = True) Then
                     'E' effettivamente il file corretto, recupero la versione online
                     versDXFC = Mid(rowVers, InStr(rowVers, ":") + 1).Trim
 
@@ -64,9 +64,10 @@ Partial Public Class Form1
             End If
 
 
-            ' This is a plain string comparison, not a version ordering. Any difference, including
-            ' the "unknown remote version" and "not found" texts, shows the notice.
-            If vers <> versDXFC Then
+            ' Only a version read from the file and newer than the installed one shows the notice;
+            ' the "unknown remote version" and "not found" texts read as no version.
+            Dim versioneRemota As Version = Nothing
+            If Version.TryParse(versDXFC, versioneRemota) AndAlso versioneRemota > New Version(vers) Then
 
                 Dim stileNewversion As New Font(RichTextBoxTerminale.Font, FontStyle.Italic)
 
@@ -248,7 +249,7 @@ Partial Public Class Form1
 
             Dim CheckBanda As New List(Of String)
             Dim CheckModo As New List(Of String)
-            Dim ConfermeBande As Int16
+            Dim ConfermeBande As Integer
 
             ' In VB an empty string equals Nothing, so an empty DXCC field skips the confirmation
             ' scan.

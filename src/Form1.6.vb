@@ -234,7 +234,11 @@ Partial Public Class Form1
             .LineAlignment = StringAlignment.Center
         End With
 
-        gr.DrawString(tp.Text, f, br, TheBounds, New StringFormat(sf))
+        gr.DrawString(tp.Text, f, br, TheBounds, sf)
+        ' Each repaint makes its own brush, font and format, so each is released here.
+        br.Dispose()
+        f.Dispose()
+        sf.Dispose()
 
 
     End Sub
@@ -260,7 +264,11 @@ Partial Public Class Form1
             .LineAlignment = StringAlignment.Center
         End With
 
-        gr.DrawString(tp.Text, f, br, TheBounds, New StringFormat(sf))
+        gr.DrawString(tp.Text, f, br, TheBounds, sf)
+        ' Each repaint makes its own brush, font and format, so each is released here.
+        br.Dispose()
+        f.Dispose()
+        sf.Dispose()
 
     End Sub
 

@@ -71,7 +71,7 @@ Partial Public Class Form1
             MsgBox(messaggio)
             ' This restore needs entities-old.ini, which exists only if entities.ini was present
             ' before the click.
-            My.Computer.FileSystem.RenameFile(CartellaROAMING & "\entities-old.ini", "entities.ini")
+            If File.Exists(CartellaROAMING & "\entities-old.ini") Then My.Computer.FileSystem.RenameFile(CartellaROAMING & "\entities-old.ini", "entities.ini")
             Exit Sub
         End Try
 
@@ -113,10 +113,10 @@ Partial Public Class Form1
             End If
 
         Else
-            ' This has the same precondition as the restore in the Catch: the backup exists only
-            ' if entities.ini existed before the click.
+            ' As in the Catch, the backup exists only if entities.ini existed before the click, so
+            ' on a first download there is nothing to put back.
             If File.Exists(CartellaROAMING & "\entities.ini") Then My.Computer.FileSystem.DeleteFile(CartellaROAMING & "\entities.ini")
-            My.Computer.FileSystem.RenameFile(CartellaROAMING & "\entities-old.ini", "entities.ini")
+            If File.Exists(CartellaROAMING & "\entities-old.ini") Then My.Computer.FileSystem.RenameFile(CartellaROAMING & "\entities-old.ini", "entities.ini")
 
         End If
 
@@ -131,9 +131,10 @@ Partial Public Class Form1
         Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
 
         ' DownLoader must be assigned before this runs. WebClient allows one operation at a time,
-        ' so a second click while this download is running raises NotSupportedException. The
-        ' completion handler cannot run until this handler returns, so the "Downloading" line is
-        ' always written before the result.
+        ' so a second click while this download is running does nothing. The completion handler
+        ' cannot run until this handler returns, so the "Downloading" line is always written
+        ' before the result.
+        If DownLoader.IsBusy Then Exit Sub
         DownLoader.DownloadFileAsync(New Uri(My.Settings.URLutentiLOTW), CartellaROAMING & "\lotw-user-activity.csv")
         Dim fnt2 = New Font(RichTextBoxTerminale.Font, FontStyle.Italic)
         RichTextBoxTerminale.SelectionFont = fnt2

@@ -115,7 +115,9 @@ Partial Public Class Form1
 
             For Each s As String In SingoliSPOT
 
-                Dim vbCrlfcheckDEDX As String = Mid(s, 1, 12)
+                ' Read without the piece's leading LF, so a 12-character prefix such as "To LOCAL de "
+                ' keeps its last character.
+                Dim vbCrlfcheckDEDX As String = Mid(s.Trim(vbLf), 1, 12)
 
                 ' The caret goes to the end with no selection: a search's selection would run past
                 ' the end, and Mono then throws reading SelectionColor.
@@ -169,7 +171,8 @@ Partial Public Class Form1
                     If My.Settings.MyCall <> Nothing And testonorm.ToUpper.Contains(My.Settings.MyCall) Then
                         Dim inst As Integer = InStr(s, "<")
                         ' The announcer's name is taken from a fixed start column up to the first
-                        ' "<".
+                        ' "<", or up to the ":" in a line without one.
+                        If inst = 0 Then inst = InStr(s, ":")
                         Dim nomin As String = Mid(s, 10, inst - 10).Trim
                         MsgBox(nomin & " ti ha citato in un annuncio" & vbCrLf & nomin & " had tag you in an announce", MsgBoxStyle.Exclamation)
                     End If
@@ -194,6 +197,7 @@ Partial Public Class Form1
                     Dim testonorm As String = Mid(s, InStr(s, ":") + 1)
                     If My.Settings.MyCall <> Nothing And testonorm.ToUpper.Contains(My.Settings.MyCall) Then
                         Dim inst As Integer = InStr(s, "<")
+                        If inst = 0 Then inst = InStr(s, ":")
                         Dim nomin As String = Mid(s, 12, inst - 12).Trim
                         MsgBox(nomin & " ti ha citato in un annuncio" & vbCrLf & nomin & " had tag you in an announce", MsgBoxStyle.Exclamation)
                     End If

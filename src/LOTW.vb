@@ -30,7 +30,8 @@ Public Class LOTW
     Dim mode As String
     Dim state As String
 
-    Dim dxccnumber As String
+    ' Empty, not Nothing, until a record gives one: the header record has no DXCC tag.
+    Dim dxccnumber As String = ""
     Dim QSLcount As Integer
 
     Dim ShowCW As Boolean
@@ -345,8 +346,8 @@ Public Class LOTW
 
                         state = Nothing
                         ' The length prefixes must match the text exactly: "UNITED STATES OF
-                        ' AMERICA" has 24 characters and "ALASKA" has 6.
-                        If record.Contains("<COUNTRY:24>UNITED STATES OF AMERICA") Or record.Contains("<COUNTRY:6>ALASKA") Then
+                        ' AMERICA" has 24 characters, "ALASKA" and "HAWAII" have 6.
+                        If record.Contains("<COUNTRY:24>UNITED STATES OF AMERICA") Or record.Contains("<COUNTRY:6>ALASKA") Or record.Contains("<COUNTRY:6>HAWAII") Then
 
                             Dim linee() As String = record.Split(vbCr)
                             For Each line2 As String In linee

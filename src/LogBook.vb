@@ -67,10 +67,10 @@ Public Class LogBook
         If File.Exists(CartellaROAMING + "\logbook.adi") Then
             Using r As New StreamReader(CartellaROAMING + "\logbook.adi")
                 Dim adif = (r.ReadToEnd()) ' legge il file adif
-                ' The split is case-sensitive, so only an upper-case <EOR> ends a record, while
-                ' the tags inside are matched in any case through ToLower. The header before the
-                ' first record becomes an element too and is parsed like a record.
-                Dim item() As String = Regex.Split(adif, "<EOR>") 'crea un elemento di array dopo ogni EOR
+                ' <EOR> ends a record in either case, as the tags inside are matched in any case
+                ' through ToLower. The header before the first record becomes an element too and
+                ' is parsed like a record.
+                Dim item() As String = Regex.Split(adif, "<EOR>", RegexOptions.IgnoreCase) 'crea un elemento di array dopo ogni EOR
 
                 Dim numscritta As Integer
                 ' Stays "?" until a PROGRAMID field is found, then keeps that value for the rest
@@ -131,11 +131,13 @@ Public Class LogBook
                     Else ' cerca il call e se lo trova calcola ENTITA
                         Dim call_ As String = "X"
                         If v.ToLower.Contains("<call:") Then
-                            If IsNumeric(Mid(v, InStr(v.ToLower(), "<call:") + 6, 1).Trim) Then ' extract lenght
-                                numscritta = CInt(Mid(v, InStr(v.ToLower(), "<call:") + 6, 1).Trim) ' extract lenght
-                                call_ = Mid(v, InStr(v.ToLower(), "<call:") + 8, numscritta).Trim
-                            ElseIf IsNumeric(Mid(v, InStr(v.ToLower(), "<call:") + 6, 2).Trim) Then ' extract lenght
+                            ' Two digits first, as for the country: the one-digit test would take
+                            ' the "1" of "<CALL:10>".
+                            If IsNumeric(Mid(v, InStr(v.ToLower(), "<call:") + 6, 2).Trim) Then ' extract lenght
                                 numscritta = CInt(Mid(v, InStr(v.ToLower(), "<call:") + 6, 2).Trim) ' extract lenght
+                                call_ = Mid(v, InStr(v.ToLower(), "<call:") + 9, numscritta).Trim
+                            ElseIf IsNumeric(Mid(v, InStr(v.ToLower(), "<call:") + 6, 1).Trim) Then ' extract lenght
+                                numscritta = CInt(Mid(v, InStr(v.ToLower(), "<call:") + 6, 1).Trim) ' extract lenght
                                 call_ = Mid(v, InStr(v.ToLower(), "<call:") + 8, numscritta).Trim
                             End If
                         End If

@@ -91,6 +91,14 @@ Module ModuloCAT
                 Form1.StatusLabelRadio.Enabled = True
             Else
                 Form1.RichTextBoxTerminale.AppendText("Connessione alla radio fallita..." & vbCrLf)
+                ' The client and the rigctld started above are released, so a later attempt can
+                ' start it again; none ran before it, or the message above would have stopped it.
+                Form1.ClientHL.Close()
+                If impostazioni <> Nothing Then
+                    For Each pr As Process In Process.GetProcessesByName("rigctld")
+                        If Not pr.CloseMainWindow() Then pr.Kill()
+                    Next
+                End If
             End If
         End If
     End Sub

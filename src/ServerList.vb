@@ -31,14 +31,17 @@ Public Class ServerList
     End Sub
 
     Private Sub ButtonUpdate_Click(sender As Object, e As EventArgs) Handles ButtonUpdate.Click
+        ' The list is moved aside, not deleted, so a failed download can put it back.
         If File.Exists(Destinazione & "\dxserver.dat") Then
-            My.Computer.FileSystem.DeleteFile(Destinazione & "\dxserver.dat")
+            My.Computer.FileSystem.MoveFile(Destinazione & "\dxserver.dat", Destinazione & "\dxserver-old.dat", True)
         End If
         Try
             ToolStripStatusLabel1.Text = "Updating server list... please wait..."
             My.Computer.Network.DownloadFile(My.Settings.URLserver, Destinazione & "\dxserver.dat") 'download server list
             MsgBox("Aggiornamento DX Server eseguito!" + vbCrLf + "DX Server list updated!", MsgBoxStyle.Information, "DX FIGHTER Cluster")
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "DX FIGHTER Cluster")
+            If File.Exists(Destinazione & "\dxserver-old.dat") Then My.Computer.FileSystem.MoveFile(Destinazione & "\dxserver-old.dat", Destinazione & "\dxserver.dat", True)
             If Not File.Exists(Form1.CartellaROAMING & "\dxserver.dat") Then
                 If File.Exists("dxserver.dat") Then
                     File.Copy("dxserver.dat", Form1.CartellaROAMING & "\dxserver.dat")

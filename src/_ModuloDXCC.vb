@@ -40,9 +40,9 @@ Module ModuloDXCC
             Using objReader As New StreamReader(CartellaROAMING & "\logbook.adi")
 
                 Dim fullText As String = objReader.ReadToEnd
-                Dim ar As String() = Regex.Split(fullText, "<EOR>")
+                Dim ar As String() = Regex.Split(fullText, "<EOR>", RegexOptions.IgnoreCase)
 
-                ' Text after the last upper-case <EOR> is one more piece, not a record.
+                ' Text after the last <EOR>, in either case, is one more piece, not a record.
                 LOGBOOKcount = ar.Length - 1
 
             End Using
@@ -144,9 +144,9 @@ Module ModuloDXCC
         Dim ar As String(), logRaw As String
 
         Using objReader As New StreamReader(CartellaROAMING & "\logbook.adi")
-            ' The split below still needs upper-case <EOR>, since ToUpper comes later.
+            ' ToUpper comes later, so the split takes <EOR> in either case.
             logRaw = objReader.ReadToEnd.Replace(vbNewLine, "")
-            ar = Regex.Split(logRaw, "<EOR>")
+            ar = Regex.Split(logRaw, "<EOR>", RegexOptions.IgnoreCase)
         End Using
 
         For Each singlerecord As String In ar
@@ -161,7 +161,7 @@ Module ModuloDXCC
 
                         eraCall = Mid(riga, InStr(riga, ">") + 1).Trim
 
-                    Case riga.Contains("DXCC:")            ' ENTITY CODE
+                    Case riga.StartsWith("DXCC:")            ' ENTITY CODE (not MY_DXCC)
 
                         ' After splitting on '<', "DXCC:3>291" puts the value at position 8,
                         ' assuming a one-digit length.
@@ -171,11 +171,11 @@ Module ModuloDXCC
 
                         confirm.banda = Mid(riga, 8).Trim
 
-                    Case riga.Contains("COUNTRY:")            ' nome COUNTRY
+                    Case riga.StartsWith("COUNTRY:")            ' nome COUNTRY (not MY_COUNTRY)
 
                         confirm.entity = Mid(riga, InStr(riga, ">") + 1)
 
-                    Case riga.Contains("MODE:")
+                    Case riga.StartsWith("MODE:")            ' not SUBMODE
 
                         Select Case Mid(riga, 8).Trim
                             Case "SSB", "USB", "LSB", "FM", "AM"

@@ -32,7 +32,7 @@ Public Class clusterCommmands
         InviaComando("show/dx on mw")
     End Sub
     Private Sub ButtonDXonDC_Click(sender As Object, e As EventArgs) Handles ButtonDXonDC.Click
-        InviaComando("show/dx on mw")
+        InviaComando("show/dx on bc")
     End Sub
     Private Sub ButtonSHfilter_Click(sender As Object, e As EventArgs) Handles ButtonSHfilter.Click
         InviaComando("show/filter")

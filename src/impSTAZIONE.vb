@@ -16,10 +16,11 @@ Public Class impSTAZIONE
     End Sub
 
     Private Sub impSTAZIONE_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        ' Assigning the boxes raises TextChanged, so the stored values are checked as the form
-        ' opens.
+        ' The stored values are checked as the form opens, also when they leave the boxes as they
+        ' were (empty) and so raise no TextChanged.
         Me.TextBoxMyCall.Text = My.Settings.MyCall
         Me.TextBoxMyLoc.Text = My.Settings.MyLocator
+        controllo()
     End Sub
 
     'CONTROLLA I DATI ALL'AVVIO

@@ -21,8 +21,8 @@ Public Class sendANN
     End Sub
 
     Private Sub textbox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox1.KeyPress
-        ' Enter sends the same way as the Send button.
-        If e.KeyChar = vbCr Then
+        ' Enter sends the same way as the Send button, and only while it is enabled.
+        If e.KeyChar = vbCr And ButtonINVIA.Enabled Then
             ButtonAnn_Click(sender, e)
         End If
     End Sub

@@ -38,17 +38,17 @@ Public Class statisticheEntità
             Dim entityLOTW As Boolean = False
             If splt.Appendice.Contains("< LOTW <") Then
                 entityLOTW = True
-                ' The 9 skips "< LOTW < ". With no "DXCC:" the entity stays empty, and that empty
-                ' name is still added to a list.
+                ' The 9 skips "< LOTW < ". With no "DXCC:" the entity stays empty, and no list
+                ' takes an empty name.
                 If splt.Appendice.Contains("DXCC:") Then entity = Mid(splt.Appendice, InStr(splt.Appendice, "< LOTW < ") + 9, 35).Trim
             Else
                 entityLOTW = False
                 If splt.Appendice.Contains("DXCC:") Then entity = Mid(splt.Appendice, InStr(splt.Appendice, " < ") + 3, 35).Trim
             End If
-            If entityLOTW = True Then
+            If entityLOTW = True And entity <> "" Then
                 If entitaLOTW.Contains(entity) = False Then entitaLOTW.Add(entity)
             End If
-            If entityLOTW = False Then
+            If entityLOTW = False And entity <> "" Then
                 If entitaNON.Contains(entity) = False Then entitaNON.Add(entity)
             End If
             ' Frequencies outside every range, or in the ranges with empty branches, are counted

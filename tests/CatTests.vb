@@ -95,6 +95,14 @@ Public Class CatTests
             principale.ComboBoxRadio.SelectedIndex = 0
             principale.ButtonCATconnect.PerformClick()
             Assert.True(spento())
+            ' A user radio whose rigctld listens on another port than the one asked: the rigctld started ends.
+            IO.File.WriteAllText(IO.Path.Combine(ProgramHost.CartellaDati, "listaradio.xml"), "<ArrayOfRadioUtente><RadioUtente><Nome>Hamlib Dummy</Nome><HamLib>--model=1 --port=4541 -v</HamLib></RadioUtente></ArrayOfRadioUtente>")
+            principale.RadiosCATToolStripMenuItem.PerformClick()
+            My.Forms.impRADIO.Close()
+            principale.ComboBoxRadio.SelectedIndex = 2
+            principale.ButtonCATconnect.PerformClick()
+            Assert.True(spento())
+            Assert.True(ProgramHost.Attendi(Function() Rigctld() = 0))
             ' Another program's rigctld already runs: the program says so and starts none.
             Process.Start(IO.Path.Combine("hamlib", "bin", "rigctld.exe"), "--port=4533")
             Assert.True(ProgramHost.Attendi(Function() Rigctld() = 1))

@@ -27,6 +27,12 @@ Public Class FiltersAlarmsTests
             cluster.Invia(RigaSpot("14025.0", "EA1FLT", "CQ"))
             Assert.True(ProgramHost.Attendi(Function() Contiene(principale.ListViewIgnored, "9A1FLT") And Contiene(principale.ListViewIgnored, "EA1FLT")))
             Assert.False(Contiene(principale.myListViewAllDX, "9A1FLT") Or Contiene(principale.myListViewAllDX, "EA1FLT"))
+            ' The lists rebuilt twice: each filtered spot stays once in the ignored list, and out of the others.
+            principale.ToolStripSplitButtonShowCUSTOM.PerformButtonClick()
+            principale.ToolStripSplitButtonShowCUSTOM.PerformButtonClick()
+            Assert.Equal(1, principale.ListViewIgnored.Items.Cast(Of ListViewItem).Count(Function(v) v.Text.Contains("9A1FLT")))
+            Assert.Equal(1, principale.ListViewIgnored.Items.Cast(Of ListViewItem).Count(Function(v) v.Text.Contains("EA1FLT")))
+            Assert.False(Contiene(principale.myListViewAllDX, "9A1FLT") Or Contiene(principale.myListViewAllDX, "EA1FLT"))
 
             filtri.ListBoxCALL.SelectedItem = "9A1F"
             filtri.ButtonRemoveCALL.PerformClick()

@@ -43,6 +43,8 @@ Public Class MainWindowTests
             principale.CommandToolStripMenuItem.PerformClick()
             My.Forms.clusterCommmands.ButtonSHwcy.PerformClick()
             Assert.True(cluster.Ricevuta("show/wcy"))
+            My.Forms.clusterCommmands.ButtonDXonDC.PerformClick()
+            Assert.True(cluster.Ricevuta("show/dx on bc"))
             My.Forms.clusterCommmands.Close()
         End Using
     End Sub

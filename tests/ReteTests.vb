@@ -63,6 +63,11 @@ Public Class ReteTests
             ' The WWV line behind them reads whole in the WWV list.
             Assert.True(ProgramHost.Attendi(Function() principale.ListBoxWWV.Items.Cast(Of String).Any(Function(r) r.Contains("W1AW <18>"))))
             Assert.StartsWith("WWV de W1AW", principale.ListBoxWWV.Items.Cast(Of String).Last())
+            ' A local announcement behind another line, and a mention in a line with no "<".
+            cluster.Invia("Welcome" & vbCrLf & "To LOCAL de IK1LOC <1954Z>: net at 21" & vbCrLf & "To ALL de IK2NOB: IK0TST hi")
+            Assert.True(ProgramHost.Attendi(Function() messaggi.Chiusi = 2))
+            Assert.StartsWith("IK2NOB ti ha citato", messaggi.Testi(1))
+            Assert.Contains("net at 21", principale.RichTextBoxANN.Text)
         End Using
         Assert.DoesNotContain(vbLf & vbLf, principale.RichTextBoxANN.Text)
     End Sub
@@ -83,6 +88,8 @@ Public Class ReteTests
         Dim elenco = IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaTest, "lotw-user-activity.csv")) & "ZZ9ZZZ,2026-12-01,10:00:00" & vbLf
         Using sito As New SitoDiProva(elenco), messaggi As New ChiudiMessaggi
             My.Settings.URLutentiLOTW = sito.Indirizzo & "lotw-user-activity.csv"
+            principale.LOTWUserListToolStripMenuItem.PerformClick()
+            ' A second click while the download runs starts no other.
             principale.LOTWUserListToolStripMenuItem.PerformClick()
             Assert.True(ProgramHost.Attendi(Function() messaggi.Chiusi = 1))
         End Using
@@ -112,8 +119,15 @@ Public Class ReteTests
             My.Settings.URLentita = sito.Indirizzo & "files/missing.ini"
             principale.DXCCEntitiesListToolStripMenuItem.PerformClick()
             Assert.True(ProgramHost.Attendi(Function() Not IO.File.Exists(IO.Path.Combine(ProgramHost.CartellaDati, "entities-old.ini"))))
+            Assert.Equal(prima, IO.File.ReadAllText(elenco))
+            ' A first download, with no list in the data folder, that fails: the seed list comes back at the next start.
+            IO.File.Delete(elenco)
+            principale.DXCCEntitiesListToolStripMenuItem.PerformClick()
+            Assert.True(ProgramHost.Attendi(Function() sito.Richieste.Count = 2))
+            ProgramHost.Attendi(Function() False, 1000)
+            Assert.False(IO.File.Exists(elenco))
         End Using
-        Assert.Equal(prima, IO.File.ReadAllText(elenco))
+        IO.File.WriteAllText(elenco, prima)
     End Sub
 
     <Fact>
