@@ -371,7 +371,9 @@ Public Class LOTW
             End If
 
         Catch ex As Exception
-            ' A report that can't be read (LOTW's error page) gives way to the earlier one, read again.
+            ' A report that can't be read (LOTW's error page) gives way to the earlier one, read again,
+            ' and the user is told.
+            MessageBox.Show("Si è verificato un errore: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             RipristinaReport()
 
         End Try

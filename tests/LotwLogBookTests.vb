@@ -8,7 +8,7 @@ Public Class LotwLogBookTests
     ''' Downloads the LOTW report through the LOTW window, the site answering as given, and checks the
     ''' outcome; returns the address asked. The report of the tests is put back afterwards.
     ''' </summary>
-    Private Function ScaricaReport(risposta As String, verifica As Action, Optional stato As Integer = 200) As String
+    Private Function ScaricaReport(risposta As String, verifica As Action, Optional stato As Integer = 200, Optional messaggiAttesi As Integer = 1) As String
         Dim principale = ProgramHost.Principale()
         Try
             Using sito As New SitoDiProva(risposta, stato), messaggi As New ChiudiMessaggi
@@ -18,7 +18,7 @@ Public Class LotwLogBookTests
                 My.Forms.LOTW.TextBoxUser.Text = "IK0TST"
                 My.Forms.LOTW.MaskedTextBox1.Text = "pa&ss"
                 My.Forms.LOTW.ButtonDownloadReport.PerformClick()
-                Assert.True(ProgramHost.Attendi(Function() messaggi.Chiusi = 1))
+                Assert.True(ProgramHost.Attendi(Function() messaggi.Chiusi = messaggiAttesi))
                 verifica()
                 Return sito.Richieste(0)
             End Using
@@ -57,6 +57,7 @@ Public Class LotwLogBookTests
         ' Kept also when the window opens again and reads it first, with the earlier report's backup beside it.
         ScaricaReport(vuoto, Sub()
                                  My.Forms.LOTW.Close()
+                                 My.Forms.LOTW = Nothing
                                  ProgramHost.Principale().LOTWToolStripMenuItem.PerformClick()
                                  Assert.Equal(vuoto, IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi")))
                              End Sub)
@@ -70,7 +71,7 @@ Public Class LotwLogBookTests
                           Assert.Equal(prima, IO.File.ReadAllText(IO.Path.Combine(ProgramHost.CartellaDati, "lotwreport.adi")))
                           ' Its confirmations are read again.
                           Assert.Contains(ModuloDXCC.conferme, Function(q) q.entity = "JAPAN")
-                      End Sub)
+                      End Sub, messaggiAttesi:=2)
     End Sub
 
     <Fact>
