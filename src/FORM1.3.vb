@@ -516,7 +516,7 @@ Partial Public Class Form1
                 client.ReceiveTimeout = 3000
                 ' doRead runs on a thread-pool thread, so it must marshal any control updates back
                 ' to the UI thread.
-                client.GetStream.BeginRead(readBuffer, 0, BYTES_TO_READ, AddressOf doRead, Nothing)
+                client.GetStream.BeginRead(readBuffer, 0, BYTES_TO_READ, AddressOf doRead, client.GetStream)
 
                 ButtonINVIA.Enabled = True
                 TextBoxCOMMAND.Enabled = True

@@ -9,12 +9,13 @@ Partial Public Class Form1
     Private Sub doRead(ByVal ar As IAsyncResult)
         Dim received As Integer
         Try
-            ' If EndRead fails, received stays 0 and nothing is displayed.
-            received = client.GetStream().EndRead(ar)
+            ' If EndRead fails, received stays 0 and nothing is displayed. A read ends on the stream
+            ' it was started on, its state, and not on a later connection's.
+            received = DirectCast(ar.AsyncState, NetworkStream).EndRead(ar)
         Catch RE As Exception
         End Try
-        ' No bytes: the connection is closed (or this read belongs to an earlier one), so the loop
-        ' ends here rather than re-arming, at once and forever, on whichever client is current.
+        ' No bytes: the connection is closed (as an earlier one is at a reconnection), so the loop
+        ' ends here rather than re-arming at once and forever.
         If received = 0 Then Exit Sub
         If received > 0 Then
             ' Only the bytes received are decoded.
@@ -41,7 +42,7 @@ Partial Public Class Form1
         Try
             ' Re-arming here keeps the receive loop going after each chunk. If the stream is gone,
             ' the exception is swallowed and the loop stops.
-            client.GetStream().BeginRead(readBuffer, 0, BYTES_TO_READ, New AsyncCallback(AddressOf doRead), Nothing)
+            DirectCast(ar.AsyncState, NetworkStream).BeginRead(readBuffer, 0, BYTES_TO_READ, New AsyncCallback(AddressOf doRead), ar.AsyncState)
         Catch DE As Exception
         End Try
     End Sub
