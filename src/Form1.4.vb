@@ -59,7 +59,8 @@ Partial Public Class Form1
             writer.Write(msg & vbCrLf)
             writer.Flush()
         Catch SE As Exception
-            ' InvioComando shows the failure and does not log the command.
+            ' A failed send, or none for want of a connection, reaches InvioComando, which shows
+            ' the failure and does not log the command.
             Throw
         End Try
     End Sub
@@ -81,8 +82,6 @@ Partial Public Class Form1
             indicecomandi = lastcommand.Count
             Try
                 SendMessage(TextBoxCOMMAND.Text)
-                ' doRead alone reads; with no connection GetStream throws, and the message below says so.
-                client.GetStream()
                 ListBoxCOMANDI.Items.Add(Format(Now(), "HH:mm:ss") & "  >> " & TextBoxCOMMAND.Text)
                 TextBoxCOMMAND.Text = ""
             Catch SE As Exception
