@@ -16,190 +16,190 @@ Module ModuloElaborazioni
     ''' </summary>
     Public Function ElaborazioneFrequenza(Frequenza)
 
-        Dim phase As String = "X"
-        Dim band As String = "X"
+        Dim banda As String = "X"
+        Dim modo As String = "X"
 
         ' The first matching Case wins. Values in the gaps between ranges keep "X" for both
         ' results and change no counter. Case < 2000 also catches zero and negative values.
         Select Case Frequenza
             Case < 2000
-                phase = "160M"
+                banda = "160M"
                 cs160 += 1
                 If Frequenza < 1838 Then
-                    band = "CW"
+                    modo = "CW"
                     csCW += 1
                 ElseIf Frequenza >= 1838 And Frequenza < 1843 Then
-                    band = "DATA"
+                    modo = "DATA"
                     csRY += 1
                 ElseIf Frequenza >= 1843 Then
-                    band = "PHONE"
+                    modo = "PHONE"
                     csPH += 1
                 End If
 
             Case 3000 To 4000
-                phase = "80M"
+                banda = "80M"
                 cs80 += 1
                 If Frequenza < 3580 Then
-                    band = "CW"
+                    modo = "CW"
                     csCW += 1
                 ElseIf Frequenza >= 3580 And Frequenza < 3600 Then
-                    band = "DATA"
+                    modo = "DATA"
                     csRY += 1
                 ElseIf Frequenza >= 3600 Then
-                    band = "PHONE"
+                    modo = "PHONE"
                     csPH += 1
                 End If
 
             Case 5000 To 5900
-                phase = "60M"
+                banda = "60M"
                 cs60 += 1
                 If Frequenza < 5354 Then
-                    band = "CW"
+                    modo = "CW"
                     csCW += 1
                 ElseIf Frequenza >= 5354 And Frequenza < 5366 Then
-                    band = "PHONE"
+                    modo = "PHONE"
                     csPH += 1
                 ElseIf Frequenza >= 5366 Then
-                    band = "DATA"
+                    modo = "DATA"
                     csRY += 1
                 End If
 
             Case 6000 To 7500
-                phase = "40M"
+                banda = "40M"
                 cs40 += 1
                 If Frequenza < 7040 Then
-                    band = "CW"
+                    modo = "CW"
                     csCW += 1
                 ElseIf (Frequenza >= 7040 And Frequenza < 7050 Or Frequenza >= 7074 And Frequenza <= 7077) Then
-                    band = "DATA"
+                    modo = "DATA"
                     csRY += 1
                 ElseIf Frequenza >= 7050 Then
-                    band = "PHONE"
+                    modo = "PHONE"
                     csPH += 1
                 End If
 
             Case 9900 To 10500
-                phase = "30M"
+                banda = "30M"
                 cs30 += 1
                 If Frequenza < 10130 Then
-                    band = "CW"
+                    modo = "CW"
                     csCW += 1
                 ElseIf Frequenza >= 10130 Then
-                    band = "DATA"
+                    modo = "DATA"
                     csRY += 1
                 End If
 
             Case 14000 To 14500
-                phase = "20M"
+                banda = "20M"
                 cs20 += 1
                 If (Frequenza >= 14000 And Frequenza < 14070) Or (Frequenza >= 14099 And Frequenza < 14101) Then
-                    band = "CW" 'CW </14070 14101>
+                    modo = "CW" 'CW </14070 14101>
                     csCW += 1
                 ElseIf Frequenza >= 14070 And Frequenza < 14099 Then
-                    band = "DATA"
+                    modo = "DATA"
                     csRY += 1
                 ElseIf Frequenza >= 14101 Then
-                    band = "PHONE"
+                    modo = "PHONE"
                     csPH += 1
                 End If
 
             Case 17000 To 19000
-                phase = "17M"
+                banda = "17M"
                 cs17 += 1
                 If Frequenza < 18095 Then
-                    band = "CW"
+                    modo = "CW"
                     csCW += 1
                 ElseIf Frequenza >= 18095 And Frequenza < 18111 Then
-                    band = "DATA"
+                    modo = "DATA"
                     csRY += 1
                 ElseIf Frequenza >= 18111 Then
-                    band = "PHONE"
+                    modo = "PHONE"
                     csPH += 1
                 End If
 
             Case 21000 To 22000
-                phase = "15M"
+                banda = "15M"
                 cs15 += 1
                 If Frequenza < 21070 Then
-                    band = "CW"
+                    modo = "CW"
                     csCW += 1
                 ElseIf Frequenza >= 21070 And Frequenza < 21151 Then
-                    band = "DATA"
+                    modo = "DATA"
                     csRY += 1
                 ElseIf Frequenza >= 21151 Then
-                    band = "PHONE"
+                    modo = "PHONE"
                     csPH += 1
                 End If
 
             Case 24000 To 25000
-                phase = "12M"
+                banda = "12M"
                 cs12 += 1
                 If Frequenza > 24800 And Frequenza < 24915 Then
-                    band = "CW"
+                    modo = "CW"
                     csCW += 1
                 ElseIf Frequenza >= 24915 And Frequenza < 24931 Then
-                    band = "DATA"
+                    modo = "DATA"
                     csRY += 1
                 ElseIf Frequenza >= 24931 Then
-                    band = "PHONE"
+                    modo = "PHONE"
                     csPH += 1
                 End If
 
             Case 26000 To 30000
-                phase = "10M"
+                banda = "10M"
                 cs10 += 1
                 ' 10M has two CW stretches, below 28070 and 28200 to 28319, with DATA between
                 ' them.
                 If (Frequenza >= 26000 And Frequenza < 28070) Then
-                    band = "CW"
+                    modo = "CW"
                     csCW += 1
                 ElseIf (Frequenza >= 28070 And Frequenza < 28200) Then
-                    band = "DATA"
+                    modo = "DATA"
                     csRY += 1
                 ElseIf (Frequenza >= 28200 And Frequenza < 28320) Then
-                    band = "CW"
+                    modo = "CW"
                     csCW += 1
                 ElseIf (Frequenza >= 28320) Then
-                    band = "PHONE"
+                    modo = "PHONE"
                     csPH += 1
                 End If
 
             Case 50000 To 54000
-                phase = "6M"
+                banda = "6M"
                 cs6 += 1
                 ' 50400 itself fails this test and the PHONE test, so it falls through to DATA.
                 If (Frequenza >= 50000 And Frequenza < 50100) Or
                     (Frequenza > 50400 And Frequenza < 50500) Then
-                    band = "CW" '50.000~50.100
+                    modo = "CW" '50.000~50.100
                     csCW += 1
                 ElseIf (Frequenza >= 50100 And Frequenza < 50300) Or Frequenza >= 50500 Then
-                    band = "PHONE"
+                    modo = "PHONE"
                     csPH += 1
                 ElseIf Frequenza >= 50300 And Frequenza <= 50400 Then
-                    band = "DATA"
+                    modo = "DATA"
                     csRY += 1
                 End If
 
             Case 70000 To 71000
-                phase = "4M"
+                banda = "4M"
                 cs4 += 1
                 ' Lowercase "x" is not the same as the default "X" when compared case-sensitively.
-                band = "x"
+                modo = "x"
 
             ' 2M and UHF count only in csVU. 4M counts only in cs4.
             Case 140000 To 149000
-                phase = "2M"
-                band = "x"
+                banda = "2M"
+                modo = "x"
                 csVU += 1
 
             Case >= 430000
-                phase = "UHF"
-                band = "x"
+                banda = "UHF"
+                modo = "x"
                 csVU += 1
 
         End Select
-        Dim bandePhase() = {phase, band}      'This sub entry returns phase and band in an array
-        Return bandePhase
+        Dim bandaModo() = {banda, modo}      'This sub entry returns band and mode in an array
+        Return bandaModo
     End Function
 
     Public Function CercaLOTW(Nominativo As String)
@@ -214,58 +214,58 @@ Module ModuloElaborazioni
     End Function
 
     Public Function ElaboraNominativi(nominativo As String)
-        Dim nomidc, nomeDXCC, zona24, zonaCQ, continente, offsetfuso As String
+        Dim prefisso, nomeDXCC, continente, zonaITU, zonaCQ, numeroDXCC As String
 
         ' Prefixes are tried longest first, 4 down to 1 characters, so a more specific entry wins
         ' over a shorter one. A matched value needs at least five ";"-separated fields, or
         ' strarr(4) throws.
         If Form1.EntitaDXCC.ContainsKey(Mid(nominativo, 1, 4)) Then
-            nomidc = Mid(nominativo, 1, 4)
-            Dim strarr() As String = Form1.EntitaDXCC.Item(nomidc).Split(";")
+            prefisso = Mid(nominativo, 1, 4)
+            Dim strarr() As String = Form1.EntitaDXCC.Item(prefisso).Split(";")
             nomeDXCC = strarr(0)
-            zona24 = strarr(1)
-            zonaCQ = strarr(2)
-            continente = strarr(3)
-            offsetfuso = strarr(4)
+            continente = strarr(1)
+            zonaITU = strarr(2)
+            zonaCQ = strarr(3)
+            numeroDXCC = strarr(4)
 
         ElseIf Form1.EntitaDXCC.ContainsKey(Mid(nominativo, 1, 3)) Then
-            nomidc = Mid(nominativo, 1, 3)
-            Dim strarr() As String = Form1.EntitaDXCC.Item(nomidc).Split(";")
+            prefisso = Mid(nominativo, 1, 3)
+            Dim strarr() As String = Form1.EntitaDXCC.Item(prefisso).Split(";")
             nomeDXCC = strarr(0)
-            zona24 = strarr(1)
-            zonaCQ = strarr(2)
-            continente = strarr(3)
-            offsetfuso = strarr(4)
+            continente = strarr(1)
+            zonaITU = strarr(2)
+            zonaCQ = strarr(3)
+            numeroDXCC = strarr(4)
 
         ElseIf Form1.EntitaDXCC.ContainsKey(Mid(nominativo, 1, 2)) Then
-            nomidc = Mid(nominativo, 1, 2)
-            Dim strarr() As String = Form1.EntitaDXCC.Item(nomidc).Split(";")
+            prefisso = Mid(nominativo, 1, 2)
+            Dim strarr() As String = Form1.EntitaDXCC.Item(prefisso).Split(";")
             nomeDXCC = strarr(0)
-            zona24 = strarr(1)
-            zonaCQ = strarr(2)
-            continente = strarr(3)
-            offsetfuso = strarr(4)
+            continente = strarr(1)
+            zonaITU = strarr(2)
+            zonaCQ = strarr(3)
+            numeroDXCC = strarr(4)
 
         ElseIf Form1.EntitaDXCC.ContainsKey(Mid(nominativo, 1, 1)) Then
-            nomidc = Mid(nominativo, 1, 1)
-            Dim strarr() As String = Form1.EntitaDXCC.Item(nomidc).Split(";")
+            prefisso = Mid(nominativo, 1, 1)
+            Dim strarr() As String = Form1.EntitaDXCC.Item(prefisso).Split(";")
             nomeDXCC = strarr(0)
-            zona24 = strarr(1)
-            zonaCQ = strarr(2)
-            continente = strarr(3)
-            offsetfuso = strarr(4)
+            continente = strarr(1)
+            zonaITU = strarr(2)
+            zonaCQ = strarr(3)
+            numeroDXCC = strarr(4)
 
         Else
-            nomidc = Nothing
+            prefisso = Nothing
             nomeDXCC = Nothing
-            zona24 = Nothing
-            zonaCQ = Nothing
             continente = Nothing
-            ' With no match, the offset is "0" while every other field is Nothing.
-            offsetfuso = CStr(0)
+            zonaITU = Nothing
+            zonaCQ = Nothing
+            ' With no match, the DXCC number is "0" while every other field is Nothing.
+            numeroDXCC = "0"
 
         End If
-        Return New String() {nomidc, nomeDXCC, zona24, zonaCQ, continente, offsetfuso}     ' Add datas in the return 2.2a
+        Return New String() {prefisso, nomeDXCC, continente, zonaITU, zonaCQ, numeroDXCC}     ' Add datas in the return 2.2a
     End Function
 
     Public Sub CaricaNominativiLOTW()
@@ -310,7 +310,7 @@ Module ModuloElaborazioni
     Public Sub CaricaEntitaDXCC()
         Form1.EntitaDXCC.Clear()
         'Datas in database are stored this way 
-        ' CALLSIGN=ENTITY NAME(Tr), 24ZOne, CQ zone, continent, time zone, ITU zone, [Lat, Long]
+        ' CALLSIGN=ENTITY NAME;continent;ITU zone;CQ zone;DXCC number
 
         If IO.File.Exists(Form1.CartellaROAMING & "\entities.ini") Then
             Dim EntitaDXCCArray() As String = IO.File.ReadAllText(Form1.CartellaROAMING & "\entities.ini").Split(vbLf.ToCharArray)
