@@ -683,11 +683,11 @@ Public Class LOTW
 
     End Function
 
-    Private Sub TextBoxLOTWuser_TextChanged(sender As Object, e As System.EventArgs) Handles TextBoxCallsing.TextChanged
+    Private Sub TextBoxCallsing_TextChanged(sender As Object, e As System.EventArgs) Handles TextBoxCallsing.TextChanged
 
         ' Index 0 holds the LoTW-user flag and index 1 the last upload date.
         Dim datiLOTW = ModuloElaborazioni.CercaLOTW(TextBoxCallsing.Text.Trim)
-        Dim LOTWuser As Boolean = datiLOTW(0)
+        Dim UtenteLoTW As Boolean = datiLOTW(0)
 
         Dim dataupload As Date = datiLOTW(1)
 
@@ -697,7 +697,7 @@ Public Class LOTW
         If arraynominativi(5) <> 0 Then
             Dim stringa1 As String = arraynominativi(1).trim & " - Continent: " & arraynominativi(2).trim & " - ITU zone: " & arraynominativi(3).trim & " - CQ zone: " & arraynominativi(4).trim & " - DXCC: " & arraynominativi(5).trim
 
-            If LOTWuser = True Then
+            If UtenteLoTW = True Then
                 TextBoxLOTWinfo.Text = "LOTW user, last upload " & dataupload & " > " + stringa1
             Else
                 TextBoxLOTWinfo.Text = stringa1

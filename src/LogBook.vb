@@ -75,7 +75,7 @@ Public Class LogBook
                 Dim numscritta As Integer
                 ' Stays "?" until a PROGRAMID field is found, then keeps that value for the rest
                 ' of the log.
-                Dim nomefile As String = "?"
+                Dim nomeProgramma As String = "?"
                 Dim phone As Integer
                 Dim cw As Integer
                 Dim data As Integer
@@ -93,9 +93,9 @@ Public Class LogBook
                         ' is 11+2+1 = 14 characters past the tag for a two-digit length and 13 for
                         ' one digit. For example, "<PROGRAMID:5>ABCDE" gives "ABCDE".
                         If Not numscritta < 10 Then
-                            nomefile = Mid(v, InStr(v.ToLower(), "<programid:") + 14, numscritta).Trim
+                            nomeProgramma = Mid(v, InStr(v.ToLower(), "<programid:") + 14, numscritta).Trim
                         Else
-                            nomefile = Mid(v, InStr(v.ToLower(), "<programid:") + 13, numscritta).Trim
+                            nomeProgramma = Mid(v, InStr(v.ToLower(), "<programid:") + 13, numscritta).Trim
                         End If
                     End If
 
@@ -195,11 +195,11 @@ Public Class LogBook
                     ' The list is rebuilt on every record, so after the loop it holds the final
                     ' totals, and the rows loaded from resources are gone.
                     ListView2.Items.Clear()
-                    ListView2.Items.Add("LOG from:").SubItems.Add(nomefile)
+                    ListView2.Items.Add("LOG from:").SubItems.Add(nomeProgramma)
                     ListView2.Items.Add("Phone total QSL").SubItems.Add(phone)
                     ListView2.Items.Add("CW total QSL").SubItems.Add(cw)
                     ListView2.Items.Add("Digital total QSL").SubItems.Add(data)
-                    ListView2.Items.Add("TOTAL:").SubItems.Add(cw + data + phone).ToString()
+                    ListView2.Items.Add("TOTAL:").SubItems.Add(cw + data + phone)
                 Next v
             End Using
 
@@ -252,12 +252,12 @@ Public Class LogBook
     ''' Lists the bands in conferme for the selected entity in any mode, each band once. The sort is
     ''' by string, so "10M" comes before "160M" and "20M".
     ''' </summary>
-    Private Sub ListBoxMIX_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxMIXED.SelectedIndexChanged
+    Private Sub ListBoxMIXED_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxMIXED.SelectedIndexChanged
         Dim Lista As New List(Of String)
         For Each k As QSL In conferme
-            Dim sp_test As String = CStr(ListBoxMIXED.SelectedItem)
+            Dim entitaScelta As String = CStr(ListBoxMIXED.SelectedItem)
             ' Entity names are compared trimmed and without regard to case.
-            If k.entity.ToUpper().Trim = sp_test.ToUpper().Trim Then
+            If k.entity.ToUpper().Trim = entitaScelta.ToUpper().Trim Then
                 If Not Lista.Contains(k.banda) Then Lista.Add(k.banda)
             End If
         Next
@@ -273,10 +273,10 @@ Public Class LogBook
     Private Sub ListBoxPH_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxPH.SelectedIndexChanged
         Dim Lista As New List(Of String)
         For Each k As QSL In conferme
-            Dim sp_test As String = CStr(ListBoxPH.SelectedItem)
+            Dim entitaScelta As String = CStr(ListBoxPH.SelectedItem)
             ' Only confirmations whose modo is "PHONE" count, which is the same label Visualizza
             ' gives phone modes.
-            If k.entity.ToUpper().Trim = sp_test.ToUpper().Trim And k.modo = "PHONE" Then
+            If k.entity.ToUpper().Trim = entitaScelta.ToUpper().Trim And k.modo = "PHONE" Then
                 If Not Lista.Contains(k.banda) Then Lista.Add(k.banda)
             End If
         Next
@@ -292,8 +292,8 @@ Public Class LogBook
     Private Sub ListBoxCW_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxCW.SelectedIndexChanged
         Dim Lista As New List(Of String)
         For Each k As QSL In conferme
-            Dim sp_test As String = CStr(ListBoxCW.SelectedItem)
-            If k.entity.ToUpper().Trim = sp_test.ToUpper().Trim And k.modo = "CW" Then
+            Dim entitaScelta As String = CStr(ListBoxCW.SelectedItem)
+            If k.entity.ToUpper().Trim = entitaScelta.ToUpper().Trim And k.modo = "CW" Then
                 If Not Lista.Contains(k.banda) Then Lista.Add(k.banda)
             End If
         Next
@@ -309,9 +309,9 @@ Public Class LogBook
     Private Sub ListBoxRY_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxRY.SelectedIndexChanged
         Dim Lista As New List(Of String)
         For Each k As QSL In conferme
-            Dim sp_test As String = CStr(ListBoxRY.SelectedItem)
+            Dim entitaScelta As String = CStr(ListBoxRY.SelectedItem)
             ' Both "DATA" and "IMMAGE" confirmations count as digital.
-            If k.entity.ToUpper().Trim = sp_test.ToUpper().Trim And (k.modo = "DATA" Or k.modo = "IMMAGE") Then
+            If k.entity.ToUpper().Trim = entitaScelta.ToUpper().Trim And (k.modo = "DATA" Or k.modo = "IMMAGE") Then
                 If Not Lista.Contains(k.banda) Then Lista.Add(k.banda)
             End If
         Next

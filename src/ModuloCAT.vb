@@ -4,11 +4,11 @@ Module ModuloCAT
         Dim modo As String = ""
         Dim VFO As String = ""
         Dim ptt As Boolean
-        Dim colorRed As Color = Color.Black
+        Dim colore As Color = Color.Black
         Try
             ' rigctld replies are LF-separated lines; trimming the outer LFs first avoids empty
             ' entries at either end.
-            Dim datiSplit As String() = dati.Trim(Chr(10)).Split(Chr(10))
+            Dim datiSplit As String() = dati.Trim(vbLf).Split(vbLf)
             For Each datoSplit In datiSplit
                 Select Case True
                     Case datoSplit.StartsWith("get_freq:-Frequency: ")
@@ -25,7 +25,7 @@ Module ModuloCAT
                         ptt = datoSplit.Replace("get_ptt:-PTT: ", "").Replace("-RPRT 0", "").Trim() 'ptt
                 End Select
             Next
-            If ptt = True Then colorRed = Color.Red
+            If ptt = True Then colore = Color.Red
             ' Hz to display, e.g. "14074000" becomes "14.074000", then "14.074,000"; an empty
             ' frequency makes the Insert below throw.
             If frequenza.Length >= 7 = True Then frequenza = frequenza.Insert(frequenza.Length - 6, ".")
@@ -34,22 +34,22 @@ Module ModuloCAT
                 Form1.GroupBoxA.Enabled = True
                 Form1.GroupBoxB.Enabled = False
                 Form1.LabelVFOA.Text = frequenza
-                Form1.LabelVFOA.ForeColor = colorRed
+                Form1.LabelVFOA.ForeColor = colore
                 Form1.LabelModeA.Text = modo
             ElseIf VFO = "B" Then
                 Form1.GroupBoxA.Enabled = False
                 Form1.GroupBoxB.Enabled = True
                 Form1.LabelVFOB.Text = frequenza
-                Form1.LabelVFOB.ForeColor = colorRed
+                Form1.LabelVFOB.ForeColor = colore
                 Form1.LabelModeB.Text = modo
             End If
             ' Drops the last digit for the status line, e.g. "14.074,00".
             frequenza = frequenza.Remove(frequenza.Length - 1)
             Form1.StatusLabelRadio.Text = "VFO " & VFO & ": " & frequenza & "kHz " & modo
-            Form1.StatusLabelRadio.ForeColor = colorRed
+            Form1.StatusLabelRadio.ForeColor = colore
         Catch ex As Exception
             Form1.StatusLabelRadio.Text = "..."
-            Form1.StatusLabelRadio.ForeColor = colorRed
+            Form1.StatusLabelRadio.ForeColor = colore
         End Try
     End Sub
     ''' <summary>
@@ -64,8 +64,8 @@ Module ModuloCAT
             Form1.TimerHAMLIB.Interval = 1111
         End If
         'Avvio rigctld.exe
-        Dim rigctldID As Process() = Process.GetProcessesByName("rigctld")
-        If rigctldID.Length > 0 And impostazioni <> Nothing Then
+        Dim rigctldAperti As Process() = Process.GetProcessesByName("rigctld")
+        If rigctldAperti.Length > 0 And impostazioni <> Nothing Then
             MsgBox("Un istanza di HAMLIB è gia aperta da un altro software")
         Else
             Dim rigctldStartInfo As New System.Diagnostics.ProcessStartInfo("hamlib\bin\rigctld.exe", impostazioni)

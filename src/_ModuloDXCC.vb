@@ -20,15 +20,13 @@ Module ModuloDXCC
     ''' </summary>
     Sub ElaboraDXCC()
 
-        Dim MIXfile As Boolean = True
         conferme.Clear()
 
-        ' MIXfile is always True, so this case means MIXadif is on and logbook entries follow the
-        ' report ones.
+        ' This case means MIXadif is on and logbook entries follow the report ones.
         Select Case My.Settings.MIXadif
             Case False
                 ElaboraLOTWreport()
-            Case MIXfile
+            Case True
                 ElaboraLOTWreport()
                 ElaboraLOGBOOK()
         End Select
@@ -68,7 +66,7 @@ Module ModuloDXCC
             ' Records split only on lower-case <eor>. Lines split on CR alone, so every line but
             ' the first starts with LF.
             ar = Regex.Split(lotwRaw, "<eor>")
-            righe = lotwRaw.Split(Chr(13))
+            righe = lotwRaw.Split(vbCr)
             For i As Integer = 0 To righe.Length - 1
                 Dim riga As String = righe(i)
                 ' CONTROLLO CHE NELL'INTESTAZIONE SIA PRESENTE LA DATA DEL REPORT
@@ -99,7 +97,7 @@ Module ModuloDXCC
 
             Dim confirm As New QSL
 
-            Dim righe_record As String() = singlerecord.Split(Chr(13))
+            Dim righe_record As String() = singlerecord.Split(vbCr)
             For Each riga As String In righe_record
                 Select Case True
                     Case riga.Contains("<DXCC:")            ' ENTITY CODE
@@ -152,14 +150,14 @@ Module ModuloDXCC
         For Each singlerecord As String In ar
 
             Dim confirm As New QSL,
-                eraCall As String = ""
+                nominativo As String = ""
 
             Dim righe_record As String() = singlerecord.ToUpper.Split("<"c)
             For Each riga As String In righe_record
                 Select Case True
                     Case riga.Contains("CALL:")
 
-                        eraCall = Mid(riga, InStr(riga, ">") + 1).Trim
+                        nominativo = Mid(riga, InStr(riga, ">") + 1).Trim
 
                     Case riga.StartsWith("DXCC:")            ' ENTITY CODE (not MY_DXCC)
 
@@ -191,7 +189,7 @@ Module ModuloDXCC
 
             ' Runs before the DXCC check, so a piece without CALL passes an empty call.
             If confirm.entity = "" Then
-                confirm.entity = ElaboraNominativi(eraCall)(1)
+                confirm.entity = ElaboraNominativi(nominativo)(1)
             End If
 
             If confirm.DXCCn <> Nothing Then
