@@ -369,19 +369,18 @@ Partial Public Class Form1
                 ' Keeps everything up to one digit after the first dot. For example, "14025.0
                 ' K1ABC": the dot is at position 6, Remove(8) keeps "14025.0 ", and Trim gives
                 ' "14025.0".
-                Dim dxCall As String = Riga.Remove(InStr(Riga, ".") + 2).Trim
+                Dim dxFreq As String = Riga.Remove(InStr(Riga, ".") + 2).Trim
                 ' The callsign field starts two positions after the dot and is read as 13
                 ' characters.
                 Dim CallLotw As String = Mid(Riga, InStr(Riga, ".") + 3, 13).Trim
-                Dim CallLotwShort As String = Mid(CallLotw, 1, 4)
-                Dim DxCallD As Decimal
-                Dim lOTW As Boolean
-                Dim nominativiDX
+                Dim DxFreqD As Decimal
+                Dim utenteLOTW As Boolean
+                Dim DatiNominativo
 
-                If IsNumeric(dxCall) Then
+                If IsNumeric(dxFreq) Then
                     ' CDec parses with the current culture, so the dot is swapped for the
                     ' culture's decimal separator.
-                    DxCallD = CDec(dxCall.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
+                    DxFreqD = CDec(dxFreq.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
                 Else
                     Exit Sub
                 End If
@@ -392,34 +391,30 @@ Partial Public Class Form1
                 ' This holds only while the raw line is 82 characters or shorter, because PadRight
                 ' never truncates.
                 Riga = Riga.PadRight(82)
-                lOTW = CercaLOTW(CallLotw)(0)
-                nominativiDX = ElaboraNominativi(CallLotw)
+                utenteLOTW = CercaLOTW(CallLotw)(0)
+                DatiNominativo = ElaboraNominativi(CallLotw)
 
-                Dim tooltiptext As String = Nothing
-                If nominativiDX(5) <> 0 Then tooltiptext = nominativiDX(1) & "Continent: " & nominativiDX(2) & "ITU zone: " & nominativiDX(3) & "CQ zone: " & nominativiDX(4) & "DXCC: " & nominativiDX(5)
+                Dim informazioni As String = Nothing
+                If DatiNominativo(5) <> 0 Then informazioni = DatiNominativo(1) & "Continent: " & DatiNominativo(2) & "ITU zone: " & DatiNominativo(3) & "CQ zone: " & DatiNominativo(4) & "DXCC: " & DatiNominativo(5)
 
-                If lOTW = True Then
-                    DxElaborato = Riga & " < LOTW < " & tooltiptext
+                If utenteLOTW = True Then
+                    DxElaborato = Riga & " < LOTW < " & informazioni
                 Else
-                    DxElaborato = Riga & "        < " & tooltiptext
+                    DxElaborato = Riga & "        < " & informazioni
                 End If
 
                 ' The entity's number that the row shows after "DXCC: ", and 0 for an unknown call,
                 ' whose row has none.
-                Dim DXCCvalue As Integer = nominativiDX(5)
+                Dim DXCCvalue As Integer = DatiNominativo(5)
 
-                Dim stringacalldx As String
-
-                ' Starts at column 92, the last space of the marker, and Trim drops it.
-                stringacalldx = Mid(DxElaborato, 92, 35).Trim
 
                 Dim vettorefrequenza
 
-                vettorefrequenza = ElaborazioneFrequenza(DxCallD)
+                vettorefrequenza = ElaborazioneFrequenza(DxFreqD)
 
                 banda = vettorefrequenza(0)
                 modo = vettorefrequenza(1)
-                If CDbl(DXCCvalue) = 0 Or IsNothing(DXCCvalue) Then
+                If DXCCvalue = 0 Or IsNothing(DXCCvalue) Then
                     ColoreDX = Color.Gray
                 Else
                     ColoreDX = Color.Red

@@ -33,9 +33,9 @@ Partial Public Class Form1
     ''' settings and confirmations.
     ''' </summary>
     Sub custom() Handles ToolStripSplitButtonShowCUSTOM.ButtonClick
-        ' Called with 0 before the lists change and with 1 after the rebuild. Keep this pair
+        ' Called with False before the lists change and with True after the rebuild. Keep this pair
         ' around all list changes.
-        TogliMettiLV(0)
+        TogliMettiLV(False)
         MyListViewCustom.Items.Clear()
         MyListViewCustomCW.Items.Clear()
         MyListViewCustomPH.Items.Clear()
@@ -74,7 +74,7 @@ Partial Public Class Form1
                 ColoreSPOT = Color.Gray
             Else
                 ColoreSPOT = Color.Red
-                Dim CICLO As Boolean = False
+                Dim BandaConfermata As Boolean = False
                 ' Colour rule for a known country, checked against every confirmation. White means
                 ' this country, band and mode are all confirmed, and the search stops there. Green
                 ' means the country is confirmed on this band in another mode. Yellow means the
@@ -86,23 +86,23 @@ Partial Public Class Form1
                         Exit For
                     ElseIf CONFIRMED.DXCCn = SPOT.DXCCn And CONFIRMED.banda = SPOT.Banda Then
                         ColoreSPOT = Color.Green
-                        ' CICLO records a band match so that a later confirmation on another band
+                        ' BandaConfermata records a band match so that a later confirmation on another band
                         ' cannot turn Green back into Yellow. A later exact match can still raise
                         ' it to White.
-                        CICLO = True
-                    ElseIf CONFIRMED.DXCCn = SPOT.DXCCn And CICLO = False Then
+                        BandaConfermata = True
+                    ElseIf CONFIRMED.DXCCn = SPOT.DXCCn And BandaConfermata = False Then
                         ColoreSPOT = Color.Yellow
                     End If
                 Next
             End If
             ' Set when the callsign matches a filter entry. Each spot starts unfiltered.
-            Dim FLAGascolta As Boolean = False
+            Dim Ignorato As Boolean = False
             For Each [CALL] As String In My.Settings.FilterCALL
                 ' Contains is a substring test, so a filter entry matches every callsign that
                 ' contains it anywhere. The first matching entry diverts the spot, and further
                 ' entries are not checked.
                 If SPOT.Nominativo.Contains([CALL]) Then
-                    FLAGascolta = True
+                    Ignorato = True
                     ' The ignored list gets the bare text without the appendix. It keeps the
                     ' confirmation colour worked out above.
                     ListViewIgnored.Items.Add(SPOT.testo).ForeColor = ColoreSPOT
@@ -114,15 +114,15 @@ Partial Public Class Form1
             ' Ignored countries and, when so set, confirmed spots stay out of the lists too, as
             ' when they arrived.
             For Each paese As String In My.Settings.FilterCountry
-                If Not FLAGascolta AndAlso SPOT.Entità <> Nothing AndAlso SPOT.Entità.Trim = paese.Trim Then
-                    FLAGascolta = True
+                If Not Ignorato AndAlso SPOT.Entità <> Nothing AndAlso SPOT.Entità.Trim = paese.Trim Then
+                    Ignorato = True
                     ListViewIgnored.Items.Add(SPOT.testo).ForeColor = ColoreSPOT
                 End If
             Next
-            If My.Settings.ignoreCNFD And ColoreSPOT = Color.White Then FLAGascolta = True
+            If My.Settings.ignoreCNFD And ColoreSPOT = Color.White Then Ignorato = True
             ' Filtered spots go only to the ignored list and never to the band, mode, custom or
             ' new-one lists.
-            If FLAGascolta = False Then
+            If Ignorato = False Then
                 VisualizzatoreSPOT(SPOT, ColoreSPOT)
             End If
         Next
@@ -144,7 +144,7 @@ Partial Public Class Form1
         contatori()
         RidimensionaScorriLV("x")
 
-        TogliMettiLV(1)
+        TogliMettiLV(True)
     End Sub
     ''' <summary>
     ''' Adds one spot to the all-DX list, to its mode list and, if its band and mode are selected,
@@ -161,7 +161,7 @@ Partial Public Class Form1
 
         ' Becomes True once the spot has been placed in a custom list. It gates the new-one lists
         ' below.
-        Dim custom As Boolean = 0
+        Dim custom As Boolean = False
         myListViewAllDX.Items.Add(testoSPOT).ForeColor = ColoreSPOT
 
 #End Region
@@ -189,15 +189,15 @@ Partial Public Class Form1
                     If My.Settings.customCW And SPOT.Modo = "CW" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomCW.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customPH And SPOT.Modo = "PHONE" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomPH.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customRY And SPOT.Modo = "DATA" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomRY.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     End If
                 End If
             Case "80M"
@@ -205,15 +205,15 @@ Partial Public Class Form1
                     If My.Settings.customCW And SPOT.Modo = "CW" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomCW.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customPH And SPOT.Modo = "PHONE" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomPH.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customRY And SPOT.Modo = "DATA" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomRY.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     End If
                 End If
             Case "60M"
@@ -221,15 +221,15 @@ Partial Public Class Form1
                     If My.Settings.customCW And SPOT.Modo = "CW" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomCW.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customPH And SPOT.Modo = "PHONE" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomPH.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customRY And SPOT.Modo = "DATA" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomRY.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     End If
                 End If
             Case "40M"
@@ -237,15 +237,15 @@ Partial Public Class Form1
                     If My.Settings.customCW And SPOT.Modo = "CW" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomCW.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customPH And SPOT.Modo = "PHONE" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomPH.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customRY And SPOT.Modo = "DATA" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomRY.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     End If
                 End If
             ' This band has no PHONE branch, so phone spots on 30M never enter the custom lists,
@@ -255,11 +255,11 @@ Partial Public Class Form1
                     If My.Settings.customCW And SPOT.Modo = "CW" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomCW.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customRY And SPOT.Modo = "DATA" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomRY.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     End If
                 End If
             Case "20M"
@@ -267,15 +267,15 @@ Partial Public Class Form1
                     If My.Settings.customCW And SPOT.Modo = "CW" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomCW.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customPH And SPOT.Modo = "PHONE" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomPH.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customRY And SPOT.Modo = "DATA" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomRY.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     End If
                 End If
             Case "17M"
@@ -283,15 +283,15 @@ Partial Public Class Form1
                     If My.Settings.customCW And SPOT.Modo = "CW" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomCW.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customPH And SPOT.Modo = "PHONE" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomPH.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customRY And SPOT.Modo = "DATA" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomRY.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     End If
                 End If
             Case "15M"
@@ -299,15 +299,15 @@ Partial Public Class Form1
                     If My.Settings.customCW And SPOT.Modo = "CW" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomCW.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customPH And SPOT.Modo = "PHONE" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomPH.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customRY And SPOT.Modo = "DATA" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomRY.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     End If
                 End If
             Case "12M"
@@ -315,15 +315,15 @@ Partial Public Class Form1
                     If My.Settings.customCW And SPOT.Modo = "CW" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomCW.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customPH And SPOT.Modo = "PHONE" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomPH.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customRY And SPOT.Modo = "DATA" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomRY.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     End If
                 End If
             Case "10M"
@@ -331,15 +331,15 @@ Partial Public Class Form1
                     If My.Settings.customCW And SPOT.Modo = "CW" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomCW.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customPH And SPOT.Modo = "PHONE" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomPH.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customRY And SPOT.Modo = "DATA" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomRY.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     End If
                 End If
             Case "6M"
@@ -347,15 +347,15 @@ Partial Public Class Form1
                     If My.Settings.customCW And SPOT.Modo = "CW" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomCW.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customPH And SPOT.Modo = "PHONE" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomPH.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customRY And SPOT.Modo = "DATA" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomRY.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     End If
                 End If
             ' Any band text not named in the cases above falls here and is governed by customVU
@@ -365,15 +365,15 @@ Partial Public Class Form1
                     If My.Settings.customCW And SPOT.Modo = "CW" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomCW.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customPH And SPOT.Modo = "PHONE" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomPH.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     ElseIf My.Settings.customRY And SPOT.Modo = "DATA" Then
                         MyListViewCustom.Items.Add(testoSPOT).ForeColor = ColoreSPOT
                         MyListViewCustomRY.Items.Add(testoSPOT).ForeColor = ColoreSPOT
-                        custom = 1
+                        custom = True
                     End If
                 End If
         End Select

@@ -122,7 +122,7 @@ Partial Public Class Form1
 
     Private Sub txtCommand_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBoxCOMMAND.KeyPress
         ' Enter (character 13) sends the command.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = vbCr Then
             InvioComando(sender, e)
         End If
     End Sub
@@ -164,8 +164,7 @@ Partial Public Class Form1
         Next
     End Sub
     Public Sub Colorazione(ByVal rtb As RichTextBox, ByVal LineIndex As Integer, ByVal lStart As Integer)
-        Dim lunLinea As String = rtb.Lines(LineIndex)
-        Dim lineaNumero As Integer = 0
+        Dim testoLinea As String = rtb.Lines(LineIndex)
         ' The caret position is saved and restored below, so recolouring does not move the typing
         ' position.
         Dim selPosAttuale As Integer = rtb.SelectionStart
@@ -173,7 +172,7 @@ Partial Public Class Form1
         ' the end. Skipping the release would leave the box frozen.
         LockWindowUpdate(rtb.Handle.ToInt32)
         rtb.SelectionStart = lStart
-        rtb.SelectionLength = lunLinea.Length
+        rtb.SelectionLength = testoLinea.Length
         rtb.SelectionColor = Color.Black
         Dim startPrimaDelColoring As Integer = rtb.SelectionStart
         rtb.SelectAll()
@@ -343,24 +342,23 @@ Partial Public Class Form1
         StatusAutoANN.Enabled = False
         StatusAutoSPOT.Enabled = False
         ButtonSTAT.Enabled = False
-        Dim testoConn = New Font(RichTextBoxTerminale.Font, FontStyle.Italic)
-        Dim testo = New Font(MiniScreen.RichTextBox1.Font, FontStyle.Italic)
+        Dim fontTerminale = New Font(RichTextBoxTerminale.Font, FontStyle.Italic)
+        Dim fontMiniScreen = New Font(MiniScreen.RichTextBox1.Font, FontStyle.Italic)
         RichTextBoxTerminale.SelectionColor = Color.DeepSkyBlue
-        RichTextBoxTerminale.SelectionFont = testoConn
+        RichTextBoxTerminale.SelectionFont = fontTerminale
         MiniScreen.RichTextBox1.SelectionColor = Color.DeepSkyBlue
-        MiniScreen.RichTextBox1.SelectionFont = testo
-        Dim ss As System.TimeSpan
+        MiniScreen.RichTextBox1.SelectionFont = fontMiniScreen
+        Dim durataConnessione As System.TimeSpan
         ' Elapsed time since onlinetime is used for the session summary below.
-        ss = Now.Subtract(onlinetime)
+        durataConnessione = Now.Subtract(onlinetime)
         If linguaggio = "ita" Then
-            Dim nomissconosciuti As Integer = NominativiSconosciuti.Count
-            If nomissconosciuti = 0 Then
-                RichTextBoxTerminale.AppendText(vbCrLf & "Disconnesso, SPOT ricevuti: " & ListaSPOT.Count & " in " & Int(ss.TotalMinutes) & " minuti.")
+            If NominativiSconosciuti.Count = 0 Then
+                RichTextBoxTerminale.AppendText(vbCrLf & "Disconnesso, SPOT ricevuti: " & ListaSPOT.Count & " in " & Int(durataConnessione.TotalMinutes) & " minuti.")
             Else
-                RichTextBoxTerminale.AppendText(vbCrLf & "Disconnesso, SPOT ricevuti: " & ListaSPOT.Count & " in " & Int(ss.TotalMinutes) & " minuti, nominativi sconosciuti: " & NominativiSconosciuti.Count)
+                RichTextBoxTerminale.AppendText(vbCrLf & "Disconnesso, SPOT ricevuti: " & ListaSPOT.Count & " in " & Int(durataConnessione.TotalMinutes) & " minuti, nominativi sconosciuti: " & NominativiSconosciuti.Count)
             End If
         Else
-            RichTextBoxTerminale.AppendText(vbCrLf & "Disconected, total SPOT: " & ListaSPOT.Count & " in " & Int(ss.TotalMinutes) & " minutes.")
+            RichTextBoxTerminale.AppendText(vbCrLf & "Disconected, total SPOT: " & ListaSPOT.Count & " in " & Int(durataConnessione.TotalMinutes) & " minutes.")
         End If
     End Sub
 

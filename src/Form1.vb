@@ -117,7 +117,7 @@ Partial Public Class Form1
 
                 ' Read without the piece's leading LF, so a 12-character prefix such as "To LOCAL de "
                 ' keeps its last character.
-                Dim vbCrlfcheckDEDX As String = Mid(s.Trim(vbLf), 1, 12)
+                Dim prefissoRiga As String = Mid(s.Trim(vbLf), 1, 12)
 
                 ' The caret goes to the end with no selection: a search's selection would run past
                 ' the end, and Mono then throws reading SelectionColor.
@@ -126,7 +126,7 @@ Partial Public Class Form1
                 ' later plain appends unaffected.
                 Dim RichTextBoxTerminaleSelectionColor As Color = RichTextBoxTerminale.SelectionColor
                 Dim MiniScreenSelectionColor As Color = MiniScreen.RichTextBox1.SelectionColor
-                If vbCrlfcheckDEDX.ToUpper.Trim(vbLf).StartsWith("DX DE ") Then
+                If prefissoRiga.ToUpper.Trim(vbLf).StartsWith("DX DE ") Then
 
                     ElaboraSPOT(s.Trim())
                     RichTextBoxTerminale.SelectionColor = ColoreSPOT
@@ -135,14 +135,14 @@ Partial Public Class Form1
                     MiniScreen.RichTextBox1.AppendText(s)
                     ' SPOTur is incremented even when ElaboraSPOT fails to parse the line.
                     SPOTur += 1
-                ElseIf IsNumeric(Mid(vbCrlfcheckDEDX, 1, 9)) Then
+                ElseIf IsNumeric(Mid(prefissoRiga, 1, 9)) Then
                     ElaboraDX(s.Trim(vbLf))
                     RichTextBoxTerminale.SelectionColor = ColoreDX
                     MiniScreen.RichTextBox1.SelectionColor = ColoreDX
                     RichTextBoxTerminale.AppendText(s)
                     MiniScreen.RichTextBox1.AppendText(s)
 
-                ElseIf vbCrlfcheckDEDX.ToLower.Contains("to all de ") Then ' inizio elaborazione ANN
+                ElseIf prefissoRiga.ToLower.Contains("to all de ") Then ' inizio elaborazione ANN
 
                     RichTextBoxTerminale.SelectionColor = Color.Cyan
                     MiniScreen.RichTextBox1.SelectionColor = Color.Cyan
@@ -177,7 +177,7 @@ Partial Public Class Form1
                         MsgBox(nomin & " ti ha citato in un annuncio" & vbCrLf & nomin & " had tag you in an announce", MsgBoxStyle.Exclamation)
                     End If
 
-                ElseIf vbCrlfcheckDEDX.ToLower.Contains("to local de ") Then 'rintraccio annunci locali annunci
+                ElseIf prefissoRiga.ToLower.Contains("to local de ") Then 'rintraccio annunci locali annunci
                     RichTextBoxTerminale.SelectionColor = Color.Cyan
                     MiniScreen.RichTextBox1.SelectionColor = Color.Cyan
                     RichTextBoxTerminale.AppendText(s)
@@ -203,7 +203,7 @@ Partial Public Class Form1
                     End If
 
 
-                ElseIf vbCrlfcheckDEDX.ToLower.Contains("wwv de ") Or vbCrlfcheckDEDX.ToLower.Contains("wcy de ") Then
+                ElseIf prefissoRiga.ToLower.Contains("wwv de ") Or prefissoRiga.ToLower.Contains("wcy de ") Then
                     RichTextBoxTerminale.SelectionColor = Color.HotPink
                     MiniScreen.RichTextBox1.SelectionColor = Color.HotPink
                     RichTextBoxTerminale.AppendText(s)
