@@ -7,9 +7,9 @@ Public Class Aggiornamento
     Private Sub Aggiornamento_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LabelVersioneInstallata.Text = My.Application.Info.Version.ToString
         If IO.File.Exists(Form1.CartellaROAMING & "\dxfc-version.txt") Then
-            Dim outStream As IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(Form1.CartellaROAMING & "\dxfc-version.txt")
-            Dim rowVers As String = outStream.ReadLine
-            outStream.Close()
+            Dim lettore As IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(Form1.CartellaROAMING & "\dxfc-version.txt")
+            Dim rowVers As String = lettore.ReadLine
+            lettore.Close()
             If rowVers IsNot Nothing AndAlso rowVers.Contains("DXFC last version is:") Then
                 LabelUltimaVersione.Text = Mid(rowVers, InStr(rowVers, ":") + 1).Trim
             Else

@@ -47,10 +47,10 @@ Partial Public Class Form1
             Dim versDXFC As String
 
             If File.Exists(CartellaROAMING & "\dxfc-version.txt") Then
-                Dim outStream As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(CartellaROAMING & "\dxfc-version.txt")
+                Dim lettore As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(CartellaROAMING & "\dxfc-version.txt")
 
-                rowVers = outStream.ReadLine
-                outStream.Close()
+                rowVers = lettore.ReadLine
+                lettore.Close()
 
                 If rowVers IsNot Nothing AndAlso (rowVers.Contains("DXFC last version is:") = True) Then
                     'E' effettivamente il file corretto, recupero la versione online
@@ -126,9 +126,9 @@ Partial Public Class Form1
                 intestazione = "Close?"
             End If
 
-            Dim pannello As DialogResult = MessageBox.Show(messaggio, intestazione, MessageBoxButtons.YesNo)
+            Dim risposta As DialogResult = MessageBox.Show(messaggio, intestazione, MessageBoxButtons.YesNo)
 
-            If pannello = DialogResult.No Then
+            If risposta = DialogResult.No Then
                 e.Cancel = True
                 Exit Sub
             End If
@@ -202,7 +202,7 @@ Partial Public Class Form1
             Dim testoDXparziale As String = testoDX.Remove(24)
             Dim ParcialeInizioVal As Integer = InStr(testoDXparziale, ":") + 1
 
-            Dim fullNameEntity As String = Nothing
+            Dim statusBANDE As String = Nothing
             Dim statusCONFERME As String = Nothing
 
             ' The +6 skips "DXCC:" and one space. If "DXCC:" is absent, InStr returns 0, so this
@@ -213,11 +213,11 @@ Partial Public Class Form1
             ' it reads 19 characters, positions 6 to 24.
             LVqrg = Mid(testoDX, InStr(testoDX, ":") + 1, 24 - InStr(testoDX, ":")).Trim.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
 
-            Dim bandSPOT
-            bandSPOT = ElaborazioneFrequenza(LVqrg)
+            Dim DatiFrequenza
+            DatiFrequenza = ElaborazioneFrequenza(LVqrg)
 
-            LVbanda = bandSPOT(0)
-            LVmode = bandSPOT(1)
+            LVbanda = DatiFrequenza(0)
+            LVmode = DatiFrequenza(1)
 
             If testoDX.Contains("< LOTW <") And testoDX.Contains("DXCC:") Then
 
@@ -280,8 +280,8 @@ Partial Public Class Form1
                 ' straight on. Example: "Confirmed in: CW - SSB - 20M - 40M ".
                 If CheckModo.Count <> 0 Then
 
-                    For Each banda As String In CheckModo
-                        statusCONFERME = statusCONFERME & banda & " - "
+                    For Each modo As String In CheckModo
+                        statusCONFERME = statusCONFERME & modo & " - "
                     Next
 
                     statusCONFERME = "Confirmed in: " & statusCONFERME
@@ -291,17 +291,17 @@ Partial Public Class Form1
                 If CheckBanda.Count <> 0 Then
 
                     For Each banda As String In CheckBanda
-                        fullNameEntity = fullNameEntity & banda & " - "
+                        statusBANDE = statusBANDE & banda & " - "
                     Next
 
                     ' Removing the last two characters drops "- " but leaves one trailing space.
                     ' The list is non-empty here, so Remove cannot go below zero.
-                    fullNameEntity = fullNameEntity.Remove(fullNameEntity.Length - 2)
+                    statusBANDE = statusBANDE.Remove(statusBANDE.Length - 2)
 
                 Else
                     ' With no confirmations statusCONFERME stays Nothing, so the label reads just
                     ' "NEW ONE!".
-                    fullNameEntity = "NEW ONE!"
+                    statusBANDE = "NEW ONE!"
                 End If
 
             Else
@@ -314,7 +314,7 @@ Partial Public Class Form1
             ' This is checked again here because DXCC can be filled from the wrong columns when
             ' the tag is missing. Without it, that text would reach the label.
             If testoDX.Contains("DXCC:") Then
-                LabelSPOTstatusConferme.Text = statusCONFERME & fullNameEntity
+                LabelSPOTstatusConferme.Text = statusCONFERME & statusBANDE
 
             Else
                 LabelSPOTstatusConferme.Text = "..."
@@ -343,7 +343,7 @@ Partial Public Class Form1
             ' "." at 6 gives Remove(8), so "14025.0 IK2XYZ" becomes "14025.0".
             LVqrg = testoDX.Remove(InStr(testoDX, ".") + 2).Trim
 
-            Dim fullNameEntityv As String = Nothing
+            Dim statusBANDEv As String = Nothing
             Dim statusCONFERMEv As String = Nothing
 
             If testoDX.Contains("< LOTW <") And testoDX.Contains("DXCC:") Then
@@ -393,8 +393,8 @@ Partial Public Class Form1
 
                 If CheckModov.Count <> 0 Then
 
-                    For Each banda As String In CheckModov
-                        statusCONFERMEv = statusCONFERMEv & banda & " - "
+                    For Each modo As String In CheckModov
+                        statusCONFERMEv = statusCONFERMEv & modo & " - "
                     Next
 
                     statusCONFERMEv = "Confirmed in: " & statusCONFERMEv
@@ -404,13 +404,13 @@ Partial Public Class Form1
                 If CheckBandav.Count <> 0 Then
 
                     For Each banda As String In CheckBandav
-                        fullNameEntityv = fullNameEntityv & banda & " - "
+                        statusBANDEv = statusBANDEv & banda & " - "
                     Next
 
-                    fullNameEntityv = fullNameEntityv.Remove(fullNameEntityv.Length - 2)
+                    statusBANDEv = statusBANDEv.Remove(statusBANDEv.Length - 2)
 
                 Else
-                    fullNameEntityv = "NEW ONE!"
+                    statusBANDEv = "NEW ONE!"
                 End If
 
             Else
@@ -423,7 +423,7 @@ Partial Public Class Form1
 
 
             If testoDX.Contains("DXCC:") Then
-                LabelDXstatusConferme.Text = statusCONFERMEv & fullNameEntityv
+                LabelDXstatusConferme.Text = statusCONFERMEv & statusBANDEv
 
             Else
                 LabelDXstatusConferme.Text = "..."
@@ -607,24 +607,24 @@ Partial Public Class Form1
 
     Private Sub RicercaNominativo(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LBcercaGoogle.Click, LBcercaQRZ.Click, LBcercaQRZCQ.Click, LBcercaHAMQTH.Click
 
-        Dim NomeCompleto As String = Nothing
+        Dim indirizzo As String = Nothing
 
 
         If sender Is LBcercaGoogle Then
-            NomeCompleto = "http://www.google.it/search?q=" & LVcallsign
+            indirizzo = "http://www.google.it/search?q=" & LVcallsign
         ElseIf sender Is LBcercaQRZ Then
-            NomeCompleto = "http://www.qrz.com/db/" & LVcallsign
+            indirizzo = "http://www.qrz.com/db/" & LVcallsign
         ElseIf sender Is LBcercaQRZCQ Then
-            NomeCompleto = "http://www.qrzcq.com/call/" & LVcallsign
+            indirizzo = "http://www.qrzcq.com/call/" & LVcallsign
         ElseIf sender Is LBcercaHAMQTH Then
-            NomeCompleto = "http://www.hamqth.com/" & LVcallsign
+            indirizzo = "http://www.hamqth.com/" & LVcallsign
         End If
 
         'PER ULTERIORI MOTORI DI RICERCA : ANALOGIA CON GOOGLE COME DA ESEMPIO SOPRA
 
-        If NomeCompleto <> Nothing Then
+        If indirizzo <> Nothing Then
             ' ToLower also lowercases the callsign part of the address.
-            ApriIndirizzo(NomeCompleto.ToLower)
+            ApriIndirizzo(indirizzo.ToLower)
         End If
 
     End Sub

@@ -160,7 +160,7 @@ Partial Public Class Form1
 
     Private Sub SystemInfoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SystemInfoToolStripMenuItem.Click
         Dim adesso = Now
-        Dim resta As TimeSpan = adesso.Subtract(onlinetime)
+        Dim tempoOnline As TimeSpan = adesso.Subtract(onlinetime)
         Dim ipofpc As String = Nothing
         Dim info As IPHostEntry = Nothing
         info = Dns.GetHostEntry(Dns.GetHostName)
@@ -170,9 +170,9 @@ Partial Public Class Form1
         ' whole minutes, truncated.
         If ButtonINVIA.Enabled = True Then
             If linguaggio = "ita" Then
-                MsgBox("ON-LINE" & vbCrLf & "Connesso dalle: " & Format(onlinetime, "HH:mm") & vbCrLf & "Tempo Online: " & Int(resta.TotalMinutes) & " min." & vbCrLf & "SPOT ricevuti: " & ListaSPOT.Count.ToString, MsgBoxStyle.Information)
+                MsgBox("ON-LINE" & vbCrLf & "Connesso dalle: " & Format(onlinetime, "HH:mm") & vbCrLf & "Tempo Online: " & Int(tempoOnline.TotalMinutes) & " min." & vbCrLf & "SPOT ricevuti: " & ListaSPOT.Count.ToString, MsgBoxStyle.Information)
             Else
-                MsgBox("ON-LINE" & vbCrLf & "Connected at: " & Format(onlinetime, "HH:mm") & vbCrLf & "Online time: " & Int(resta.TotalMinutes) & " min." & vbCrLf & "Total SPOT: " & ListaSPOT.Count.ToString, MsgBoxStyle.Information)
+                MsgBox("ON-LINE" & vbCrLf & "Connected at: " & Format(onlinetime, "HH:mm") & vbCrLf & "Online time: " & Int(tempoOnline.TotalMinutes) & " min." & vbCrLf & "Total SPOT: " & ListaSPOT.Count.ToString, MsgBoxStyle.Information)
             End If
         Else
             MsgBox("OFF-LINE", MsgBoxStyle.Information)
@@ -213,7 +213,7 @@ Partial Public Class Form1
     ''' The selected tab is drawn in red on gray, the others in the default colours. Text is centred
     ''' in the tab rectangle.
     ''' </summary>
-    Private Sub TabControlALLBAND_DrawItem(sender As Object, e As DrawItemEventArgs) Handles TabControlCustom.DrawItem
+    Private Sub TabControlCustom_DrawItem(sender As Object, e As DrawItemEventArgs) Handles TabControlCustom.DrawItem
         Dim gr As Graphics = e.Graphics
         Dim tp As TabPage = TabControlCustom.TabPages(e.Index)
         Dim br As Brush
@@ -432,7 +432,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Yellow marks an empty field and red marks a non-numeric port.
     ''' </summary>
-    Private Sub txtIP_Click(sender As Object, e As EventArgs) Handles TextBoxHOST.TextChanged, TextBoxPORT.TextChanged
+    Private Sub TextBoxHOSTPORT_TextChanged(sender As Object, e As EventArgs) Handles TextBoxHOST.TextChanged, TextBoxPORT.TextChanged
         If TextBoxHOST.Text = Nothing Then
             TextBoxHOST.BackColor = Color.LightYellow
         Else

@@ -252,98 +252,97 @@ Partial Public Class Form1
         ' in between skips the second call.
         TogliMettiLV(False)
 
-        Dim contcontinent As String = "X"
-        Dim NewDX As String = "X"
+        Dim continenteScelto As String = "X"
+        Dim continenteSpotter As String = "X"
 
         Dim cancella As Boolean = False
 
         If sender Is EuropeanToolStripMenuItem Then
 
-            contcontinent = "EU"
+            continenteScelto = "EU"
             cancella = True
 
         ElseIf sender Is NorthAmericanToolStripMenuItem Then
 
-            contcontinent = "NA"
+            continenteScelto = "NA"
             cancella = True
 
         ElseIf sender Is SouthAmericanToolStripMenuItem Then
 
-            contcontinent = "SA"
+            continenteScelto = "SA"
             cancella = True
 
         ElseIf sender Is AfricanToolStripMenuItem Then
 
-            contcontinent = "AF"
+            continenteScelto = "AF"
             cancella = True
 
         ElseIf sender Is AsianToolStripMenuItem Then
 
-            contcontinent = "AS"
+            continenteScelto = "AS"
             cancella = True
 
         ElseIf sender Is OceanianToolStripMenuItem Then
 
-            contcontinent = "OC"
+            continenteScelto = "OC"
             cancella = True
 
         ElseIf sender Is OutsideEuropeToolStripMenuItem Then
 
-            contcontinent = "EU"
+            continenteScelto = "EU"
             cancella = False
 
         ElseIf sender Is OutsideNorthAmericaToolStripMenuItem Then
 
-            contcontinent = "NA"
+            continenteScelto = "NA"
             cancella = False
 
         ElseIf sender Is OutsideSouthAmericaToolStripMenuItem Then
 
-            contcontinent = "SA"
+            continenteScelto = "SA"
             cancella = False
 
         ElseIf sender Is OutsideAfricaToolStripMenuItem Then
 
-            contcontinent = "AF"
+            continenteScelto = "AF"
             cancella = False
 
         ElseIf sender Is OutsideAsiaToolStripMenuItem Then
 
-            contcontinent = "AS"
+            continenteScelto = "AS"
             cancella = False
 
         ElseIf sender Is OutsideOceaniaToolStripMenuItem Then
 
-            contcontinent = "OC"
+            continenteScelto = "OC"
             cancella = False
 
         End If
 
         For Each item As ListViewItem In New ArrayList(MyListViewCustom.Items)
 
-            Dim filtro_stringa = item.Text
             ' Takes the characters from position 7 up to, but not including, the first colon. With
             ' the first ":" at position 13 this is Mid(text, 7, 6), characters 7 to 12. The text
             ' must have a colon at position 7 or later. Otherwise the length is zero or negative,
             ' and Mid raises ArgumentException, which leaves the handler before TogliMettiLV(True)
             ' runs.
-            Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
-            NewDX = (ElaboraNominativi(spottername.Trim())(2))
+            Dim spottername As String = Mid(item.Text, 7, InStr(item.Text, ":") - 7)
+            continenteSpotter = (ElaboraNominativi(spottername.Trim())(2))
             ' VB treats Nothing as "" when comparing strings, so a spot whose element 2 is Nothing
             ' or empty is never removed, whichever menu item was chosen.
-            If NewDX <> Nothing Then
+            If continenteSpotter <> Nothing Then
                 ' segno is always True, so the branches split on cancella alone. The "Outside"
                 ' items remove every spot whose spotter continent differs, keeping only that
                 ' continent. The others remove the spots from that continent.
                 If Not cancella Then
 
-                    If NewDX.Trim <> contcontinent Then
+                    If continenteSpotter.Trim <> continenteScelto Then
                         MyListViewCustom.Items.Remove(item)
                     End If
 
                 ElseIf cancella = segno Then
 
-                    If NewDX.Trim = contcontinent Then
+                    If continenteSpotter.Trim = continenteScelto Then
                         MyListViewCustom.Items.Remove(item)
                     End If
 
@@ -355,18 +354,17 @@ Partial Public Class Form1
 
         For Each item As ListViewItem In New ArrayList(MyListViewCustomCW.Items)
 
-            Dim filtro_stringa = item.Text
-            Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
+            Dim spottername As String = Mid(item.Text, 7, InStr(item.Text, ":") - 7)
 
-            NewDX = (ElaboraNominativi(spottername.Trim())(2))
+            continenteSpotter = (ElaboraNominativi(spottername.Trim())(2))
 
-            If NewDX <> Nothing Then
+            If continenteSpotter <> Nothing Then
                 If Not cancella Then
-                    If NewDX.Trim <> contcontinent Then
+                    If continenteSpotter.Trim <> continenteScelto Then
                         MyListViewCustomCW.Items.Remove(item)
                     End If
                 ElseIf cancella = segno Then
-                    If NewDX.Trim = contcontinent Then
+                    If continenteSpotter.Trim = continenteScelto Then
                         MyListViewCustomCW.Items.Remove(item)
                     End If
                 End If
@@ -376,18 +374,17 @@ Partial Public Class Form1
 
         For Each item As ListViewItem In New ArrayList(MyListViewCustomRY.Items)
 
-            Dim filtro_stringa = item.Text
-            Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
+            Dim spottername As String = Mid(item.Text, 7, InStr(item.Text, ":") - 7)
 
-            NewDX = (ElaboraNominativi(spottername.Trim())(2))
+            continenteSpotter = (ElaboraNominativi(spottername.Trim())(2))
 
-            If NewDX <> Nothing Then
+            If continenteSpotter <> Nothing Then
                 If Not cancella Then
-                    If NewDX.Trim <> contcontinent Then
+                    If continenteSpotter.Trim <> continenteScelto Then
                         MyListViewCustomRY.Items.Remove(item)
                     End If
                 ElseIf cancella = segno Then
-                    If NewDX.Trim = contcontinent Then
+                    If continenteSpotter.Trim = continenteScelto Then
                         MyListViewCustomRY.Items.Remove(item)
                     End If
                 End If
@@ -397,18 +394,17 @@ Partial Public Class Form1
 
         For Each item As ListViewItem In New ArrayList(MyListViewCustomPH.Items)
 
-            Dim filtro_stringa = item.Text
-            Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
+            Dim spottername As String = Mid(item.Text, 7, InStr(item.Text, ":") - 7)
 
-            NewDX = (ElaboraNominativi(spottername.Trim())(2))
+            continenteSpotter = (ElaboraNominativi(spottername.Trim())(2))
 
-            If NewDX <> Nothing Then
+            If continenteSpotter <> Nothing Then
                 If Not cancella Then
-                    If NewDX.Trim <> contcontinent Then
+                    If continenteSpotter.Trim <> continenteScelto Then
                         MyListViewCustomPH.Items.Remove(item)
                     End If
                 ElseIf cancella = segno Then
-                    If NewDX.Trim = contcontinent Then
+                    If continenteSpotter.Trim = continenteScelto Then
                         MyListViewCustomPH.Items.Remove(item)
                     End If
                 End If
@@ -418,18 +414,17 @@ Partial Public Class Form1
 
         For Each item As ListViewItem In New ArrayList(myListViewAllDX.Items)
 
-            Dim filtro_stringa = item.Text
-            Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
+            Dim spottername As String = Mid(item.Text, 7, InStr(item.Text, ":") - 7)
 
-            NewDX = (ElaboraNominativi(spottername.Trim())(2))
+            continenteSpotter = (ElaboraNominativi(spottername.Trim())(2))
 
-            If NewDX <> Nothing Then
+            If continenteSpotter <> Nothing Then
                 If Not cancella Then
-                    If NewDX.Trim <> contcontinent Then
+                    If continenteSpotter.Trim <> continenteScelto Then
                         myListViewAllDX.Items.Remove(item)
                     End If
                 ElseIf cancella = segno Then
-                    If NewDX.Trim = contcontinent Then
+                    If continenteSpotter.Trim = continenteScelto Then
                         myListViewAllDX.Items.Remove(item)
                     End If
                 End If
@@ -440,18 +435,17 @@ Partial Public Class Form1
 
         For Each item As ListViewItem In New ArrayList(MyListViewCW.Items)
 
-            Dim filtro_stringa = item.Text
-            Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
+            Dim spottername As String = Mid(item.Text, 7, InStr(item.Text, ":") - 7)
 
-            NewDX = (ElaboraNominativi(spottername.Trim())(2))
+            continenteSpotter = (ElaboraNominativi(spottername.Trim())(2))
 
-            If NewDX <> Nothing Then
+            If continenteSpotter <> Nothing Then
                 If Not cancella Then
-                    If NewDX.Trim <> contcontinent Then
+                    If continenteSpotter.Trim <> continenteScelto Then
                         MyListViewCW.Items.Remove(item)
                     End If
                 ElseIf cancella = segno Then
-                    If NewDX.Trim = contcontinent Then
+                    If continenteSpotter.Trim = continenteScelto Then
                         MyListViewCW.Items.Remove(item)
                     End If
                 End If
@@ -461,18 +455,17 @@ Partial Public Class Form1
 
         For Each item As ListViewItem In New ArrayList(MyListViewRY.Items)
 
-            Dim filtro_stringa = item.Text
-            Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
+            Dim spottername As String = Mid(item.Text, 7, InStr(item.Text, ":") - 7)
 
-            NewDX = (ElaboraNominativi(spottername.Trim())(2))
+            continenteSpotter = (ElaboraNominativi(spottername.Trim())(2))
 
-            If NewDX <> Nothing Then
+            If continenteSpotter <> Nothing Then
                 If Not cancella Then
-                    If NewDX.Trim <> contcontinent Then
+                    If continenteSpotter.Trim <> continenteScelto Then
                         MyListViewRY.Items.Remove(item)
                     End If
                 ElseIf cancella = segno Then
-                    If NewDX.Trim = contcontinent Then
+                    If continenteSpotter.Trim = continenteScelto Then
                         MyListViewRY.Items.Remove(item)
                     End If
                 End If
@@ -482,18 +475,17 @@ Partial Public Class Form1
 
         For Each item As ListViewItem In New ArrayList(MyListViewPH.Items)
 
-            Dim filtro_stringa = item.Text
-            Dim spottername As String = Mid(filtro_stringa, 7, InStr(item.Text, ":") - 7)
+            Dim spottername As String = Mid(item.Text, 7, InStr(item.Text, ":") - 7)
 
-            NewDX = (ElaboraNominativi(spottername.Trim())(2))
+            continenteSpotter = (ElaboraNominativi(spottername.Trim())(2))
 
-            If NewDX <> Nothing Then
+            If continenteSpotter <> Nothing Then
                 If Not cancella Then
-                    If NewDX.Trim <> contcontinent Then
+                    If continenteSpotter.Trim <> continenteScelto Then
                         MyListViewPH.Items.Remove(item)
                     End If
                 ElseIf cancella = True Then
-                    If NewDX.Trim = contcontinent Then
+                    If continenteSpotter.Trim = continenteScelto Then
                         MyListViewPH.Items.Remove(item)
                     End If
                 End If
