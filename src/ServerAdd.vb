@@ -31,23 +31,23 @@ Public Class ServerAdd
         If error1 = True Then
             Exit Sub
         End If
-        Dim st1 As String
+        Dim tipo As String
         ' A first-item choice and no choice both store "S".
         If ComboBox1.SelectedIndex = 0 Or ComboBox1.SelectedIndex = -1 Then
-            st1 = "S"
+            tipo = "S"
         Else
-            st1 = ComboBox1.SelectedItem
+            tipo = ComboBox1.SelectedItem
         End If
-        Dim st2 As String
+        Dim skimmer As String
         If ComboBox2.SelectedIndex = 0 Or ComboBox2.SelectedIndex = -1 Then
-            st2 = "-"
+            skimmer = "-"
         Else
-            st2 = ComboBox2.SelectedItem
+            skimmer = ComboBox2.SelectedItem
         End If
         ' Record layout is name, host, port, type, skimmer, each followed by a space, e.g. "Foo
         ' host 7300 S - ". The duplicate check compares whole lines, so this layout must match the
         ' stored one exactly.
-        riga = TextBoxServerName.Text.Trim & " " & TextBoxHOST.Text.Trim & " " & TextBoxPORT.Text.Trim & " " & st1.Trim & " " & st2.Trim & " "
+        riga = TextBoxServerName.Text.Trim & " " & TextBoxHOST.Text.Trim & " " & TextBoxPORT.Text.Trim & " " & tipo.Trim & " " & skimmer.Trim & " "
         Dim RigaEsistente As Boolean
 
         ' If the file does not exist yet, nothing is written.
@@ -69,7 +69,7 @@ Public Class ServerAdd
         End If
     End Sub
 
-    Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles TextBoxPORT.TextChanged, TextBoxServerName.TextChanged, TextBoxHOST.TextChanged
+    Private Sub Campi_TextChanged(sender As Object, e As EventArgs) Handles TextBoxPORT.TextChanged, TextBoxServerName.TextChanged, TextBoxHOST.TextChanged
         ' Any edit clears every error icon, not just the one for this box.
         ErrorProvider1.Clear()
     End Sub

@@ -5,7 +5,7 @@ Public Class ServerList
     Dim Destinazione As String = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData.Replace(Application.ProductVersion, "Files")
     Dim indirizzo As String
     Dim porta As String
-    Private Sub ListaServer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ServerList_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ElaboraSERVER()
     End Sub
 
@@ -25,7 +25,7 @@ Public Class ServerList
         Me.Close()
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles ButtonAdd.Click
+    Private Sub ButtonAdd_Click(sender As Object, e As EventArgs) Handles ButtonAdd.Click
         Me.Close()
         ServerAdd.Show()
     End Sub
@@ -56,16 +56,16 @@ Public Class ServerList
     Private Sub ElaboraSERVER()
         If File.Exists(Destinazione & "\dxserver.dat") Then
             ListView1.Items.Clear()
-            Dim elenco(4) As String
+            Dim campi(4) As String
             For Each linea As String In File.ReadLines(Destinazione & "\dxserver.dat")
-                elenco = linea.Split(" ")
-                If elenco.Length >= 5 Then
-                    Dim lista As New ListViewItem(elenco(0).Trim)
-                    lista.SubItems.Add(elenco(1).Trim)
-                    lista.SubItems.Add(elenco(2).Trim)
-                    lista.SubItems.Add(elenco(3).Trim)
-                    lista.SubItems.Add(elenco(4).Trim)
-                    ListView1.Items.Add(lista)
+                campi = linea.Split(" ")
+                If campi.Length >= 5 Then
+                    Dim riga As New ListViewItem(campi(0).Trim)
+                    riga.SubItems.Add(campi(1).Trim)
+                    riga.SubItems.Add(campi(2).Trim)
+                    riga.SubItems.Add(campi(3).Trim)
+                    riga.SubItems.Add(campi(4).Trim)
+                    ListView1.Items.Add(riga)
                 End If
             Next
         End If

@@ -150,7 +150,7 @@ Public Class impRADIO
         Next
 
 
-        Dim nomeHl As New System.Text.StringBuilder("")
+        Dim argomentiHL As New System.Text.StringBuilder("")
 
         Dim Newradio As New RadioUtente
         Newradio.Nome = ComboBoxNOME.SelectedItem.trim
@@ -162,21 +162,21 @@ Public Class impRADIO
         Newradio.RTS = CheckBoxHLRTS.Checked
         Newradio.CVI = TextBoxHLCIV.Text
 
-        nomeHl.Append("--model=" & Newradio.Model)
-        nomeHl.Append(" --rig-file=" & Newradio.Porta)
-        nomeHl.Append(" --serial-speed=" & Newradio.Velocità)
+        argomentiHL.Append("--model=" & Newradio.Model)
+        argomentiHL.Append(" --rig-file=" & Newradio.Porta)
+        argomentiHL.Append(" --serial-speed=" & Newradio.Velocità)
         ' The port is fixed here and does not come from the saved slave port setting.
-        nomeHl.Append(" --port=4532")
+        argomentiHL.Append(" --port=4532")
         ' For example, 1 stop bit, DTR checked and RTS unchecked give
         ' "--set-conf=stop_bits=1,dtr_state=ON,rts_state=OFF".
-        nomeHl.Append(" --set-conf=stop_bits=" & Newradio.StopBits & ",dtr_state=" & HLonoffstate(Newradio.DTR) & ",rts_state=" & HLonoffstate(Newradio.RTS))
+        argomentiHL.Append(" --set-conf=stop_bits=" & Newradio.StopBits & ",dtr_state=" & HLonoffstate(Newradio.DTR) & ",rts_state=" & HLonoffstate(Newradio.RTS))
         ' The CI-V address is added only when exactly two characters were typed. For example, "94"
         ' gives " --civaddr=id94"; any other length leaves the option out.
         If Newradio.CVI.Length = 2 Then
-            nomeHl.Append(" --civaddr=id" & Newradio.CVI)
+            argomentiHL.Append(" --civaddr=id" & Newradio.CVI)
         End If
-        nomeHl.Append(" -v")
-        Newradio.HamLib = nomeHl.ToString
+        argomentiHL.Append(" -v")
+        Newradio.HamLib = argomentiHL.ToString
         Form1.ListaRadioUtente.Add(Newradio)
         Dim fileStream As New System.IO.FileStream(Form1.CartellaROAMING & "\listaradio.xml", IO.FileMode.Create)
         Dim writer As New System.IO.StreamWriter(fileStream)

@@ -30,33 +30,32 @@ Public Class impSTAZIONE
 
     'CONTROLLA I DATI NELLE TEXTBOX
     Private Sub controllo()
-        ' Despite the names, CALLIsOk and LOCIsOk are True when the entry is invalid.
-        Dim CALLIsOk As Boolean
-        Dim LOCIsOk As Boolean
+        Dim CALLErrato As Boolean
+        Dim LOCErrato As Boolean
         Dim EstesoToolStrip As String = "..."
         '--controlla il contenuto delle textbox prima di effettuare la connessione
         'controllo CALL
-        Dim CALLPres As Boolean
+        Dim NumeroPres As Boolean
         ' The callsign fails if it is all digits, has characters other than A-Z, 0-9 and "/", or
         ' has no digit; "IK0ABC" passes, "IKABC" and "1234" fail, and an empty box fails.
         If IsNothing(Me.TextBoxMyCall.Text) Or (IsNumeric(Me.TextBoxMyCall.Text) Or Not System.Text.RegularExpressions.Regex.IsMatch(Me.TextBoxMyCall.Text, "^[A-Z0-9/]*$")) Then
-            CALLIsOk = True
+            CALLErrato = True
         Else
             'controlla se ci sono numeri nel callsign
             For Each c As Char In (Me.TextBoxMyCall.Text)
                 Dim y As String = c
                 If IsNumeric(y) Then
-                    CALLPres = True
+                    NumeroPres = True
                 End If
             Next
             'se non ci sono numeri
-            If Not CALLPres Then
-                CALLIsOk = True
+            If Not NumeroPres Then
+                CALLErrato = True
             End If
         End If
         'controllo LOC
         If IsNothing(Me.TextBoxMyLoc.Text) Or (IsNumeric(Me.TextBoxMyLoc.Text) Or Not System.Text.RegularExpressions.Regex.IsMatch(Me.TextBoxMyLoc.Text, "^[A-Z0-9]*$")) Then
-            LOCIsOk = True
+            LOCErrato = True
         Else
             'conta i numeri nel locator
             Dim c As Char
@@ -69,16 +68,15 @@ Public Class impSTAZIONE
             Next
             'se i numeri non sono due
             If Not count = 2 Then
-                LOCIsOk = True
+                LOCErrato = True
             End If
         End If
 
-        Dim DATlist As Boolean = True
 
         ' Select Case True runs the first matching case, so the combined case must stay first or a
         ' double failure would report only the callsign.
-        Select Case DATlist
-            Case Is = CALLIsOk And LOCIsOk
+        Select Case True
+            Case Is = CALLErrato And LOCErrato
                 ' Any language other than "ita" gets the English text.
                 If Form1.linguaggio = "ita" Then
                     EstesoToolStrip = "Inserirsi il tuo Callsign e Locator"
@@ -92,7 +90,7 @@ Public Class impSTAZIONE
                 Form1.SettingsToolStripMenuItem.ForeColor = System.Drawing.Color.Red
                 Form1.StationToolStripMenuItem.ForeColor = System.Drawing.Color.Red
                 Button1.Enabled = False
-            Case Is = CALLIsOk
+            Case Is = CALLErrato
                 If Form1.linguaggio = "ita" Then
                     EstesoToolStrip = "Inserirsi il tuo Callsign"
                 Else
@@ -103,7 +101,7 @@ Public Class impSTAZIONE
                 Form1.SettingsToolStripMenuItem.ForeColor = System.Drawing.Color.Red
                 Form1.StationToolStripMenuItem.ForeColor = System.Drawing.Color.Red
                 Button1.Enabled = False
-            Case Is = LOCIsOk
+            Case Is = LOCErrato
                 If Form1.linguaggio = "ita" Then
                     EstesoToolStrip = "Inserirsi il tuo Locator"
                 Else

@@ -2,7 +2,7 @@ Public Class sendANN
     ''' <summary>
     ''' Puts the caret in the text box so the operator can type at once.
     ''' </summary>
-    Private Sub AnnSend_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+    Private Sub sendANN_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         TextBox1.Focus()
     End Sub
 
@@ -32,7 +32,7 @@ Public Class sendANN
 
         LunghezzaTesto = TextBox1.Text.Length
         ' 130 matches the box MaxLength; with 5 characters typed it shows "125 character left".
-        Label2.Text = (130 - CInt(LunghezzaTesto)).ToString & " " & "character left"
+        Label2.Text = (130 - LunghezzaTesto).ToString & " " & "character left"
         Label2.TextAlign = ContentAlignment.TopRight
 
         Select Case TextBox1.Text

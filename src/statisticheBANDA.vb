@@ -12,22 +12,20 @@ Public Class statisticheBANDA
         Dim LOW80_DX3500, LOW80_PHONE3600, LOW80_DIGITAL3580 As Integer
         Dim LOW60_DX5284 As Integer
         Dim LOW40_DX7040, LOW40_PHONE7050, LOW40_DIGITAL7000 As Integer
-        Dim LOW30_DX10136, LOW30_PHONE10000 As Integer
+        Dim LOW30_DX10136, LOW30_DIGITAL10140 As Integer
         Dim LOW20_DX14070, LOW20_PHONE14100, LOW20_DIGITAL14000 As Integer
         Dim LOW17_DX18095, LOW17_PHONE18100, LOW17_DIGITAL18000 As Integer
         Dim LOW15_DX21070, LOW15_PHONE21200, LOW15_digital21000 As Integer
         Dim LOW12_DX24915, LOW12_PHONE24950, LOW12_digital24900 As Integer
         Dim LOW10_DX28070, LOW10_PHONE28320, LOW10_DIGITAL28200 As Integer
         Dim LOW6_DX50110, LOW6_PHONE50350, LOW6_DIGITAL50250 As Integer
-        Dim LOW4_10GH10370, LOW4_DIGITAL10490 As Integer
+        Dim LOW4_ALL70000, LOW4_DIGITAL10490 As Integer
         Dim LOW2_DX144200, LOW2_DIGITAL144300 As Integer
-        For Each kk As SPOT In Form1.ListaSPOT
+        For Each voce As SPOT In Form1.ListaSPOT
             ' Takes the text after the first ":" up to character 24 of testo. With the colon at
             ' position 10 that is characters 11 to 24. With no colon, InStr gives 0 and the first
             ' 24 characters are taken.
-            Dim sPos As String = Mid$(kk.testo, InStr(kk.testo, ":") + 1, 24 - InStr(kk.testo, ":"))
-
-            Dim s As String = sPos.Trim
+            Dim s As String = Mid$(voce.testo, InStr(voce.testo, ":") + 1, 24 - InStr(voce.testo, ":")).Trim
             Dim valore As Decimal
             If IsNumeric(s) Then
                 ' CDec parses with the current culture, so the dot is turned into its decimal
@@ -81,9 +79,8 @@ Public Class statisticheBANDA
                 '30 METERS
             ElseIf valore > 9900 And valore < 10500 Then
 
-                ' Everything from 10140 up is counted in LOW30_PHONE10000, which is plotted in the
-                ' DIGITAL series, not PHONE.
-                If valore < 10140 Then LOW30_DX10136 = LOW30_DX10136 + 1 Else LOW30_PHONE10000 = LOW30_PHONE10000 + 1
+                ' Everything from 10140 up is counted in LOW30_DIGITAL10140, plotted in the DIGITAL series.
+                If valore < 10140 Then LOW30_DX10136 = LOW30_DX10136 + 1 Else LOW30_DIGITAL10140 = LOW30_DIGITAL10140 + 1
 
 
                 '20 METERS
@@ -157,7 +154,7 @@ Public Class statisticheBANDA
                 End If
 
             ElseIf valore > 70000 And valore < 71000 Then
-                LOW4_10GH10370 = LOW4_10GH10370 + 1
+                LOW4_ALL70000 = LOW4_ALL70000 + 1
 
             ElseIf valore >= 140000 Then
                 LOW2_DIGITAL144300 = LOW2_DIGITAL144300 + 1
@@ -180,7 +177,7 @@ Public Class statisticheBANDA
             Chart1.Series(0).Points.AddXY("80 Meter", LOW80_DX3500 + LOW80_DIGITAL3580 + LOW80_PHONE3600)
             Chart1.Series(0).Points.AddXY("60 Meter", LOW60_DX5284)
             Chart1.Series(0).Points.AddXY("40 Meter", LOW40_DX7040 + LOW40_DIGITAL7000 + LOW40_PHONE7050)
-            Chart1.Series(0).Points.AddXY("30 Meter", LOW30_DX10136 + LOW30_PHONE10000)
+            Chart1.Series(0).Points.AddXY("30 Meter", LOW30_DX10136 + LOW30_DIGITAL10140)
             Chart1.Series(0).Points.AddXY("20 Meter", LOW20_DX14070 + LOW20_DIGITAL14000 + LOW20_PHONE14100)
             Chart1.Series(0).Points.AddXY("17 Meter", LOW17_DX18095 + LOW17_DIGITAL18000 + LOW17_PHONE18100)
             Chart1.Series(0).Points.AddXY("15 Meter", LOW15_DX21070 + LOW15_digital21000 + LOW15_PHONE21200)
@@ -216,7 +213,7 @@ Public Class statisticheBANDA
             Chart1.Series(3).Points.AddXY("80 Meter", LOW80_DIGITAL3580)
             Chart1.Series(3).Points.AddXY("60 Meter", 0)
             Chart1.Series(3).Points.AddXY("40 Meter", LOW40_DIGITAL7000)
-            Chart1.Series(3).Points.AddXY("30 Meter", LOW30_PHONE10000)
+            Chart1.Series(3).Points.AddXY("30 Meter", LOW30_DIGITAL10140)
             Chart1.Series(3).Points.AddXY("20 Meter", LOW20_DIGITAL14000)
             Chart1.Series(3).Points.AddXY("17 Meter", LOW17_DIGITAL18000)
             Chart1.Series(3).Points.AddXY("15 Meter", LOW15_digital21000)

@@ -9,7 +9,7 @@ Public Class statisticheEntità
     Private Sub StatisticheEntità_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         grafico()
     End Sub
-    Private Sub StripButtonAGGIORNA_Click(sender As Object, e As EventArgs) Handles RefreshToolStripMenuItem.Click
+    Private Sub RefreshToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RefreshToolStripMenuItem.Click
         grafico()
     End Sub
     Sub grafico()
