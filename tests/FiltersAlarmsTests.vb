@@ -137,7 +137,7 @@ Public Class FiltersAlarmsTests
     Public Sub EntityAlarmFromListMenu_HasBandAndModeAndFires()
         InInglese(Sub()
                       Dim principale = ProgramHost.Principale()
-                      Dim allarmi = principale.ListaAllarmiEntità.Count
+                      Dim allarmiPrima = principale.ListaAllarmiEntità.Count
                       Try
                           Using cluster As New ClusterDiProva
                               cluster.Connetti(principale)
@@ -152,7 +152,7 @@ Public Class FiltersAlarmsTests
                               Assert.True(ProgramHost.Attendi(Function() Voce(principale.ListViewAllert, "OH0BBB") IsNot Nothing))
                           End Using
                       Finally
-                          principale.ListaAllarmiEntità.RemoveRange(allarmi, principale.ListaAllarmiEntità.Count - allarmi)
+                          principale.ListaAllarmiEntità.RemoveRange(allarmiPrima, principale.ListaAllarmiEntità.Count - allarmiPrima)
                       End Try
                   End Sub)
     End Sub

@@ -142,7 +142,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub CleanUp_RemovesConfirmedNonLotwByContinentAndAll()
         Dim principale = ProgramHost.Principale()
-        Dim elenco = Function(nominativo As String) principale.myListViewAllDX.Items.Cast(Of ListViewItem).Any(Function(v) v.Text.Contains(nominativo))
+        Dim inElenco = Function(nominativo As String) principale.myListViewAllDX.Items.Cast(Of ListViewItem).Any(Function(v) v.Text.Contains(nominativo))
         principale.ClearAllToolStripMenuItem.PerformClick()
         Assert.Equal({0, 0}, {principale.myListViewAllDX.Items.Count, principale.ListaSPOT.Count})
         Using cluster As New ClusterDiProva()
@@ -150,13 +150,13 @@ Public Class MainWindowTests
             ' Japan 20 m CW is confirmed in the test report; W1ABC uses LOTW, OH9CLN and OH8CLN (adjacent)
             ' do not. One write, so that the four lines come in one read.
             cluster.Invia(String.Join(vbCrLf, {"JA9CLN", "W1ABC", "OH9CLN", "OH8CLN"}.Select(Function(nominativo) RigaSpot("14025.0", nominativo, "CW"))))
-            Assert.True(ProgramHost.Attendi(Function() elenco("OH8CLN")))
+            Assert.True(ProgramHost.Attendi(Function() inElenco("OH8CLN")))
             principale.SPOTConfirmedInBandAndModeToolStripMenuItem.PerformClick()
-            Assert.Equal({False, True, True}, {elenco("JA9CLN"), elenco("W1ABC"), elenco("OH9CLN")})
+            Assert.Equal({False, True, True}, {inElenco("JA9CLN"), inElenco("W1ABC"), inElenco("OH9CLN")})
             principale.SPOTNotLOTWUserToolStripMenuItem.PerformClick()
-            Assert.Equal({True, False, False}, {elenco("W1ABC"), elenco("OH9CLN"), elenco("OH8CLN")})
+            Assert.Equal({True, False, False}, {inElenco("W1ABC"), inElenco("OH9CLN"), inElenco("OH8CLN")})
             principale.NorthAmericaToolStripMenuItem.PerformClick()
-            Assert.False(elenco("W1ABC"))
+            Assert.False(inElenco("W1ABC"))
         End Using
     End Sub
 

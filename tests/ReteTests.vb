@@ -1,5 +1,5 @@
 ''' <summary>
-''' The jobs that reach a DX cluster or a web site, through the main window and the
+''' What the program does over a DX cluster or a web site, through the main window and the
 ''' server list: a cluster (ClusterDiProva) and a web site (SitoDiProva) on the loopback stand for them,
 ''' and the download addresses are pointed at the site through their settings.
 ''' </summary>
@@ -28,12 +28,12 @@ Public Class ReteTests
                               Assert.Equal(Drawing.Color.Gray, Voce(principale.ListViewQUERY, "Q0ZZZ").ForeColor)
                               Assert.StartsWith("  14025.0  Q0ZZZ", Voce(principale.ListViewQUERY, "Q0ZZZ").Text)
                           End Using
-                          Dim elenco = Voce(principale.myListViewAllDX, "OH0CCC"), query = Voce(principale.ListViewQUERY, "OH0CCC")
-                          Assert.Equal(Drawing.Color.White, elenco.ForeColor)
+                          Dim voceElenco = Voce(principale.myListViewAllDX, "OH0CCC"), query = Voce(principale.ListViewQUERY, "OH0CCC")
+                          Assert.Equal(Drawing.Color.White, voceElenco.ForeColor)
                           Assert.Equal(Drawing.Color.White, query.ForeColor)
-                          Assert.Equal(elenco.Text.Substring(elenco.Text.IndexOf("< ")), query.Text.Substring(query.Text.IndexOf("< ")))
-                          elenco.Focused = True
-                          elenco.Selected = True
+                          Assert.Equal(voceElenco.Text.Substring(voceElenco.Text.IndexOf("< ")), query.Text.Substring(query.Text.IndexOf("< ")))
+                          voceElenco.Focused = True
+                          voceElenco.Selected = True
                           principale.TabControlMAIN.SelectedTab = principale.TabPageQUERY
                           query.Focused = True
                           query.Selected = True
