@@ -246,8 +246,6 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub CancellaSPOTperContinenteSpotter(sender As Object, e As EventArgs) Handles EuropeanToolStripMenuItem.Click, NorthAmericanToolStripMenuItem.Click, SouthAmericanToolStripMenuItem.Click, AsianToolStripMenuItem.Click, AfricanToolStripMenuItem.Click, OceanianToolStripMenuItem.Click, OutsideEuropeToolStripMenuItem.Click, OutsideNorthAmericaToolStripMenuItem.Click, OutsideSouthAmericaToolStripMenuItem.Click, OutsideAsiaToolStripMenuItem.Click, OutsideAfricaToolStripMenuItem.Click, OutsideOceaniaToolStripMenuItem.Click
 
-        Dim segno As Boolean = True
-
         ' All eight lists change between TogliMettiLV(False) and TogliMettiLV(True). An exception
         ' in between skips the second call.
         TogliMettiLV(False)
@@ -331,16 +329,15 @@ Partial Public Class Form1
             ' VB treats Nothing as "" when comparing strings, so a spot whose element 2 is Nothing
             ' or empty is never removed, whichever menu item was chosen.
             If continenteSpotter <> Nothing Then
-                ' segno is always True, so the branches split on cancella alone. The "Outside"
-                ' items remove every spot whose spotter continent differs, keeping only that
-                ' continent. The others remove the spots from that continent.
+                ' The "Outside" items remove every spot whose spotter continent differs, keeping only
+                ' that continent. The others remove the spots from that continent.
                 If Not cancella Then
 
                     If continenteSpotter.Trim <> continenteScelto Then
                         MyListViewCustom.Items.Remove(item)
                     End If
 
-                ElseIf cancella = segno Then
+                ElseIf cancella = True Then
 
                     If continenteSpotter.Trim = continenteScelto Then
                         MyListViewCustom.Items.Remove(item)
@@ -363,7 +360,7 @@ Partial Public Class Form1
                     If continenteSpotter.Trim <> continenteScelto Then
                         MyListViewCustomCW.Items.Remove(item)
                     End If
-                ElseIf cancella = segno Then
+                ElseIf cancella = True Then
                     If continenteSpotter.Trim = continenteScelto Then
                         MyListViewCustomCW.Items.Remove(item)
                     End If
@@ -383,7 +380,7 @@ Partial Public Class Form1
                     If continenteSpotter.Trim <> continenteScelto Then
                         MyListViewCustomRY.Items.Remove(item)
                     End If
-                ElseIf cancella = segno Then
+                ElseIf cancella = True Then
                     If continenteSpotter.Trim = continenteScelto Then
                         MyListViewCustomRY.Items.Remove(item)
                     End If
@@ -403,7 +400,7 @@ Partial Public Class Form1
                     If continenteSpotter.Trim <> continenteScelto Then
                         MyListViewCustomPH.Items.Remove(item)
                     End If
-                ElseIf cancella = segno Then
+                ElseIf cancella = True Then
                     If continenteSpotter.Trim = continenteScelto Then
                         MyListViewCustomPH.Items.Remove(item)
                     End If
@@ -423,7 +420,7 @@ Partial Public Class Form1
                     If continenteSpotter.Trim <> continenteScelto Then
                         myListViewAllDX.Items.Remove(item)
                     End If
-                ElseIf cancella = segno Then
+                ElseIf cancella = True Then
                     If continenteSpotter.Trim = continenteScelto Then
                         myListViewAllDX.Items.Remove(item)
                     End If
@@ -444,7 +441,7 @@ Partial Public Class Form1
                     If continenteSpotter.Trim <> continenteScelto Then
                         MyListViewCW.Items.Remove(item)
                     End If
-                ElseIf cancella = segno Then
+                ElseIf cancella = True Then
                     If continenteSpotter.Trim = continenteScelto Then
                         MyListViewCW.Items.Remove(item)
                     End If
@@ -464,7 +461,7 @@ Partial Public Class Form1
                     If continenteSpotter.Trim <> continenteScelto Then
                         MyListViewRY.Items.Remove(item)
                     End If
-                ElseIf cancella = segno Then
+                ElseIf cancella = True Then
                     If continenteSpotter.Trim = continenteScelto Then
                         MyListViewRY.Items.Remove(item)
                     End If
